@@ -1,0 +1,403 @@
+Imports System.Drawing.Text
+Imports System.Management
+
+
+Partial Public Class Form9
+    Inherits System.Windows.Forms.Form
+
+
+    ''' <summary>
+    ''' Loads the project record, computes bearing capacity and layered settlement, sets the two
+    ''' exceedance flags, shows the results, then writes the computed values back.
+    ''' </summary>
+    Private Sub GENZIBAN()
+
+        filenum = FreeFile()
+        ' Random mode addresses each value by a fixed record number. The write-back below reuses
+        ' these numbers, so both sides must move together.
+        FileOpen(filenum, Module1.savefile, OpenMode.Random)
+        FileGet(filenum, Module1.TITLE, 1)
+        FileGet(filenum, Module1.PONP, 2)
+        For I = 0 To 60
+            J = I + 3
+            ' DepthTable(I) is stored at record I + 3, so slots 0–60 occupy records 3–63.
+            FileGet(filenum, Module1.DepthTable(I), J)
+        Next
+
+        FileGet(filenum, Module1.GroundWater, 67)
+        FileGet(filenum, Module1.Improvement, 68)
+
+        ' 10 × 7 values fill records 70–139.
+        J = 70
+        For I = 0 To 9
+            For I1 = 0 To 6
+                FileGet(filenum, Module1.DepthTensionTable(I, I1), J)
+                J = J + 1
+            Next
+        Next
+
+        For I = 0 To 9
+            J = I + 141
+            FileGet(filenum, Module1.HeightTable(I), J)
+        Next
+
+        ' 11 × 7 values fill records 160–236.
+        J = 160
+        For I = 0 To 10
+            For I1 = 0 To 6
+                FileGet(filenum, Module1.TensionTable(I, I1), J)
+                J = J + 1
+            Next
+        Next
+        D1 = Module1.TensionTable(0, 4)
+        D2 = Module1.TensionTable(1, 4)
+        D3 = Module1.TensionTable(4, 4)
+
+        For I = 0 To 10
+            J = I + 238
+            FileGet(filenum, Module1.HeightScaleTable(I), J)
+        Next
+
+        J = 250
+        For I = 0 To 10
+            For I1 = 0 To 6
+                FileGet(filenum, Module1.KTable(I, I1), J)
+                J = J + 1
+            Next
+        Next
+
+        For I = 0 To 9
+            J = I + 335
+            FileGet(filenum, Module1.HKTable(I), J)
+        Next
+
+        For I = 0 To 49
+            J = I + 400
+            FileGet(filenum, Module1.KFactors(I), J)
+        Next
+
+        For I = 0 To 65
+            J = I + 450
+            FileGet(filenum, Module1.GravityTable(I), J)
+        Next
+
+        J = 520
+        For I = 0 To 11
+            For I1 = 0 To 6
+                FileGet(filenum, Module1.GapTable(I, I1), J)
+                J = J + 1
+            Next
+        Next
+
+        For I = 0 To 9
+            J = I + 630
+            FileGet(filenum, Module1.UTable(I), J)
+        Next
+
+        J = 640
+
+        For I = 0 To 10
+            For I1 = 0 To 6
+                FileGet(filenum, Module1.SectionEndTable(I, I1), J)
+                J = J + 1
+            Next
+        Next
+
+        ' This block is read only. The write-back does not rewrite records 720 onward.
+        J = 720
+
+        For I = 0 To 10
+            For I1 = 0 To 6
+                FileGet(filenum, Module1.SectionEndTable1(I, I1), J)
+                J = J + 1
+            Next
+        Next
+
+        FileClose(filenum)
+
+        DepthTable(40) = DepthTable(8)
+        ' For example, 100 with a factor of 0.2 gives 120.
+        DepthTable(41) = Math.Round(DepthTable(8) * (1 + DepthTable(9)), 3)
+        DepthTable(42) = DepthTable(16)
+        DepthTable(43) = DepthTable(17)
+
+
+        ColumnLoads(0) = DepthTable(41)
+        ColumnLoads(5) = DepthTable(42)
+        ColumnLoads(6) = DepthTable(43)
+
+        ColumnLoads(2) = 0
+
+        If UTable(0) = 1 Then
+            ColumnLoads(26) = 1
+        Else
+            ColumnLoads(26) = 0.55
+        End If
+
+        ColumnLoads(1) = Math.Round(ColumnLoads(0) * DepthTable(6) * DepthTable(7) / (ColumnLoads(5) * ColumnLoads(6)), 3)
+
+        ' The ratio is capped at 1. For example, 2/3 gives 0.667 and 3/2 gives 1.
+        ColumnLoads(24) = ColumnLoads(5) / ColumnLoads(6)
+
+        If ColumnLoads(24) > 1 Then
+
+
+            ColumnLoads(25) = 1
+
+
+        Else
+
+            ColumnLoads(25) = ColumnLoads(24)
+
+        End If
+
+        ColumnLoads(7) = Math.Round(1 + 0.3 * ColumnLoads(25), 3)
+
+        ColumnLoads(8) = Math.Round(1 - 0.4 * ColumnLoads(25), 3)
+
+        ColumnLoads(10) = TensionTable(0, 1)
+
+        ColumnLoads(11) = TensionTable(0, 2)
+
+        ColumnLoads(12) = TensionTable(0, 3)
+
+        ColumnLoads(13) = DepthTable(28)
+
+        ColumnLoads(9) = ColumnLoads(10) * ColumnLoads(13)
+
+        If ColumnLoads(12) / 10 < 1 Then
+
+            ColumnLoads(14) = 1
+
+        ElseIf ColumnLoads(12) / 10 > 10 Then
+
+            ColumnLoads(14) = 10
+
+        Else
+
+            ' For example, 80 gives 8^(-1/3) = 0.5.
+            ColumnLoads(14) = Math.Round((ColumnLoads(12) / 10) ^ (-1 / 3), 3)
+        End If
+
+        If ColumnLoads(9) / 10 < 1 Then
+
+            ColumnLoads(15) = 1
+
+        ElseIf ColumnLoads(9) / 10 > 10 Then
+
+            ColumnLoads(15) = 10
+
+        Else
+
+            ColumnLoads(15) = Math.Round((ColumnLoads(9) / 10) ^ (-1 / 3), 3)
+        End If
+
+        If ColumnLoads(5) / 1 < 1 Then
+
+            ColumnLoads(16) = 1
+
+        Else
+
+            ' For example, a width of 8 gives 0.5.
+            ColumnLoads(16) = Math.Round((ColumnLoads(5) / 1) ^ (-1 / 3), 3)
+
+        End If
+
+        DEG = ColumnLoads(11) * (Math.PI / 180)
+        ' Nq is kept unrounded in D1 so that Nc and Nγ are not built from the rounded value. At
+        ' 30° Nq ≈ 18.4.
+        D1 = (1 + Math.Sin(DEG)) / (1 - Math.Sin(DEG)) * Math.Exp(Math.PI * Math.Tan(DEG))
+
+        ColumnLoads(18) = Math.Round((1 + Math.Sin(DEG)) / (1 - Math.Sin(DEG)) * Math.Exp(Math.PI * Math.Tan(DEG)), 1)
+        ' At 0° the cotangent is infinite. (Nq − 1)·cotφ tends to π + 2 ≈ 5.14, so a fixed 5.1 is
+        ' used.
+        If ColumnLoads(11) = 0 Then
+            ColumnLoads(17) = 5.1
+        Else
+            ColumnLoads(17) = Math.Round((D1 - 1) * (1 / Math.Tan(DEG)), 1)
+
+        End If
+
+        ' At 30° this gives 17.4 × tan 42° ≈ 15.7.
+        ColumnLoads(19) = Math.Round((D1 - 1) * Math.Tan(1.4 * DEG), 1)
+
+        ColumnLoads(20) = Math.Round(1 + 0.3 * (ColumnLoads(13) / ColumnLoads(5)), 3)
+
+        ColumnLoads(27) = Math.Round(ColumnLoads(7) * ColumnLoads(20) * ColumnLoads(12) * ColumnLoads(17) * ColumnLoads(14) * ColumnLoads(26), 3)
+
+        ColumnLoads(28) = Math.Round(ColumnLoads(20) * ColumnLoads(9) * ColumnLoads(18) * ColumnLoads(15), 3)
+
+        ColumnLoads(29) = Math.Round(0.5 * ColumnLoads(10) * ColumnLoads(8) * ColumnLoads(5) * ColumnLoads(19) * ColumnLoads(16), 3)
+
+
+        ' The cohesion, overburden and self-weight terms are added together. The sum is then
+        ' divided by DepthTable(23) to get the allowable pressure.
+        ColumnLoads(3) = ColumnLoads(27) + ColumnLoads(28) + ColumnLoads(29)
+
+        ColumnLoads(4) = Math.Round(ColumnLoads(3) / DepthTable(23), 3)
+
+        ' The flag is set only when the pressure strictly exceeds the allowable value, so equality
+        ' passes.
+        If ColumnLoads(1) > ColumnLoads(4) Then
+
+            ColumnLoads(21) = 1
+        Else
+            ColumnLoads(21) = 0
+
+        End If
+
+        ColumnLoads(30) = DepthTable(13) / DepthTable(12)
+
+
+        ' The bound is inclusive and must stay at 10 or below, because the tables hold 11 rows.
+        For I = 0 To DepthTable(53)
+
+            SectionEndTable(I, 3) = HeightScaleTable(I) / DepthTable(12)
+
+            D1 = Math.Sqrt((ColumnLoads(30) ^ 2) + (SectionEndTable(I, 3) ^ 2) + 1)
+
+            D2 = Math.Sqrt((ColumnLoads(30) ^ 2) + 1)
+
+            D3 = Math.Sqrt((ColumnLoads(30) ^ 2) + (SectionEndTable(I, 3) ^ 2))
+
+            D4 = Math.Sqrt(1 + (SectionEndTable(I, 3) ^ 2))
+
+            D5 = Math.Log(((1 + D2) * D3) / (ColumnLoads(30) * (1 + D1)))
+
+            D6 = Math.Log(((ColumnLoads(30) + D2) * D4) / (ColumnLoads(30) + D1))
+
+            SectionEndTable(I, 4) = (1 / Math.PI) * (D5 + D6)
+
+            SectionEndTable(I, 5) = (SectionEndTable(I, 3) / (Math.PI * 2)) * Math.Atan(ColumnLoads(30) / (SectionEndTable(I, 3) * D1))
+
+            ' This combines the two influence terms using the layer's Poisson ratio from column 4.
+            SectionEndTable(I, 6) = (1 - TensionTable(I, 4) ^ 2) * SectionEndTable(I, 4) + (1 - TensionTable(I, 4) - 2 * TensionTable(I, 4) ^ 2) * SectionEndTable(I, 5)
+
+            ' Column 0 holds the influence at the layer bottom. Column 1 holds it at the layer
+            ' top, which is the previous bottom or 0 at the surface.
+            SectionEndTable(I, 0) = SectionEndTable(I, 6)
+
+            If I = 0 Then
+
+                SectionEndTable(I, 1) = 0
+
+            Else
+
+                SectionEndTable(I, 1) = SectionEndTable(I - 1, 0)
+
+            End If
+
+        Next
+
+        ColumnLoads(23) = 0
+        For I = 0 To DepthTable(53)
+
+            ' The layer's share of the influence is divided by its own modulus in column 5, so
+            ' layers with different stiffness add correctly.
+            SectionEndTable(I, 2) = Math.Round((SectionEndTable(I, 0) - SectionEndTable(I, 1)) / TensionTable(I, 5) * ColumnLoads(1) * DepthTable(12), 5)
+            ColumnLoads(23) = ColumnLoads(23) + SectionEndTable(I, 2)
+
+        Next
+
+        If (ColumnLoads(23) > DepthTable(24)) Then
+            ColumnLoads(22) = 1
+        Else
+            ColumnLoads(22) = 0
+
+        End If
+
+        ' The results are shown before the file is rewritten.
+        GENZIBANVIEW()
+
+        filenum = FreeFile()
+        FileOpen(filenum, Module1.savefile, OpenMode.Random)
+
+
+        ' Slots 41–43 go back to records 44–46, following the I + 3 layout.
+        FilePut(filenum, DepthTable(41), 44)
+        FilePut(filenum, DepthTable(42), 45)
+        FilePut(filenum, DepthTable(43), 46)
+
+
+        ' The 50 ColumnLoads values fill records 350–399 and end just before KFactors at 400.
+        J = 350
+
+        For I = 0 To 49
+            FilePut(filenum, ColumnLoads(I), J)
+            J = J + 1
+        Next
+
+        J = 640
+
+        For I = 0 To 10
+            For I1 = 0 To 6
+                FilePut(filenum, SectionEndTable(I, I1), J)
+                J = J + 1
+            Next
+        Next
+
+        D1 = ColumnLoads(29)
+        D2 = ColumnLoads(27)
+
+        J = 70
+
+        For I = 0 To 9
+            For I1 = 0 To 6
+                FilePut(filenum, DepthTensionTable(I, I1), J)
+                J = J + 1
+            Next
+        Next
+
+        J = 141
+        For I = 0 To 9
+            FilePut(filenum, HeightTable(I), J)
+            J = J + 1
+        Next
+
+        J = 160
+        For I = 0 To 10
+            For I1 = 0 To 6
+                FilePut(filenum, TensionTable(I, I1), J)
+                J = J + 1
+            Next
+            D3 = TensionTable(I, 4)
+            D4 = TensionTable(I, 5)
+        Next
+        J = 238
+        For I = 0 To 10
+            FilePut(filenum, HeightScaleTable(I), J)
+            J = J + 1
+        Next
+
+        J = 250
+        For I = 0 To 11
+            For I1 = 0 To 6
+                FilePut(filenum, KTable(I, I1), J)
+                J = J + 1
+            Next
+        Next
+        J = 335
+        For I = 0 To 11
+            FilePut(filenum, HKTable(I), J)
+            J = J + 1
+        Next
+
+        J = 520
+        For I = 0 To 11
+            For I1 = 0 To 6
+                FilePut(filenum, GapTable(I, I1), J)
+                J = J + 1
+            Next
+        Next
+        J = 630
+        For I = 0 To 9
+            FilePut(filenum, UTable(I), J)
+            J = J + 1
+        Next
+
+        FileClose(filenum)
+
+
+    End Sub
+
+End Class

@@ -1,0 +1,54 @@
+Partial Class GOPRI
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PrintDocument5 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents PrintDocument6 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents PrintDocument7 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents PrintDocument8 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents PrintDocument9 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents PrintDocument10 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents PrintDocument11 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents PrintDocument12 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents PrintDocument13 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents PrintDocument14 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents PrintDocument15 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents PrintDocument16 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents PrintDocument17 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents PrintDocument18 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents PrintDocument19 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents PrintDocument20 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents Timer1 As Timer
+    Friend WithEvents ButtonFA As Button
+    Friend WithEvents ButtonFC As Button
+    Friend WithEvents ButtonFB As Button
+    Friend WithEvents GroupBoxC2 As GroupBox
+    Friend WithEvents CheckBoxCS As CheckBox
+    Friend WithEvents NumericUpDownCY As NumericUpDown
+    Friend WithEvents NumericUpDownCX As NumericUpDown
+    Friend WithEvents LabelC2 As Label
+    Friend WithEvents LabelC1 As Label
+    Friend WithEvents GroupBoxB2 As GroupBox
+    Friend WithEvents CheckBoxBS As CheckBox
+    Friend WithEvents NumericUpDownBY As NumericUpDown
+    Friend WithEvents NumericUpDownBX As NumericUpDown
+    Friend WithEvents LabelB2 As Label
+    Friend WithEvents LabelB1 As Label
+    Friend WithEvents Button2 As Button
+    Friend WithEvents GroupBoxS1 As GroupBox
+    Friend WithEvents GroupBoxC As GroupBox
+    Friend WithEvents CheckBoxCB As CheckBox
+    Friend WithEvents TextBoxC As TextBox
+    Friend WithEvents CheckBoxCU As CheckBox
+    Friend WithEvents ButtonC As Button
+    Friend WithEvents ComboBoxC As ComboBox
+    Friend WithEvents CheckBoxC As CheckBox
+    Friend WithEvents GroupBoxB As GroupBox
+    Friend WithEvents CheckBoxBB As CheckBox
+    Friend WithEvents CheckBoxBU As CheckBox
+    Friend WithEvents ButtonB As Button
+    Friend WithEvents ComboBoxB2 As ComboBox
+    Friend WithEvents ComboBoxB1 As ComboBox
+    Friend WithEvents CheckBoxB As CheckBox
+    Friend WithEvents GroupBoxA As GroupBox
+    Friend WithEvents CheckBoxAB As CheckBox
+End Class
