@@ -110,8 +110,8 @@ Public Class Form3
         If DepthTable(0) <> 5 Then
             PictureBox1.SizeMode = PictureBoxSizeMode.StretchImage
             PictureBox301.SizeMode = PictureBoxSizeMode.StretchImage
-            PictureBox1.Image = Image.FromFile(GRAPPATH1)
-            PictureBox301.Image = Image.FromFile(GRAPPATH2)
+            PictureBox1.Image = Image.FromFile(GRAPPATH1.Replace("\", IO.Path.DirectorySeparatorChar))
+            PictureBox301.Image = Image.FromFile(GRAPPATH2.Replace("\", IO.Path.DirectorySeparatorChar))
         End If
 
         Select Case DepthTable(0)
@@ -954,12 +954,17 @@ Public Class Form3
         Dim tp As tagCBTProc
         Dim tTC As Integer
         Dim tTH As IntPtr
-        tTH = GetWindowLong(Me.Handle, GWL_HINSTANCE)
-        tTC = GetCurrentThreadId()
-        tp = AddressOf CBTProc
-        ' A CBT hook on this thread catches the next window activation, which is the message box,
-        ' so it can be moved before it shows. tTH is the form's instance handle, passed as hMod.
-        intHookProcHandle = SetWindowsHookEx(WH_CBT, tp, tTH, tTC)
+        Try
+            tTH = GetWindowLong(Me.Handle, GWL_HINSTANCE)
+            tTC = GetCurrentThreadId()
+            tp = AddressOf CBTProc
+            ' A CBT hook on this thread catches the next window activation, which is the message box,
+            ' so it can be moved before it shows. tTH is the form's instance handle, passed as hMod.
+            intHookProcHandle = SetWindowsHookEx(WH_CBT, tp, tTH, tTC)
+        Catch ex As DllNotFoundException
+            ' No user32 (Mono): the prompt is still asked, where the system places it.
+            intHookProcHandle = -1
+        End Try
         If intHookProcHandle <> 0 Then
             Msg = MsgBox("入力終了ＯＫ", MsgBoxStyle.YesNo)
         End If

@@ -130,7 +130,7 @@ Partial Public Class Form9
     ''' if only a local holds it, the garbage collector can reclaim it while Windows still calls it.
     ''' A return of zero means the hook was not installed, and then there is nothing to unhook.
     ''' </summary>
-    Declare Function SetWindowsHookEx Lib "user32.dll" Alias "SetWindowsHookExA" (ByVal idHook As Integer, ByVal lpfn As tagCBTProc, ByVal hMod As IntPtr, ByVal dwThreadId As Integer) As Integer
+    Declare Function SetWindowsHookEx Lib "user32.dll" Alias "SetWindowsHookExA" (ByVal idHook As Integer, ByVal lpfn As Form3.tagCBTProc, ByVal hMod As IntPtr, ByVal dwThreadId As Integer) As Integer
     ''' <summary>
     ''' With SWP_NOSIZE and SWP_NOZORDER set, the cx, cy and hWndInsertAfter arguments are ignored,
     ''' so zero can be passed for them.

@@ -389,7 +389,7 @@ Partial Public Class GOPRI
         g = VI1
 
         ' A Bitmap loaded from a file keeps that file locked until Dispose is called below.
-        D1 = New Bitmap(GRAPPATH)
+        D1 = New Bitmap(GRAPPATH.Replace("\", IO.Path.DirectorySeparatorChar))
 
         ' This clears any earlier transform on the shared Graphics. The scale set below stays in
         ' force after return, so later drawing on this Graphics is also scaled.
@@ -446,7 +446,7 @@ Partial Public Class GOPRI
     Private Sub VIEWHENKAN(ByVal VITEI As Graphics)
         '(旧)右画像
         Dim D1 As Bitmap
-        D1 = New Bitmap(GRAPPATH)
+        D1 = New Bitmap(GRAPPATH.Replace("\", IO.Path.DirectorySeparatorChar))
 
         VITEI.ResetTransform()
         ' The scale is fixed at 0.2 and the position is not divided, so the image lands at 0.2 ×
@@ -468,7 +468,7 @@ Partial Public Class GOPRI
         g = VI2
 
         ' The file stays locked until D2.Dispose.
-        D2 = New Bitmap(GRAPPATHL)
+        D2 = New Bitmap(GRAPPATHL.Replace("\", IO.Path.DirectorySeparatorChar))
 
         g.ResetTransform()
         ' As in VIEW1, dividing by VIEWSCALE makes the scaled image start at PLANX1, PLANY1.
@@ -519,7 +519,7 @@ Partial Public Class GOPRI
 
         g = VI3
 
-        D3 = New Bitmap(GRAPPATHR)
+        D3 = New Bitmap(GRAPPATHR.Replace("\", IO.Path.DirectorySeparatorChar))
 
         ' The scale below is left on the Graphics after return.
         g.ResetTransform()
