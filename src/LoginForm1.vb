@@ -599,14 +599,14 @@ NoKEY:
         FileClose(filenum)
     End Sub
 
-    Private Sub TextBox1_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub TextBox1_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox1.KeyPress
         'エンターキーが押された時、TextBox2にフォーカスを移動する
         If e.KeyChar = ControlChars.Cr Then
             TextBox2.Focus()
         End If
     End Sub
 
-    Private Sub TextBox2_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub TextBox2_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox2.KeyPress
         'エンターキーが押された時、CheckBox1にフォーカスを移動する
         If e.KeyChar = ControlChars.Cr Then
             CheckBox1.Focus()

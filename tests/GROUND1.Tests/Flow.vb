@@ -1,0 +1,179 @@
+Imports System.Reflection
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs the program's forms on one STA thread, as a user would, and takes the steps of a test in
+''' turn: each step waits until the window in front matches it. A message box that comes to the
+''' front and is not the next step fails the test. When the steps are done, every open window is
+''' closed, so the program's own modal chain unwinds.
+''' </summary>
+Public Class Flow
+    Public ReadOnly Seen As New List(Of String)
+    Private ReadOnly Steps As New Queue(Of KeyValuePair(Of String, Action(Of Form)))
+    Private Failure As String
+    Private Done As Boolean
+    Private ReadOnly Watch As New Stopwatch()
+
+    Shared Sub New()
+        ' Mono keeps its registry under HOME: the tests get their own.
+        Dim home As String = IO.Path.Combine(IO.Path.GetTempPath(), "ground1-tests-home")
+        IO.Directory.CreateDirectory(home)
+        Environment.SetEnvironmentVariable("HOME", home)
+    End Sub
+
+    ''' <summary>A blank working file, no registry key and the module's state flags of a fresh start.</summary>
+    Public Shared Sub Fresh()
+        Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("Software\Talvenor\GROUND1", False)
+        IO.File.WriteAllBytes(Working, New Byte(128 * 1100 - 1) {})
+        NEWF = 0 : NEW1 = 0 : NEW2 = 0 : NEW3 = 0 : NEW5 = 0
+        FilenameDir = ""
+        Array.Clear(DepthTable, 0, DepthTable.Length)
+    End Sub
+
+    Public Shared ReadOnly Property Working As String
+        Get
+            Return IO.Path.Combine(Application.StartupPath, "GROUND1DAT.GRR")
+        End Get
+    End Property
+
+    Public Shared Function TempFile(name As String) As String
+        Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "ground1-tests")
+        IO.Directory.CreateDirectory(dir)
+        Dim p As String = IO.Path.Combine(dir, name)
+        If IO.File.Exists(p) Then IO.File.Delete(p)
+        Return p
+    End Function
+
+    ''' <summary>When the front window's text or type holds key, run act on it.</summary>
+    Public Function [On](key As String, act As Action(Of Form)) As Flow
+        Steps.Enqueue(New KeyValuePair(Of String, Action(Of Form))(key, act))
+        Return Me
+    End Function
+
+    ''' <summary>Answers the message box whose text holds key with the button of that result.</summary>
+    Public Function Answer(key As String, Optional result As DialogResult = DialogResult.OK) As Flow
+        Return [On](key, Sub(f) Press(f, result))
+    End Function
+
+    ''' <summary>Types text into an input box whose prompt holds key and presses OK.</summary>
+    Public Function Type(key As String, text As String) As Flow
+        Return [On](key, Sub(f) TypeInto(f, text))
+    End Function
+
+    Public Shared Sub TypeInto(f As Form, text As String)
+        AllControls(f).OfType(Of TextBox)().First().Text = text
+        Press(f, DialogResult.OK)
+    End Sub
+
+    Public Shared Sub Press(f As Form, result As DialogResult)
+        Dim b = AllControls(f).OfType(Of Button)().FirstOrDefault(Function(x) x.DialogResult = result)
+        If b Is Nothing Then
+            Dim word As String = If(result = DialogResult.Yes, "Yes", If(result = DialogResult.No, "No", If(result = DialogResult.Cancel, "Cancel", "OK")))
+            b = AllControls(f).OfType(Of Button)().First(Function(x) x.Text.Replace("&", "").StartsWith(word, StringComparison.OrdinalIgnoreCase))
+        End If
+        b.PerformClick()
+    End Sub
+
+    Public Shared Function AllControls(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(AllControls(x)))
+    End Function
+
+    Public Shared Function Find(Of T As Control)(f As Control, name As String) As T
+        Return AllControls(f).OfType(Of T)().First(Function(x) x.Name = name)
+    End Function
+
+    Private Shared Function IsDialog(f As Form) As Boolean
+        Return f.GetType().Name = "MessageBoxForm"
+    End Function
+
+    Private Shared Function Describe(f As Form) As String
+        If IsDialog(f) Then
+            Return CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
+        End If
+        Return f.GetType().Name & ":" & f.Text & ":" & String.Join(" ", AllControls(f).OfType(Of Label)().Select(Function(x) x.Text))
+    End Function
+
+    Private Function Front() As Form
+        Return Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Visible AndAlso Not f.IsDisposed)
+    End Function
+
+    Private Sub Tick(sender As Object, e As EventArgs)
+        If Done Then Exit Sub
+        Dim f As Form = Front()
+        If Watch.Elapsed.TotalSeconds > 60 Then
+            Failure = "timed out"
+            Done = True
+            CloseAll()
+        End If
+        If f Is Nothing OrElse Done Then Exit Sub
+        Dim text As String = Describe(f)
+        If Environment.GetEnvironmentVariable("GROUND1_TRACE") IsNot Nothing Then Console.Error.WriteLine("front: " & text)
+        If Steps.Count = 0 Then
+            Done = True
+            CloseAll()
+            Exit Sub
+        End If
+        Dim [step] = Steps.Peek()
+        If text.Contains([step].Key) Then
+            Steps.Dequeue()
+            Seen.Add(text)
+            ' Mono does not tick a timer again while its handler runs, so the step runs from the
+            ' message loop, where the dialogs it raises are answered in turn.
+            f.BeginInvoke(New Action(
+                Sub()
+                    Try
+                        [step].Value.Invoke(f)
+                    Catch ex As Exception
+                        Failure = "step """ & [step].Key & """: " & ex.ToString()
+                        Done = True
+                        CloseAll()
+                    End Try
+                End Sub))
+        ElseIf IsDialog(f) Then
+            Seen.Add(text)
+            Failure = "unexpected message """ & text & """ while waiting for """ & [step].Key & """"
+            Done = True
+            CloseAll()
+        End If
+    End Sub
+
+    Private Shared Sub CloseAll()
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().Reverse().ToList()
+            If Not f.IsDisposed Then f.Close()
+        Next
+    End Sub
+
+    ''' <summary>Starts the program's code on the UI thread and takes the steps; fails on what is left.</summary>
+    Public Sub Run(start As Action)
+        Dim t As New Thread(
+            Sub()
+                Dim timer As New Windows.Forms.Timer With {.Interval = 40}
+                AddHandler timer.Tick, AddressOf Tick
+                timer.Start()
+                Watch.Start()
+                Try
+                    start()
+                    While Not Done AndAlso Watch.Elapsed.TotalSeconds < 60
+                        Application.DoEvents()
+                        Thread.Sleep(10)
+                    End While
+                Catch ex As Exception
+                    If Failure Is Nothing Then Failure = ex.ToString()
+                End Try
+                If Not Done AndAlso Failure Is Nothing Then Failure = "timed out"
+                Done = True
+                timer.Stop()
+                CloseAll()
+                Application.DoEvents()
+            End Sub)
+        t.SetApartmentState(ApartmentState.STA)
+        t.Start()
+        t.Join()
+        If Failure IsNot Nothing OrElse Steps.Count > 0 Then
+            Throw New Xunit.Sdk.XunitException(If(Failure, "steps left: " & String.Join(", ", Steps.Select(Function(s) s.Key))) &
+                                               vbLf & "seen: " & String.Join(" | ", Seen))
+        End If
+    End Sub
+End Class
