@@ -1,4 +1,304 @@
-' Placeholder until issue 3 (Form5) lands.
+''' <summary>
+''' 地盤・安定の条件. Enters the layers (DepthTensionTable, UTable, DepthTable(26)), the water level,
+''' the improvement, the embedment lengths and the safety factors, and derives what the
+''' calculation reads: TensionTable, HeightScaleTable, DepthTable(53) and, for 置き換え and
+''' 地盤改良, the improved-ground profile KTable, HKTable, GapTable, DepthTable(55) and (59).
+''' </summary>
 Public Class Form5
+
     Inherits System.Windows.Forms.Form
+
+    ' The scalar boxes in screen order, the DepthTable slot each fills, its name in the messages,
+    ' whether it must be above zero and the value it must stay under (0: none).
+    Private Boxes() As TextBox
+    Private ReadOnly Slots() As Integer = {18, 19, 20, 21, 47, 27, 22, 28, 29, 30, 23, 24, 25}
+    Private ReadOnly Names() As String = {"地表面から初期水位までの深さ", "改良地盤改良厚さ", "改良地盤一軸圧縮強度", "改良地盤内部摩擦角", "改良地盤ポアソン比", "改良地盤変形係数", "改良地盤荷重分散角度", "原地盤の有効根入れ長", "改良地盤の有効根入れ長", "改良地盤の支持地盤の有効根入れ長", "支持地盤の安全率", "許容即時沈下量", "パンチング破壊安全率"}
+    Private ReadOnly Positive() As Boolean = {False, True, True, False, False, True, False, False, False, False, True, True, True}
+    Private ReadOnly Limits() As Double = {0, 0, 0, 90, 0.5, 0, 90, 0, 0, 0, 0, 0, 0}
+    ' The same for the layer columns T, 土質, γ, γ', φ, C, ν, E'.
+    Private ReadOnly LayerNames() As String = {"層厚", "土質種類", "土の湿潤単位重量", "土の水中単位重量", "内部摩擦角", "粘着力", "ポアソン比", "変形係数"}
+    Private ReadOnly LayerPositive() As Boolean = {True, True, True, False, False, False, False, True}
+    Private ReadOnly LayerLimits() As Double = {0, 3, 0, 0, 90, 0, 0.5, 0}
+
+    Private Sub Form5_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        Me.Text = "地盤・安定の条件" & "(" & FilenameDir & ")"
+        Boxes = {TextBox502, TextBox503, TextBox504, TextBox505, TextBox506, TextBox507, TextBox508, TextBox509, TextBox510, TextBox511, TextBox512, TextBox513, TextBox514}
+
+        filenum = FreeFile()
+        FileOpen(filenum, savefile, OpenMode.Random)
+
+        ' NEW5 = 999 with NEW2 other than 9999 means the base data has not been entered.
+        If NEW5 = 999 And NEW2 <> 9999 Then
+            Msg = MsgBox("基本データが未入力です", , "データ入力不足")
+            If Msg = MsgBoxResult.Ok Then
+                FileClose(filenum)
+                Me.Close()
+                Me.DialogResult = DialogResult.OK
+                Dim frm As Form = New Form2()
+                frm.ShowDialog()
+                Exit Sub
+            End If
+        End If
+
+        TextBoxCls()
+        PictureBoxCls()
+
+        ' OK rewrites the whole DepthTable block, so all of it is read first.
+        For I = 0 To 60
+            FileGet(filenum, DepthTable(I), I + 3)
+        Next I
+        J = 70
+        For I = 0 To 9
+            For I1 = 0 To 6
+                FileGet(filenum, DepthTensionTable(I, I1), J)
+                J = J + 1
+            Next
+            FileGet(filenum, UTable(I), I + 630)
+        Next
+        FileClose(filenum)
+
+        PictureBox501.Image = Image.FromFile((CurDir() & "\Fig-7.bmp").Replace("\", IO.Path.DirectorySeparatorChar))
+
+        ' ***  前回入力したデータを表示　***
+        If DepthTable(26) > 0 Then
+            TextBox501.Text = Format(DepthTable(26), "0")
+        End If
+        For I = 0 To DepthTable(26) - 1
+            Layer(I, 0).Text = Format(DepthTensionTable(I, 0), "###,##0.000")
+            Layer(I, 1).Text = Format(UTable(I), "0")
+            For I1 = 1 To 5
+                Layer(I, I1 + 1).Text = Format(DepthTensionTable(I, I1), "###,##0.000")
+            Next
+            Layer(I, 7).Text = Format(DepthTensionTable(I, 6), "###,###,###,##0")
+        Next
+        For I = 0 To 12
+            Boxes(I).Text = Format(DepthTable(Slots(I)), "###,##0.000")
+        Next
+
+        ' The improvement boxes serve 置き換え (1) and 地盤改良 (2), Fsp 地盤改良 alone.
+        For I = 1 To 12
+            If (I <= 6 Or I = 8 Or I = 9) And DepthTable(1) = 3 Or I = 12 And DepthTable(1) <> 2 Then
+                Boxes(I).Text = ""
+                Boxes(I).Enabled = False
+                Boxes(I).BackColor = Color.DarkGray
+            End If
+        Next
+
+    End Sub
+
+    ''' <summary>
+    ''' Reads one box into value: an empty box, text that is no number, a value below zero (or
+    ''' zero, where it must be above it) or one not under the limit gives its message and False.
+    ''' </summary>
+    Private Function NUMBERCHECK(ByVal box As TextBox, ByVal name As String, ByVal plus As Boolean, ByVal limit As Double, ByRef value As Double) As Boolean
+        If box.Text = "" Then
+            Msg = MsgBox(name & "が未入力です", , name & "入力ミス")
+            Return False
+        End If
+        If Not Double.TryParse(box.Text, value) Then
+            Msg = MsgBox(name & "は数値を入力してください", , name & "の数値入力ミス")
+            Return False
+        End If
+        If value < 0 Or plus And value = 0 Then
+            Msg = MsgBox(name & "は+で入力です", , name & "入力ミス")
+            Return False
+        End If
+        If limit > 0 And value >= limit Then
+            Msg = MsgBox(name & "は" & limit & "未満で入力です", , name & "入力ミス")
+            Return False
+        End If
+        Return True
+    End Function
+
+    Private Sub Button501_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button501.Click
+
+        Dim V As Double
+        filenum = FreeFile()
+        FileOpen(filenum, savefile, OpenMode.Random)
+        PictureBoxCls()
+
+        ' Fields are checked and written one at a time in screen order, as Form3 does.
+        If Not NUMBERCHECK(TextBox501, "地層数", True, 11, V) Then
+            FileClose(filenum)
+            Exit Sub
+        End If
+        If V <> Int(V) Then
+            Msg = MsgBox("地層数は整数で入力です", , "地層数入力ミス")
+            FileClose(filenum)
+            Exit Sub
+        End If
+        DepthTable(26) = V
+        FilePut(filenum, DepthTable(26), 29)
+        For I = 0 To DepthTable(26) - 1
+            For I1 = 0 To 7
+                If Not NUMBERCHECK(Layer(I, I1), (I + 1) & "層目の" & LayerNames(I1), LayerPositive(I1), LayerLimits(I1), V) Then
+                    FileClose(filenum)
+                    Exit Sub
+                End If
+                If I1 = 1 Then
+                    UTable(I) = V
+                    FilePut(filenum, UTable(I), I + 630)
+                Else
+                    DepthTensionTable(I, I1 - Math.Sign(I1)) = V
+                    FilePut(filenum, DepthTensionTable(I, I1 - Math.Sign(I1)), 70 + 7 * I + I1 - Math.Sign(I1))
+                End If
+            Next
+        Next
+        For I = 0 To 12
+            If Boxes(I).Enabled Then
+                If Not NUMBERCHECK(Boxes(I), Names(I), Positive(I), Limits(I), V) Then
+                    FileClose(filenum)
+                    Exit Sub
+                End If
+                DepthTable(Slots(I)) = V
+                FilePut(filenum, DepthTable(Slots(I)), Slots(I) + 3)
+            End If
+        Next
+
+        ' ** 計算用の地層 **  TensionTable (T, γ, φ, C, ν, E) and the depth to each layer's bottom.
+        For I = 0 To 10
+            For I1 = 0 To 6
+                If I >= DepthTable(26) Then
+                    If I < 10 Then DepthTensionTable(I, I1) = 0
+                    TensionTable(I, I1) = 0
+                ElseIf I1 < 6 Then
+                    TensionTable(I, I1) = DepthTensionTable(I, I1 + Math.Sign(I1 \ 2))
+                End If
+            Next
+            If I >= DepthTable(26) And I < 10 Then UTable(I) = 0
+            HeightScaleTable(I) = 0
+            If I < DepthTable(26) Then HeightScaleTable(I) = TensionTable(I, 0) + If(I > 0, HeightScaleTable(I - 1), 0)
+        Next
+        DepthTable(53) = DepthTable(26) - 1
+
+        ' ** 改良地盤の地層 **  Row 0 of KTable is the improved layer of thickness H; the original
+        ' layers below H follow. GapTable holds the part of each layer inside H.
+        Array.Clear(KTable, 0, KTable.Length)
+        Array.Clear(HKTable, 0, HKTable.Length)
+        Array.Clear(GapTable, 0, GapTable.Length)
+        DepthTable(55) = 0
+        DepthTable(59) = 0
+        If DepthTable(1) = 1 Or DepthTable(1) = 2 Then
+            If DepthTable(19) >= HeightScaleTable(DepthTable(53)) Then
+                Msg = MsgBox("改良地盤改良厚さは地層の深さ未満で入力です", , "改良地盤改良厚さ入力ミス")
+                FileClose(filenum)
+                Exit Sub
+            End If
+            KTable(0, 0) = DepthTable(19)
+            KTable(0, 1) = TensionTable(0, 1)
+            KTable(0, 2) = DepthTable(21)
+            KTable(0, 3) = DepthTable(20) / 2
+            KTable(0, 4) = DepthTable(47)
+            KTable(0, 5) = DepthTable(27)
+            HKTable(0) = DepthTable(19)
+            J = 1
+            J1 = 0
+            For I = 0 To DepthTable(53)
+                D1 = If(I > 0, HeightScaleTable(I - 1), 0)
+                If D1 < DepthTable(19) Then
+                    GapTable(J1, 0) = TensionTable(I, 0)
+                    GapTable(J1, 1) = HeightScaleTable(I)
+                    GapTable(J1, 2) = Math.Min(HeightScaleTable(I), DepthTable(19)) - D1
+                    GapTable(J1, 3) = TensionTable(I, 1)
+                    GapTable(J1, 4) = Math.Round(GapTable(J1, 3) * GapTable(J1, 2), 3)
+                    J1 = J1 + 1
+                End If
+                If HeightScaleTable(I) > DepthTable(19) Then
+                    KTable(J, 0) = HeightScaleTable(I) - Math.Max(DepthTable(19), D1)
+                    For I1 = 1 To 5
+                        KTable(J, I1) = TensionTable(I, I1)
+                    Next
+                    HKTable(J) = HeightScaleTable(I)
+                    J = J + 1
+                End If
+            Next
+            DepthTable(55) = J1 - 1
+            DepthTable(59) = J
+        End If
+
+        Msg = MsgBox("入力終了ＯＫ", MsgBoxStyle.YesNo)
+
+        '   ** 計算項目の保存 **
+        For I = 0 To 60
+            FilePut(filenum, DepthTable(I), I + 3)
+        Next
+        J = 70
+        For I = 0 To 9
+            For I1 = 0 To 6
+                FilePut(filenum, DepthTensionTable(I, I1), J)
+                J = J + 1
+            Next
+            FilePut(filenum, UTable(I), I + 630)
+        Next
+        For I = 0 To 11
+            For I1 = 0 To 6
+                If I <= 10 Then FilePut(filenum, TensionTable(I, I1), 160 + 7 * I + I1)
+                FilePut(filenum, KTable(I, I1), 250 + 7 * I + I1)
+                FilePut(filenum, GapTable(I, I1), 520 + 7 * I + I1)
+            Next
+            If I <= 10 Then FilePut(filenum, HeightScaleTable(I), I + 238)
+            FilePut(filenum, HKTable(I), I + 335)
+        Next
+
+        If Msg = MsgBoxResult.No Then
+            FileClose(filenum)
+            TextBoxCls()
+            PictureBoxCls()
+            Exit Sub
+        End If
+        FileClose(filenum)
+
+        NEW5 = 9999
+        Me.Visible = False
+        Me.DialogResult = DialogResult.OK
+        Dim frm As Form = New Form1()
+        frm.ShowDialog()
+
+    End Sub
+
+    Private Sub Button502_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button502.Click
+        Msg = MsgBox("データ再入力", vbYesNo, "データ入力")
+        If Msg = vbNo Then
+            Me.Close()
+            Exit Sub
+        End If
+        TextBoxCls()
+        PictureBoxCls()
+        NEW5 = 999
+    End Sub
+
+    ' Digits, "." and backspace only; Enter moves on to the next box.
+    Private Sub TextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox501.KeyPress, TextBox502.KeyPress, TextBox503.KeyPress, TextBox504.KeyPress, TextBox505.KeyPress, TextBox506.KeyPress, TextBox507.KeyPress, TextBox508.KeyPress, TextBox509.KeyPress, TextBox510.KeyPress, TextBox511.KeyPress, TextBox512.KeyPress, TextBox513.KeyPress, TextBox514.KeyPress
+        If e.KeyChar = Chr(13) Then
+            Me.SelectNextControl(sender, True, True, True, True)
+        End If
+        If (e.KeyChar < "0" Or e.KeyChar > "9") And e.KeyChar <> "." And e.KeyChar <> vbBack Then
+            e.Handled = True
+        End If
+    End Sub
+
+    Private Sub TextBoxCls()
+        TextBox501.Text = ""
+        For Each box As TextBox In Layer
+            box.Text = ""
+        Next
+        For Each box As TextBox In Boxes
+            box.Text = ""
+        Next
+    End Sub
+
+    Private Sub PictureBoxCls()
+        PictureBox501.Refresh()
+    End Sub
+
+    <Security.Permissions.SecurityPermission(Security.Permissions.SecurityAction.Demand, Flags:=Security.Permissions.SecurityPermissionFlag.UnmanagedCode)> _
+    Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
+        ' WM_SYSCOMMAND / SC_CLOSE: the title-bar X and Alt+F4 do nothing, as on Form3.
+        If m.Msg = &H112 AndAlso (m.WParam.ToInt64 And &HFFF0) = &HF060 Then
+            Return
+        End If
+        MyBase.WndProc(m)
+    End Sub
+
 End Class

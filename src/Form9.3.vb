@@ -171,7 +171,7 @@ Partial Public Class Form9
 
         ElseIf ColumnLoads(12) / 10 > 10 Then
 
-            ColumnLoads(14) = 10
+            ColumnLoads(14) = Math.Round(10 ^ (-1 / 3), 3)
 
         Else
 
@@ -185,7 +185,7 @@ Partial Public Class Form9
 
         ElseIf ColumnLoads(9) / 10 > 10 Then
 
-            ColumnLoads(15) = 10
+            ColumnLoads(15) = Math.Round(10 ^ (-1 / 3), 3)
 
         Else
 

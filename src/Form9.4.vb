@@ -1,10 +1,252 @@
 Partial Public Class Form9
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Checks the improved ground, as GENZIBAN checks the original ground: bearing capacity of the
+    ''' improved layer (KFactors), its immediate settlement (SectionEndTable1), the spread pressure
+    ''' qdn on the lower ground and that ground's bearing capacity (GravityTable 1..37), and for
+    ''' 地盤改良 the punching check (GravityTable 40..51). Runs after GENZIBAN, whose values
+    ''' (DepthTable(41..43) and the tables it read) it uses.
+    ''' </summary>
     Private Sub KAIRYOUZIBAN()
+
+        ' The improved-ground profile has up to 12 rows; GENZIBAN reads only 11 and HKTable(0..9).
+        filenum = FreeFile()
+        FileOpen(filenum, Module1.savefile, OpenMode.Random)
+        J = 250
+        For I = 0 To 11
+            For I1 = 0 To 6
+                FileGet(filenum, Module1.KTable(I, I1), J)
+                J = J + 1
+            Next
+        Next
+        For I = 0 To 11
+            FileGet(filenum, Module1.HKTable(I), I + 335)
+        Next
+        FileClose(filenum)
+
+        ' 改良地盤の支持力 (KFactors, laid out as ColumnLoads)
+        KFactors(0) = DepthTable(41)
+        KFactors(5) = DepthTable(42)
+        KFactors(6) = DepthTable(43)
+        KFactors(2) = 0
+        ' The improved layer has no soil type of its own: it takes that of the ground it is made in.
+        If UTable(0) = 1 Then
+            KFactors(26) = 1
+        Else
+            KFactors(26) = 0.55
+        End If
+        KFactors(1) = Math.Round(KFactors(0) * DepthTable(6) * DepthTable(7) / (KFactors(5) * KFactors(6)), 3)
+        KFactors(10) = KTable(0, 1)
+        KFactors(11) = KTable(0, 2)
+        KFactors(12) = KTable(0, 3)
+        KFactors(13) = DepthTable(29)
+        Call SIZIRYOKU(KFactors, 26, 27)
+        If KFactors(1) > KFactors(4) Then
+            KFactors(21) = 1
+        Else
+            KFactors(21) = 0
+        End If
+
+        ' 改良地盤の即時沈下量: row 0 of KTable is the improved layer, DepthTable(59) the row count.
+        KFactors(30) = DepthTable(13) / DepthTable(12)
+        KFactors(23) = 0
+        For I = 0 To DepthTable(59) - 1
+            SectionEndTable1(I, 3) = HKTable(I) / DepthTable(12)
+            D1 = Math.Sqrt((KFactors(30) ^ 2) + (SectionEndTable1(I, 3) ^ 2) + 1)
+            D2 = Math.Sqrt((KFactors(30) ^ 2) + 1)
+            D3 = Math.Sqrt((KFactors(30) ^ 2) + (SectionEndTable1(I, 3) ^ 2))
+            D4 = Math.Sqrt(1 + (SectionEndTable1(I, 3) ^ 2))
+            D5 = Math.Log(((1 + D2) * D3) / (KFactors(30) * (1 + D1)))
+            D6 = Math.Log(((KFactors(30) + D2) * D4) / (KFactors(30) + D1))
+            SectionEndTable1(I, 4) = (1 / Math.PI) * (D5 + D6)
+            SectionEndTable1(I, 5) = (SectionEndTable1(I, 3) / (Math.PI * 2)) * Math.Atan(KFactors(30) / (SectionEndTable1(I, 3) * D1))
+            SectionEndTable1(I, 6) = (1 - KTable(I, 4) ^ 2) * SectionEndTable1(I, 4) + (1 - KTable(I, 4) - 2 * KTable(I, 4) ^ 2) * SectionEndTable1(I, 5)
+            SectionEndTable1(I, 0) = SectionEndTable1(I, 6)
+            If I = 0 Then
+                SectionEndTable1(I, 1) = 0
+            Else
+                SectionEndTable1(I, 1) = SectionEndTable1(I - 1, 0)
+            End If
+            SectionEndTable1(I, 2) = Math.Round((SectionEndTable1(I, 0) - SectionEndTable1(I, 1)) / KTable(I, 5) * KFactors(1) * DepthTable(12), 5)
+            KFactors(23) = KFactors(23) + SectionEndTable1(I, 2)
+        Next
+        If KFactors(23) > DepthTable(24) Then
+            KFactors(22) = 1
+        Else
+            KFactors(22) = 0
+        End If
+
+        ' 下部地盤: the load spreads through the improved layer at θ onto Be × Le.
+        GravityTable(0) = KFactors(0)
+        GravityTable(1) = KFactors(1)
+        GravityTable(2) = 0
+        GravityTable(30) = DepthTable(19)
+        GravityTable(31) = KFactors(5)
+        GravityTable(32) = KFactors(6)
+        GravityTable(33) = DepthTable(22)
+        D1 = Math.Tan(GravityTable(33) * Math.PI / 180)
+        GravityTable(5) = Math.Round(GravityTable(31) + 2 * GravityTable(30) * D1, 3)
+        GravityTable(6) = Math.Round(GravityTable(32) + 2 * GravityTable(30) * D1, 3)
+        GravityTable(26) = Math.Round(GravityTable(1) * GravityTable(31) * GravityTable(32) / (GravityTable(5) * GravityTable(6)), 3)
+        D2 = 0
+        For I = 0 To DepthTable(55)
+            D2 = D2 + GapTable(I, 4)
+        Next
+        GravityTable(34) = Math.Round(D2, 3)
+        GravityTable(27) = GravityTable(34)
+        GravityTable(29) = Math.Round(GravityTable(26) + GravityTable(27), 3)
+
+        ' The lower ground is the first layer below the improvement: KTable row 1, which is the
+        ' original layer K whose bottom lies below H.
+        Dim K As Integer = 0
+        Do While K < DepthTable(53) And HeightScaleTable(K) <= DepthTable(19)
+            K = K + 1
+        Loop
+        If UTable(K) = 1 Then
+            GravityTable(28) = 1
+        Else
+            GravityTable(28) = 0.55
+        End If
+        GravityTable(10) = KTable(1, 1)
+        GravityTable(11) = KTable(1, 2)
+        GravityTable(12) = KTable(1, 3)
+        GravityTable(13) = DepthTable(30)
+        Call SIZIRYOKU(GravityTable, 28, 35)
+        If GravityTable(29) > GravityTable(4) Then
+            GravityTable(21) = 1
+        Else
+            GravityTable(21) = 0
+        End If
+
+        ' パンチング破壊 (地盤改良 only): Qap = 2·C·H·(B'+L')/(B'·L')/Fsp + qa
+        If DepthTable(1) = 2 Then
+            GravityTable(40) = KFactors(1)
+            GravityTable(41) = DepthTable(25)
+            GravityTable(42) = KFactors(5)
+            GravityTable(43) = KFactors(6)
+            GravityTable(44) = DepthTable(20)
+            GravityTable(45) = Math.Round(GravityTable(44) / 2, 3)
+            GravityTable(46) = DepthTable(19)
+            GravityTable(47) = Math.Round(2 * GravityTable(45) * GravityTable(46) * (GravityTable(42) + GravityTable(43)) / (GravityTable(42) * GravityTable(43)), 3)
+            GravityTable(51) = Math.Round(GravityTable(47) / GravityTable(41), 3)
+            GravityTable(48) = GravityTable(4)
+            GravityTable(49) = Math.Round(GravityTable(51) + GravityTable(48), 3)
+            If GravityTable(40) > GravityTable(49) Then
+                GravityTable(50) = 1
+            Else
+                GravityTable(50) = 0
+            End If
+        End If
+
+        KAIRYOUZIBANVIEW()
+        If DepthTable(1) = 2 Then
+            PUNCHINGVIEW()
+        End If
+
+        filenum = FreeFile()
+        FileOpen(filenum, Module1.savefile, OpenMode.Random)
+        For I = 0 To 49
+            FilePut(filenum, KFactors(I), I + 400)
+        Next
+        For I = 0 To 65
+            FilePut(filenum, GravityTable(I), I + 450)
+        Next
+        J = 720
+        For I = 0 To 10
+            For I1 = 0 To 6
+                FilePut(filenum, SectionEndTable1(I, I1), J)
+                J = J + 1
+            Next
+        Next
+        FileClose(filenum)
+
     End Sub
+
+    ''' <summary>
+    ''' Bearing capacity qu = α·k·C·Nc·Sc·ζc + k·q·Nq·Sq + ½·γ·β·B·Nγ·Sγ and qa = qu / Fs, on a table
+    ''' laid out as ColumnLoads: B and L at 5 and 6, γ, φ, C and Df at 10 to 13, ζc at ZC and the
+    ''' three terms from T1 on.
+    ''' </summary>
+    Private Sub SIZIRYOKU(ByVal T() As Double, ByVal ZC As Integer, ByVal T1 As Integer)
+        T(24) = T(5) / T(6)
+        T(25) = Math.Min(1, T(24))
+        T(7) = Math.Round(1 + 0.3 * T(25), 3)
+        T(8) = Math.Round(1 - 0.4 * T(25), 3)
+        T(9) = T(10) * T(13)
+        ' 1 ≦ C*, q* ≦ 10
+        T(14) = Math.Round(Math.Min(10, Math.Max(1, T(12) / 10)) ^ (-1 / 3), 3)
+        T(15) = Math.Round(Math.Min(10, Math.Max(1, T(9) / 10)) ^ (-1 / 3), 3)
+        T(16) = Math.Round(Math.Max(1, T(5)) ^ (-1 / 3), 3)
+        DEG = T(11) * (Math.PI / 180)
+        D1 = (1 + Math.Sin(DEG)) / (1 - Math.Sin(DEG)) * Math.Exp(Math.PI * Math.Tan(DEG))
+        T(18) = Math.Round(D1, 1)
+        If T(11) = 0 Then
+            T(17) = 5.1
+        Else
+            T(17) = Math.Round((D1 - 1) * (1 / Math.Tan(DEG)), 1)
+        End If
+        T(19) = Math.Round((D1 - 1) * Math.Tan(1.4 * DEG), 1)
+        T(20) = Math.Round(1 + 0.3 * (T(13) / T(5)), 3)
+        T(T1) = Math.Round(T(7) * T(20) * T(12) * T(17) * T(14) * T(ZC), 3)
+        T(T1 + 1) = Math.Round(T(20) * T(9) * T(18) * T(15), 3)
+        T(T1 + 2) = Math.Round(0.5 * T(10) * T(8) * T(5) * T(19) * T(16), 3)
+        T(3) = T(T1) + T(T1 + 1) + T(T1 + 2)
+        T(4) = Math.Round(T(3) / DepthTable(23), 3)
+    End Sub
+
+    ' テキストボックスの消去: every result box of the three tabs
     Private Sub TextBoxCls()
+        BoxCls(TabControl901)
     End Sub
+
+    ' 原地盤の照査 tab only, before GENZIBANVIEW fills it
     Private Sub TextBoxCls1()
+        BoxCls(TabPage901)
     End Sub
+
+    Private Sub BoxCls(ByVal parent As Control)
+        For Each c As Control In parent.Controls
+            If TypeOf c Is TextBoxBase Then
+                c.Text = ""
+            Else
+                BoxCls(c)
+            End If
+        Next
+    End Sub
+
     Private Sub PictureBoxCls()
+        PictureBox1.Refresh()
     End Sub
+
+    Private Sub Button903_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button903.Click
+        ' 計算処理: recalculates as Load does
+        If NEWF = 999 Then Exit Sub
+        Call TextBoxCls()
+        Call PictureBoxCls()
+        Call GENZIBAN()
+        If DepthTable(1) = 1 Or DepthTable(1) = 2 Then
+            Call KAIRYOUZIBAN()
+        End If
+    End Sub
+
+    Private Sub Button901_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button901.Click
+        ' The results are already saved by the calculation. Form1 closed itself before showing
+        ' this modeless form, so the menu is opened again as Form2 and Form3 do.
+        Me.Visible = False
+        Me.DialogResult = DialogResult.OK
+        Dim frm As Form = New Form1()
+        frm.ShowDialog()
+    End Sub
+
+    Private Sub Button902_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button902.Click
+        Msg = MsgBox("データ再入力", vbYesNo, "データ入力")
+        If Msg = vbNo Then
+            Button901_Click(sender, e)
+            Exit Sub
+        End If
+        Call TextBoxCls()
+        Call PictureBoxCls()
+    End Sub
+
 End Class

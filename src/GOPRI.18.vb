@@ -104,7 +104,7 @@ Partial Public Class GOPRI
         Y5 = Y5 + 200
         g.DrawString("k", FONTAP, Brushes.Black, LINEX(5), Y5, stringFormat02)  '1.  下部地盤の支持力度の計算
         g.DrawString("：根入れ効果に対する割り増し係数", FONTAP, Brushes.Black, LINEX(6), Y5)  '1.  下部地盤の支持力度の計算
-        g.DrawString("k ＝ 1 + 0.3 × Df'/Be ＝ 1 + 0.3 × " & PrintLines(463) & " / " & PrintLines(405) & " ＝ " & PrintLines(470), FONTAP, Brushes.Black, LINEX(7), Y5 + 20)  '1.  下部地盤の支持力度の計算
+        g.DrawString("k ＝ 1 + 0.3 × Df'/Be ＝ 1 + 0.3 × " & PrintLines(463) & " / " & PrintLines(455) & " ＝ " & PrintLines(470), FONTAP, Brushes.Black, LINEX(7), Y5 + 20)  '1.  下部地盤の支持力度の計算
         g.DrawString("Df'", FONTAP, Brushes.Black, LINEX(5), Y5 + 40, stringFormat02)  '1.  下部地盤の支持力度の計算
         g.DrawString("：支持層又は支持層と同程度良質な地盤の根入れ深さ ＝ " & PrintLines(463) & " ｍ", FONTAP, Brushes.Black, LINEX(6), Y5 + 40)  '1.  下部地盤の支持力度の計算
         Y5 = Y5 + 60

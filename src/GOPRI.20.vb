@@ -250,9 +250,9 @@ Partial Public Class GOPRI
                 Y5 = J1 + J3 * 19
                 .DrawString("・許容即時沈下量      " & "Sea ＝ " & PrintLines(27) & " ｍ", FONTAP, Brushes.Black, 184, Y5)
                 Y5 = J1 + J3 * 20
-                ' Zero in GravityTable(22) means improved-ground settlement passed, and any other
+                ' Zero in KFactors(22) means improved-ground settlement passed, and any other
                 ' value prints in red.
-                If GravityTable(22) = 0 Then
+                If KFactors(22) = 0 Then
                     .DrawString("・判定　　Sea ≧ Se で沈下に対しては安全となる。", FONTAP, Brushes.Black, 184, Y5)
                 Else
                     .DrawString("・判定　　Sea ＜ Se で沈下に対しては不安定で地盤改良等が必要となる。", FONTAP, Brushes.Red, 184, Y5)
