@@ -532,6 +532,9 @@ Public Class Form1
         DialogResult = DialogResult.OK
         Me.Visible = False  'この画面を非表示にする。
         Dim P9 As New GOPRI
+        ' Building GOPRI sets its page spinner, whose PageSet already shows it; ShowDialog takes
+        ' only a hidden form.
+        P9.Visible = False
         P9.ShowDialog()
 
     End Sub

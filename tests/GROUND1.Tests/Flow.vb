@@ -109,7 +109,7 @@ Public Class Flow
         End If
         If f Is Nothing OrElse Done Then Exit Sub
         Dim text As String = Describe(f)
-        If Environment.GetEnvironmentVariable("GROUND1_TRACE") IsNot Nothing Then Console.Error.WriteLine("front: " & text)
+        If Environment.GetEnvironmentVariable("GROUND1_TRACE") IsNot Nothing Then Console.Error.WriteLine("front: " & text.Substring(0, Math.Min(60, text.Length)) & " | awaiting: " & If(Steps.Count > 0, Steps.Peek().Key, "-"))
         If Steps.Count = 0 Then
             Done = True
             CloseAll()
@@ -119,10 +119,13 @@ Public Class Flow
         If text.Contains([step].Key) Then
             Steps.Dequeue()
             Seen.Add(text)
-            ' Mono does not tick a timer again while its handler runs, so the step runs from the
-            ' message loop, where the dialogs it raises are answered in turn.
-            f.BeginInvoke(New Action(
+            ' Mono does not tick a timer again while its handler runs, so each step runs from a
+            ' timer of its own and this one goes on answering the dialogs that the step raises.
+            Dim once As New Windows.Forms.Timer With {.Interval = 1}
+            AddHandler once.Tick,
                 Sub()
+                    once.Stop()
+                    If Environment.GetEnvironmentVariable("GROUND1_TRACE") IsNot Nothing Then Console.Error.WriteLine("step: " & [step].Key)
                     Try
                         [step].Value.Invoke(f)
                     Catch ex As Exception
@@ -130,7 +133,8 @@ Public Class Flow
                         Done = True
                         CloseAll()
                     End Try
-                End Sub))
+                End Sub
+            once.Start()
         ElseIf IsDialog(f) Then
             Seen.Add(text)
             Failure = "unexpected message """ & text & """ while waiting for """ & [step].Key & """"
@@ -141,7 +145,10 @@ Public Class Flow
 
     Private Shared Sub CloseAll()
         For Each f As Form In Application.OpenForms.Cast(Of Form)().Reverse().ToList()
-            If Not f.IsDisposed Then f.Close()
+            If Not f.IsDisposed Then
+                f.DialogResult = DialogResult.Cancel
+                f.Close()
+            End If
         Next
     End Sub
 
@@ -169,8 +176,9 @@ Public Class Flow
                 Application.DoEvents()
             End Sub)
         t.SetApartmentState(ApartmentState.STA)
+        t.IsBackground = True
         t.Start()
-        t.Join()
+        If Not t.Join(TimeSpan.FromSeconds(90)) Then Failure = "hung on a window the steps do not reach"
         If Failure IsNot Nothing OrElse Steps.Count > 0 Then
             Throw New Xunit.Sdk.XunitException(If(Failure, "steps left: " & String.Join(", ", Steps.Select(Function(s) s.Key))) &
                                                vbLf & "seen: " & String.Join(" | ", Seen))
