@@ -262,9 +262,9 @@ Public Class Form3
         If TextBox402.Text = "" Then
             Select Case DepthTable(0)
                 Case 1
-                    Msg = MsgBox("アウトリガフロート短辺長が未入力です", , "アウトリガフロート短辺長入力ミス")
-                Case 2
                     Msg = MsgBox("クローラ短辺長が未入力です", , "クローラ短辺長入力ミス")
+                Case 2
+                    Msg = MsgBox("アウトリガフロート短辺長が未入力です", , "アウトリガフロート短辺長入力ミス")
                 Case 3
                     Msg = MsgBox("三点支持機クローラ短辺長が未入力です", , "三点支持機クローラ短辺長入力ミス")
                 Case 4
@@ -283,9 +283,9 @@ Public Class Form3
         If DepthTable(6) <= 0 Then
             Select Case DepthTable(0)
                 Case 1
-                    Msg = MsgBox("アウトリガフロート短辺長は+で入力です", , "アウトリガフロート短辺長入力ミス")
-                Case 2
                     Msg = MsgBox("クローラ短辺長は+で入力です", , "クローラ短辺長入力ミス")
+                Case 2
+                    Msg = MsgBox("アウトリガフロート短辺長は+で入力です", , "アウトリガフロート短辺長入力ミス")
                 Case 3
                     Msg = MsgBox("三点支持機クローラ短辺長は+で入力です", , "三点支持機クローラ短辺長入力ミス")
                 Case 4
@@ -301,11 +301,11 @@ Public Class Form3
         If DepthTable(6) > 2 Then
             Select Case DepthTable(0)
                 Case 1
-                    Msg = MsgBox("アウトリガフロート短辺長はが２ｍ以上ですが修正しますか？", vbYesNo, _
-                        "アウトリガフロート短辺長の確認")
-                Case 2
-                    Msg = MsgBox("クローラ短辺長が２ｍ以上ですが修正しますか？", vbYesNo, _
+                    Msg = MsgBox("クローラ短辺長はが２ｍ以上ですが修正しますか？", vbYesNo, _
                         "クローラ短辺長の確認")
+                Case 2
+                    Msg = MsgBox("アウトリガフロート短辺長が２ｍ以上ですが修正しますか？", vbYesNo, _
+                        "アウトリガフロート短辺長の確認")
                 Case 3
                     Msg = MsgBox("三点支持機クローラ短辺長が２ｍ以上ですが修正しますか？", vbYesNo, _
                         "三点支持機クローラ短辺長の確認")
@@ -330,9 +330,9 @@ Public Class Form3
         If TextBox403.Text = "" Then
             Select Case DepthTable(0)
                 Case 1
-                    Msg = MsgBox("アウトリガフロート長辺長が未入力です", , "アウトリガフロート長辺長入力ミス")
-                Case 2
                     Msg = MsgBox("クローラ長辺長が未入力です", , "クローラ長辺長入力ミス")
+                Case 2
+                    Msg = MsgBox("アウトリガフロート長辺長が未入力です", , "アウトリガフロート長辺長入力ミス")
                 Case 3
                     Msg = MsgBox("三点支持機クローラ長辺長が未入力です", , "三点支持機クローラ長辺長入力ミス")
                 Case 4
@@ -347,9 +347,9 @@ Public Class Form3
         If DepthTable(7) <= 0 Then
             Select Case DepthTable(0)
                 Case 1
-                    Msg = MsgBox("アウトリガフロート長辺長は+で入力です", , "アウトリガフロート長辺長入力ミス")
-                Case 2
                     Msg = MsgBox("クローラ長辺長は+で入力です", , "クローラ長辺長入力ミス")
+                Case 2
+                    Msg = MsgBox("アウトリガフロート長辺長は+で入力です", , "アウトリガフロート長辺長入力ミス")
                 Case 3
                     Msg = MsgBox("三点支持機クローラ長辺長は+で入力です", , "三点支持機クローラ長辺長入力ミス")
                 Case 4
@@ -364,11 +364,11 @@ Public Class Form3
         If DepthTable(7) > 12 Then
             Select Case DepthTable(0)
                 Case 1
-                    Msg = MsgBox("アウトリガフロート長辺長はが12ｍ以上ですが修正しますか？", vbYesNo, _
-                        "アウトリガフロート長辺長の確認")
-                Case 2
-                    Msg = MsgBox("クローラ長辺長が12ｍ以上ですが修正しますか？", vbYesNo, _
+                    Msg = MsgBox("クローラ長辺長はが12ｍ以上ですが修正しますか？", vbYesNo, _
                         "クローラ長辺長の確認")
+                Case 2
+                    Msg = MsgBox("アウトリガフロート長辺長が12ｍ以上ですが修正しますか？", vbYesNo, _
+                        "アウトリガフロート長辺長の確認")
                 Case 3
                     Msg = MsgBox("三点支持機クローラ長辺長が12ｍ以上ですが修正しますか？", vbYesNo, _
                         "三点支持機クローラ長辺長の確認")
@@ -961,8 +961,9 @@ Public Class Form3
             ' A CBT hook on this thread catches the next window activation, which is the message box,
             ' so it can be moved before it shows. tTH is the form's instance handle, passed as hMod.
             intHookProcHandle = SetWindowsHookEx(WH_CBT, tp, tTH, tTC)
-        Catch ex As DllNotFoundException
-            ' No user32 (Mono): the prompt is still asked, where the system places it.
+        Catch ex As TypeLoadException
+            ' No user32 or kernel32 entry (Mono): the prompt is still asked, where the system
+            ' places it.
             intHookProcHandle = -1
         End Try
         If intHookProcHandle <> 0 Then

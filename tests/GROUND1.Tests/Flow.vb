@@ -25,6 +25,7 @@ Public Class Flow
 
     ''' <summary>A blank working file, no registry key and the module's state flags of a fresh start.</summary>
     Public Shared Sub Fresh()
+        FileClose()
         Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("Software\Talvenor\GROUND1", False)
         IO.File.WriteAllBytes(Working, New Byte(128 * 1100 - 1) {})
         NEWF = 0 : NEW1 = 0 : NEW2 = 0 : NEW3 = 0 : NEW5 = 0
