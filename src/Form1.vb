@@ -826,6 +826,7 @@ Public Class Form1
         form16.ShowDialog()
         ' This is set only after Form16 has closed, because ShowDialog blocks until then.
         MFO9 = True
+        Me.Visible = True
     End Sub
 
     Private Sub MenuItem17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem17.Click
@@ -833,6 +834,7 @@ Public Class Form1
         Dim form17 As New Form17
         form17.ShowDialog()
         MFO8 = True
+        Me.Visible = True
     End Sub
 
     Private Sub MenuItem16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem16.Click
