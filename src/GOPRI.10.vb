@@ -311,7 +311,6 @@ Partial Public Class GOPRI
                 Call VIEW3(e.Graphics)
             End If
 
-            e.Graphics.Dispose()
         End With
     End Sub
 

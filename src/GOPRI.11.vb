@@ -354,7 +354,6 @@ Partial Public Class GOPRI
             Call VIEW1(e.Graphics)
         End If
         '
-        e.Graphics.Dispose()
         g = Nothing
     End Sub
 

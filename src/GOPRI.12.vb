@@ -148,7 +148,6 @@ Partial Public Class GOPRI
             GRAPPATH = GRAPPATH7
             Call VIEW1(e.Graphics)
 
-            e.Graphics.Dispose()
         End With
     End Sub
 
@@ -327,21 +326,18 @@ Partial Public Class GOPRI
                 VIEWSCALE = 0.6
                 GRAPPATH = GRAPPATH41
                 Call VIEW1(e.Graphics)
-                e.Graphics.Dispose()
             ElseIf DepthTable(1) = 2 Then
                 PLANX = 150
                 PLANY = J4 + 70
                 VIEWSCALE = 0.6
                 GRAPPATH = GRAPPATH28
                 Call VIEW1(e.Graphics)
-                e.Graphics.Dispose()
             Else
                 PLANX = 150
                 PLANY = J4 + 70
                 VIEWSCALE = 0.6
                 GRAPPATH = GRAPPATH36
                 Call VIEW1(e.Graphics)
-                e.Graphics.Dispose()
             End If
         End With
     End Sub

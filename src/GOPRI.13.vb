@@ -138,7 +138,6 @@ Partial Public Class GOPRI
                 GRAPPATH = GRAPPATH36
             End If
             VIEW1((e.Graphics)) 'アウトリガロッドイメージ↑に印刷後処理
-            .Dispose()
         End With
     End Sub
     Private Sub PrintDocument6_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument6.PrintPage

@@ -90,7 +90,6 @@ Partial Public Class GOPRI
         GRAPPATH = GRAPPATH34
         VIEW1(e.Graphics)
 
-        e.Graphics.Dispose()
         g = Nothing
 
     End Sub
@@ -219,7 +218,6 @@ Partial Public Class GOPRI
         GRAPPATH = GRAPPATH6
         VIEW1(e.Graphics)
 
-        e.Graphics.Dispose()
         g = Nothing
 
     End Sub

@@ -331,7 +331,6 @@ Partial Public Class GOPRI
 
         VIEW1(e.Graphics)
 
-        e.Graphics.Dispose()
         g = Nothing
     End Sub
 End Class

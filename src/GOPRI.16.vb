@@ -264,7 +264,6 @@ Partial Public Class GOPRI
             GRAPPATH = GRAPPATH34
             Call VIEW1(e.Graphics)
 
-            e.Graphics.Dispose()
 
 
         End With

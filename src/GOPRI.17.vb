@@ -194,7 +194,6 @@ Partial Public Class GOPRI
                     VIEWSCALE = 0.3 : GRAPPATH = GRAPPATH41
                 End If
                 VIEW1(e.Graphics)
-                e.Graphics.Dispose()
             End If
         End With
     End Sub

@@ -248,7 +248,6 @@ Partial Public Class GOPRI
         VIEWSCALE = 1
         GRAPPATH = GRAPPATH34
         VIEW1(e.Graphics)
-        e.Graphics.Dispose()
         g = Nothing
 
     End Sub

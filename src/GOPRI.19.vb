@@ -128,7 +128,6 @@ Partial Public Class GOPRI
             PLANX = 200 : PLANY = Y5 + 20 : VIEWSCALE = 0.25
             GRAPPATH = GRAPPATH6 : Call VIEW1(e.Graphics)                   ' 敷鉄板模式図を印刷 
 
-            e.Graphics.Dispose()
         End With
     End Sub
 

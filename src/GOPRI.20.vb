@@ -158,7 +158,6 @@ Partial Public Class GOPRI
             PLANY = Y5 + 48
             VIEWSCALE = 0.6
             GRAPPATH = GRAPPATH35 : VIEW1(e.Graphics)
-            e.Graphics.Dispose()
         End With
     End Sub
     ''' <summary>

@@ -13,6 +13,15 @@ Partial Public Class GOPRI
         Call PageSet()
     End Sub
 
+    ''' <summary>
+    ''' Building this form already shows it (its page spinner runs PageSet), and Mono's ShowDialog
+    ''' then disables every open form, this one included, while it is still hidden: the menu's
+    ''' modal preview keeps itself usable.
+    ''' </summary>
+    Private Sub GOPRI_EnabledChanged(sender As Object, e As EventArgs) Handles Me.EnabledChanged
+        If Not Me.Enabled AndAlso Not Me.Visible Then Me.Enabled = True
+    End Sub
+
     <System.Security.Permissions.SecurityPermission(System.Security.Permissions.SecurityAction.Demand, Flags:=System.Security.Permissions.SecurityPermissionFlag.UnmanagedCode)>
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         ' &H112 is WM_SYSCOMMAND; Windows uses WParam's low four bits, so they are masked off

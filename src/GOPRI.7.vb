@@ -7,6 +7,16 @@ Partial Public Class GOPRI
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
+    ''' Mono's preview leaves its own print controller on the documents it drew, so a print after
+    ''' a preview would go to the preview again: the documents get the printer's controller back.
+    ''' </summary>
+    Private Sub PRINTERSET()
+        For Each doc As PrintDocument In {PrintDocument1, PrintDocument2, PrintDocument3, PrintDocument4, PrintDocument5, PrintDocument6, PrintDocument7, PrintDocument8, PrintDocument9, PrintDocument10, PrintDocument11, PrintDocument12, PrintDocument13, PrintDocument14, PrintDocument15, PrintDocument16, PrintDocument17, PrintDocument18, PrintDocument19, PrintDocument20}
+            doc.PrintController = New PrintControllerWithStatusDialog(New StandardPrintController())
+        Next
+    End Sub
+
+    ''' <summary>
     ''' Prints one page of the report per click. The page is NumericUpDown1.Value, and DepthTable(4)
     ''' and DepthTable(1) pick which of six page-to-document tables applies. BPNON always gets the
     ''' page number, never the number in the PrintDocument name, so the two differ wherever a table
@@ -15,6 +25,7 @@ Partial Public Class GOPRI
     ''' case leaves everything as it was and shows nothing.
     ''' </summary>
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
+        Call PRINTERSET()
         ' DepthTable(4) = 1 selects the tables that put PrintDocument19 on page 3 and push
         ' PrintDocument3 onward back by one page. Any other value selects the tables where low
         ' page numbers equal the document numbers.

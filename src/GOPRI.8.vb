@@ -10,6 +10,7 @@ Partial Public Class GOPRI
     ''' pages.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Call PRINTERSET()
 
         ' Only this first print is inside the Try. If it fails, the message is shown and the sub
         ' exits before any later page is sent.

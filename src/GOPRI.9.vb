@@ -251,7 +251,6 @@ Partial Public Class GOPRI
                 End If
                 Call VIEW1(e.Graphics)
             End If
-            e.Graphics.Dispose()
         End With
     End Sub
 

@@ -69,11 +69,10 @@ Public Class Flow
     End Sub
 
     Public Shared Sub Press(f As Form, result As DialogResult)
-        Dim b = AllControls(f).OfType(Of Button)().FirstOrDefault(Function(x) x.DialogResult = result)
-        If b Is Nothing Then
-            Dim word As String = If(result = DialogResult.Yes, "Yes", If(result = DialogResult.No, "No", If(result = DialogResult.Cancel, "Cancel", "OK")))
-            b = AllControls(f).OfType(Of Button)().First(Function(x) x.Text.Replace("&", "").StartsWith(word, StringComparison.OrdinalIgnoreCase))
-        End If
+        ' Mono's message box gives its No button the Cancel result too, so the label decides.
+        Dim word As String = If(result = DialogResult.Yes, "Yes", If(result = DialogResult.No, "No", If(result = DialogResult.Cancel, "Cancel", "OK")))
+        Dim buttons = AllControls(f).OfType(Of Button)()
+        Dim b = If(buttons.FirstOrDefault(Function(x) x.Text.Replace("&", "") = word), buttons.First(Function(x) x.DialogResult = result))
         b.PerformClick()
     End Sub
 

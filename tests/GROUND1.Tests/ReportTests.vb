@@ -6,13 +6,14 @@ Public Class ReportTests
     Public Sub EveryPageOfTheReportRendersWithTheStoredValues()
         Project.Prepare(2)
         Dim pages As New List(Of Integer)
-        Dim count As Integer
+        Dim count As Integer, landscape As Boolean
         Project.EnterGround(New Flow()) _
             .On("Form1:", Sub(f) DirectCast(f, Form1).Button107.PerformClick()) _
             .On("Form9:", Sub(f) DirectCast(f, Form9).Button901.PerformClick()) _
             .On("Form1:", Sub(f) DirectCast(f, Form1).MenuItem12.PerformClick()) _
             .On("GOPRI:", Sub(f)
                               Dim report = DirectCast(f, GOPRI)
+                              Console.Error.WriteLine("start " & report.Enabled)
                               count = report.ListBox1.Items.Cast(Of String)().Where(Function(s) s.Contains(":")).Max(Function(s) CInt(s.Split(":"c)(0)))
                               For page = 1 To count
                                   report.NumericUpDown1.Value = page
@@ -21,8 +22,19 @@ Public Class ReportTests
                                   doc.Print()
                                   pages.Add(CType(doc.PrintController, PreviewPrintController).GetPreviewPageInfo().Length)
                               Next
+                              ' A click on the preview gives the page documents the form's page settings.
+                              Dim settings = CType(GetType(GOPRI).GetField("PPrintSetting", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(report), PageSettings)
+                              settings.Landscape = True
+                              Console.Error.WriteLine("before click " & report.Enabled)
+                              GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(report.PrintPreviewControl1, {EventArgs.Empty})
+                              landscape = report.PrintDocument17.DefaultPageSettings.Landscape
+                              Console.Error.WriteLine("closing " & report.Enabled & report.Button2.Enabled & report.Button2.Visible & report.Button2.Parent.Name & report.Button2.Parent.Enabled & report.Visible)
+                              report.Button2.PerformClick()
+                              Console.Error.WriteLine("closed")
                           End Sub) _
+            .On("Form1:", Sub(f) Assert.True(f.Visible)) _
             .Run(Sub() Call New Form1().ShowDialog())
+        Assert.True(landscape)
         Assert.Equal(19, count)
         Assert.Equal(count, pages.Count)
         Assert.All(pages, Sub(n) Assert.True(n >= 1))
