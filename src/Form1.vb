@@ -844,6 +844,11 @@ Public Class Form1
         ' file is missing, Process.Start throws, and nothing here catches it.
         psi.UseShellExecute = True
         psi.FileName = HELPPATH
+        ' Mono's shell execute opens no document itself: the desktop's opener (xdg-open) does.
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            psi.FileName = "xdg-open"
+            psi.Arguments = """" & HELPPATH.Replace("\", IO.Path.DirectorySeparatorChar) & """"
+        End If
         Dim p As Process
         p = Process.Start(psi)
     End Sub

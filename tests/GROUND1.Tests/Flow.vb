@@ -15,6 +15,9 @@ Public Class Flow
     Private Failure As String
     Private Done As Boolean
     Private ReadOnly Watch As New Stopwatch()
+    ' Every window seen, disposed on the UI thread at the end: Mono's finalizer cannot dispose an
+    ' owned form without failing and ending the run.
+    Private ReadOnly Known As New HashSet(Of Form)
 
     Shared Sub New()
         ' Mono keeps its registry under HOME: the tests get their own.
@@ -96,6 +99,7 @@ Public Class Flow
     End Function
 
     Private Function Front() As Form
+        Known.UnionWith(Application.OpenForms.Cast(Of Form)())
         Return Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Visible AndAlso Not f.IsDisposed)
     End Function
 
@@ -174,6 +178,9 @@ Public Class Flow
                 timer.Stop()
                 CloseAll()
                 Application.DoEvents()
+                For Each f In Known
+                    If Not f.IsDisposed Then f.Dispose()
+                Next
             End Sub)
         t.SetApartmentState(ApartmentState.STA)
         t.IsBackground = True

@@ -35,8 +35,19 @@ Public Class HelpMenuTests
     End Sub
 
     <Fact>
-    Public Sub TheHelpFileIsWhereTheMenuItemLooksForIt()
-        Assert.True(IO.File.Exists(IO.Path.Combine(Application.StartupPath, "GROUND1HELP2026.pdf")))
-        Assert.StartsWith("%PDF", IO.File.ReadAllText(IO.Path.Combine(Application.StartupPath, "GROUND1HELP2026.pdf")))
+    Public Sub HelpHandsTheHelpFileToTheSystemsViewer()
+        Flow.Fresh()
+        ' The desktop's opener is replaced by one that notes what it was handed.
+        Dim bin = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "ground1-tests", "bin")).FullName, noted = Flow.TempFile("opened.txt")
+        IO.File.WriteAllText(IO.Path.Combine(bin, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" > " & noted & vbLf)
+        Process.Start("chmod", "+x " & IO.Path.Combine(bin, "xdg-open")).WaitForExit()
+        Environment.SetEnvironmentVariable("PATH", bin & ":" & Environment.GetEnvironmentVariable("PATH"))
+        Dim ui As New Flow()
+        ui.On("Form1:", Sub(f) DirectCast(f, Form1).MenuItem16.PerformClick()) _
+          .On("Form1:", Sub(f) Threading.Thread.Sleep(500)) _
+          .Run(Sub() Call New Form1().ShowDialog())
+        Dim opened = IO.File.ReadAllText(noted).Trim()
+        Assert.Equal(IO.Path.Combine(Application.StartupPath, "GROUND1HELP2026.pdf"), opened)
+        Assert.StartsWith("%PDF", IO.File.ReadAllText(opened))
     End Sub
 End Class

@@ -13,7 +13,6 @@ Public Class ReportTests
             .On("Form1:", Sub(f) DirectCast(f, Form1).MenuItem12.PerformClick()) _
             .On("GOPRI:", Sub(f)
                               Dim report = DirectCast(f, GOPRI)
-                              Console.Error.WriteLine("start " & report.Enabled)
                               count = report.ListBox1.Items.Cast(Of String)().Where(Function(s) s.Contains(":")).Max(Function(s) CInt(s.Split(":"c)(0)))
                               For page = 1 To count
                                   report.NumericUpDown1.Value = page
@@ -25,12 +24,9 @@ Public Class ReportTests
                               ' A click on the preview gives the page documents the form's page settings.
                               Dim settings = CType(GetType(GOPRI).GetField("PPrintSetting", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(report), PageSettings)
                               settings.Landscape = True
-                              Console.Error.WriteLine("before click " & report.Enabled)
                               GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(report.PrintPreviewControl1, {EventArgs.Empty})
                               landscape = report.PrintDocument17.DefaultPageSettings.Landscape
-                              Console.Error.WriteLine("closing " & report.Enabled & report.Button2.Enabled & report.Button2.Visible & report.Button2.Parent.Name & report.Button2.Parent.Enabled & report.Visible)
                               report.Button2.PerformClick()
-                              Console.Error.WriteLine("closed")
                           End Sub) _
             .On("Form1:", Sub(f) Assert.True(f.Visible)) _
             .Run(Sub() Call New Form1().ShowDialog())
