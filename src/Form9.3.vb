@@ -248,56 +248,9 @@ Partial Public Class Form9
 
         ColumnLoads(30) = DepthTable(13) / DepthTable(12)
 
-
-        ' The bound is inclusive and must stay at 10 or below, because the tables hold 11 rows.
-        For I = 0 To DepthTable(53)
-
-            SectionEndTable(I, 3) = HeightScaleTable(I) / DepthTable(12)
-
-            D1 = Math.Sqrt((ColumnLoads(30) ^ 2) + (SectionEndTable(I, 3) ^ 2) + 1)
-
-            D2 = Math.Sqrt((ColumnLoads(30) ^ 2) + 1)
-
-            D3 = Math.Sqrt((ColumnLoads(30) ^ 2) + (SectionEndTable(I, 3) ^ 2))
-
-            D4 = Math.Sqrt(1 + (SectionEndTable(I, 3) ^ 2))
-
-            D5 = Math.Log(((1 + D2) * D3) / (ColumnLoads(30) * (1 + D1)))
-
-            D6 = Math.Log(((ColumnLoads(30) + D2) * D4) / (ColumnLoads(30) + D1))
-
-            SectionEndTable(I, 4) = (1 / Math.PI) * (D5 + D6)
-
-            SectionEndTable(I, 5) = (SectionEndTable(I, 3) / (Math.PI * 2)) * Math.Atan(ColumnLoads(30) / (SectionEndTable(I, 3) * D1))
-
-            ' This combines the two influence terms using the layer's Poisson ratio from column 4.
-            SectionEndTable(I, 6) = (1 - TensionTable(I, 4) ^ 2) * SectionEndTable(I, 4) + (1 - TensionTable(I, 4) - 2 * TensionTable(I, 4) ^ 2) * SectionEndTable(I, 5)
-
-            ' Column 0 holds the influence at the layer bottom. Column 1 holds it at the layer
-            ' top, which is the previous bottom or 0 at the surface.
-            SectionEndTable(I, 0) = SectionEndTable(I, 6)
-
-            If I = 0 Then
-
-                SectionEndTable(I, 1) = 0
-
-            Else
-
-                SectionEndTable(I, 1) = SectionEndTable(I - 1, 0)
-
-            End If
-
-        Next
-
-        ColumnLoads(23) = 0
-        For I = 0 To DepthTable(53)
-
-            ' The layer's share of the influence is divided by its own modulus in column 5, so
-            ' layers with different stiffness add correctly.
-            SectionEndTable(I, 2) = Math.Round((SectionEndTable(I, 0) - SectionEndTable(I, 1)) / TensionTable(I, 5) * ColumnLoads(1) * DepthTable(12), 5)
-            ColumnLoads(23) = ColumnLoads(23) + SectionEndTable(I, 2)
-
-        Next
+        ' Immediate settlement of the original layers 0 to DepthTable(53), an inclusive bound that
+        ' must stay at 10 or below, because the tables hold 11 rows.
+        ColumnLoads(23) = SOKUJI(SectionEndTable, TensionTable, HeightScaleTable, DepthTable(53), ColumnLoads(30), ColumnLoads(1))
 
         If (ColumnLoads(23) > DepthTable(24)) Then
             ColumnLoads(22) = 1

@@ -50,27 +50,7 @@ Partial Public Class Form9
 
         ' 改良地盤の即時沈下量: row 0 of KTable is the improved layer, DepthTable(59) the row count.
         KFactors(30) = DepthTable(13) / DepthTable(12)
-        KFactors(23) = 0
-        For I = 0 To DepthTable(59) - 1
-            SectionEndTable1(I, 3) = HKTable(I) / DepthTable(12)
-            D1 = Math.Sqrt((KFactors(30) ^ 2) + (SectionEndTable1(I, 3) ^ 2) + 1)
-            D2 = Math.Sqrt((KFactors(30) ^ 2) + 1)
-            D3 = Math.Sqrt((KFactors(30) ^ 2) + (SectionEndTable1(I, 3) ^ 2))
-            D4 = Math.Sqrt(1 + (SectionEndTable1(I, 3) ^ 2))
-            D5 = Math.Log(((1 + D2) * D3) / (KFactors(30) * (1 + D1)))
-            D6 = Math.Log(((KFactors(30) + D2) * D4) / (KFactors(30) + D1))
-            SectionEndTable1(I, 4) = (1 / Math.PI) * (D5 + D6)
-            SectionEndTable1(I, 5) = (SectionEndTable1(I, 3) / (Math.PI * 2)) * Math.Atan(KFactors(30) / (SectionEndTable1(I, 3) * D1))
-            SectionEndTable1(I, 6) = (1 - KTable(I, 4) ^ 2) * SectionEndTable1(I, 4) + (1 - KTable(I, 4) - 2 * KTable(I, 4) ^ 2) * SectionEndTable1(I, 5)
-            SectionEndTable1(I, 0) = SectionEndTable1(I, 6)
-            If I = 0 Then
-                SectionEndTable1(I, 1) = 0
-            Else
-                SectionEndTable1(I, 1) = SectionEndTable1(I - 1, 0)
-            End If
-            SectionEndTable1(I, 2) = Math.Round((SectionEndTable1(I, 0) - SectionEndTable1(I, 1)) / KTable(I, 5) * KFactors(1) * DepthTable(12), 5)
-            KFactors(23) = KFactors(23) + SectionEndTable1(I, 2)
-        Next
+        KFactors(23) = SOKUJI(SectionEndTable1, KTable, HKTable, DepthTable(59) - 1, KFactors(30), KFactors(1))
         If KFactors(23) > DepthTable(24) Then
             KFactors(22) = 1
         Else
@@ -194,6 +174,58 @@ Partial Public Class Form9
         T(3) = T(T1) + T(T1 + 1) + T(T1 + 2)
         T(4) = Math.Round(T(3) / DepthTable(23), 3)
     End Sub
+
+    ''' <summary>
+    ''' Immediate settlement Se under the plate PB × PL (l = L/B) loaded with q, over layers 0 to
+    ''' last of T (ν in column 4, E in column 5) whose bottoms lie at depth H. S gets, per layer,
+    ''' Is(Hi), Is(Hi-1), the layer's share, d = H/B, F1, F2 and Is.
+    ''' </summary>
+    Private Function SOKUJI(ByVal S(,) As Double, ByVal T(,) As Double, ByVal H() As Double, ByVal last As Integer, ByVal l As Double, ByVal q As Double) As Double
+        SOKUJI = 0
+        For I = 0 To last
+
+            S(I, 3) = H(I) / DepthTable(12)
+
+            D1 = Math.Sqrt((l ^ 2) + (S(I, 3) ^ 2) + 1)
+
+            D2 = Math.Sqrt((l ^ 2) + 1)
+
+            D3 = Math.Sqrt((l ^ 2) + (S(I, 3) ^ 2))
+
+            D4 = Math.Sqrt(1 + (S(I, 3) ^ 2))
+
+            D5 = Math.Log(((1 + D2) * D3) / (l * (1 + D1)))
+
+            D6 = Math.Log(((l + D2) * D4) / (l + D1))
+
+            S(I, 4) = (1 / Math.PI) * (D5 + D6)
+
+            S(I, 5) = (S(I, 3) / (Math.PI * 2)) * Math.Atan(l / (S(I, 3) * D1))
+
+            ' This combines the two influence terms using the layer's Poisson ratio from column 4.
+            S(I, 6) = (1 - T(I, 4) ^ 2) * S(I, 4) + (1 - T(I, 4) - 2 * T(I, 4) ^ 2) * S(I, 5)
+
+            ' Column 0 holds the influence at the layer bottom. Column 1 holds it at the layer
+            ' top, which is the previous bottom or 0 at the surface.
+            S(I, 0) = S(I, 6)
+
+            If I = 0 Then
+
+                S(I, 1) = 0
+
+            Else
+
+                S(I, 1) = S(I - 1, 0)
+
+            End If
+
+            ' The layer's share of the influence is divided by its own modulus in column 5, so
+            ' layers with different stiffness add correctly.
+            S(I, 2) = Math.Round((S(I, 0) - S(I, 1)) / T(I, 5) * q * DepthTable(12), 5)
+            SOKUJI = SOKUJI + S(I, 2)
+
+        Next
+    End Function
 
     ' テキストボックスの消去: every result box of the three tabs
     Private Sub TextBoxCls()

@@ -8,7 +8,7 @@ Public Class CalculationTests
     Public Sub ImprovedGroundMatchesTheHandCalculationAndTurnsNgUnderAHeavierLoad()
         Project.Prepare(2)
         Dim first As String() = Nothing, heavy As String() = Nothing
-        Dim names = {"TextBox903", "TextBox47", "TextBox922", "TextBox82", "TextBox1", "TextBox3", "TextBox87", "TextBox83", "TextBox16", "TextBox13", "TextBox55"}
+        Dim names = {"TextBox903", "TextBox47", "TextBox922", "TextBox82", "TextBox1", "TextBox3", "TextBox87", "TextBox83", "TextBox16", "TextBox13", "TextBox55", "TextBox54"}
         Project.EnterGround(New Flow()) _
             .On("Form1:", Sub(f) DirectCast(f, Form1).Button107.PerformClick()) _
             .On("Form9:", Sub(f)
@@ -18,9 +18,9 @@ Public Class CalculationTests
                               heavy = names.Select(Function(n) Box(f, n)).ToArray()
                           End Sub) _
             .Run(Sub() Call New Form1().ShowDialog())
-        ' Pmax', qa and verdict; Se and verdict; qdn, lower-ground qa and verdict; Qap and verdict; original ground
-        Assert.Equal({"36.000", "79.886", "OK", "0.00089", "OK", "37.965", "221.148", "OK", "596.148", "OK", "NG"}, first)
-        Assert.Equal({"600.000", "79.886", "NG", "0.01483", "OK", "241.088", "221.148", "NG", "596.148", "NG", "NG"}, heavy)
+        ' Pmax', qa and verdict; Se and verdict; qdn, lower-ground qa and verdict; Qap and verdict; original ground verdict and Se
+        Assert.Equal({"36.000", "79.886", "OK", "0.00089", "OK", "37.965", "221.148", "OK", "596.148", "OK", "NG", "0.001800"}, first)
+        Assert.Equal({"600.000", "79.886", "NG", "0.01483", "OK", "241.088", "221.148", "NG", "596.148", "NG", "NG", "0.029970"}, heavy)
         ' Stored where the report reads them: KFactors, GravityTable, SectionEndTable1
         Assert.Equal(600, Rec(401))
         Assert.Equal(596.148, Rec(499))
