@@ -136,25 +136,6 @@ Partial Public Class Form9
 
         ColumnLoads(1) = Math.Round(ColumnLoads(0) * DepthTable(6) * DepthTable(7) / (ColumnLoads(5) * ColumnLoads(6)), 3)
 
-        ' The ratio is capped at 1. For example, 2/3 gives 0.667 and 3/2 gives 1.
-        ColumnLoads(24) = ColumnLoads(5) / ColumnLoads(6)
-
-        If ColumnLoads(24) > 1 Then
-
-
-            ColumnLoads(25) = 1
-
-
-        Else
-
-            ColumnLoads(25) = ColumnLoads(24)
-
-        End If
-
-        ColumnLoads(7) = Math.Round(1 + 0.3 * ColumnLoads(25), 3)
-
-        ColumnLoads(8) = Math.Round(1 - 0.4 * ColumnLoads(25), 3)
-
         ColumnLoads(10) = TensionTable(0, 1)
 
         ColumnLoads(11) = TensionTable(0, 2)
@@ -163,78 +144,8 @@ Partial Public Class Form9
 
         ColumnLoads(13) = DepthTable(28)
 
-        ColumnLoads(9) = ColumnLoads(10) * ColumnLoads(13)
-
-        If ColumnLoads(12) / 10 < 1 Then
-
-            ColumnLoads(14) = 1
-
-        ElseIf ColumnLoads(12) / 10 > 10 Then
-
-            ColumnLoads(14) = Math.Round(10 ^ (-1 / 3), 3)
-
-        Else
-
-            ' For example, 80 gives 8^(-1/3) = 0.5.
-            ColumnLoads(14) = Math.Round((ColumnLoads(12) / 10) ^ (-1 / 3), 3)
-        End If
-
-        If ColumnLoads(9) / 10 < 1 Then
-
-            ColumnLoads(15) = 1
-
-        ElseIf ColumnLoads(9) / 10 > 10 Then
-
-            ColumnLoads(15) = Math.Round(10 ^ (-1 / 3), 3)
-
-        Else
-
-            ColumnLoads(15) = Math.Round((ColumnLoads(9) / 10) ^ (-1 / 3), 3)
-        End If
-
-        If ColumnLoads(5) / 1 < 1 Then
-
-            ColumnLoads(16) = 1
-
-        Else
-
-            ' For example, a width of 8 gives 0.5.
-            ColumnLoads(16) = Math.Round((ColumnLoads(5) / 1) ^ (-1 / 3), 3)
-
-        End If
-
-        DEG = ColumnLoads(11) * (Math.PI / 180)
-        ' Nq is kept unrounded in D1 so that Nc and Nγ are not built from the rounded value. At
-        ' 30° Nq ≈ 18.4.
-        D1 = (1 + Math.Sin(DEG)) / (1 - Math.Sin(DEG)) * Math.Exp(Math.PI * Math.Tan(DEG))
-
-        ColumnLoads(18) = Math.Round((1 + Math.Sin(DEG)) / (1 - Math.Sin(DEG)) * Math.Exp(Math.PI * Math.Tan(DEG)), 1)
-        ' At 0° the cotangent is infinite. (Nq − 1)·cotφ tends to π + 2 ≈ 5.14, so a fixed 5.1 is
-        ' used.
-        If ColumnLoads(11) = 0 Then
-            ColumnLoads(17) = 5.1
-        Else
-            ColumnLoads(17) = Math.Round((D1 - 1) * (1 / Math.Tan(DEG)), 1)
-
-        End If
-
-        ' At 30° this gives 17.4 × tan 42° ≈ 15.7.
-        ColumnLoads(19) = Math.Round((D1 - 1) * Math.Tan(1.4 * DEG), 1)
-
-        ColumnLoads(20) = Math.Round(1 + 0.3 * (ColumnLoads(13) / ColumnLoads(5)), 3)
-
-        ColumnLoads(27) = Math.Round(ColumnLoads(7) * ColumnLoads(20) * ColumnLoads(12) * ColumnLoads(17) * ColumnLoads(14) * ColumnLoads(26), 3)
-
-        ColumnLoads(28) = Math.Round(ColumnLoads(20) * ColumnLoads(9) * ColumnLoads(18) * ColumnLoads(15), 3)
-
-        ColumnLoads(29) = Math.Round(0.5 * ColumnLoads(10) * ColumnLoads(8) * ColumnLoads(5) * ColumnLoads(19) * ColumnLoads(16), 3)
-
-
-        ' The cohesion, overburden and self-weight terms are added together. The sum is then
-        ' divided by DepthTable(23) to get the allowable pressure.
-        ColumnLoads(3) = ColumnLoads(27) + ColumnLoads(28) + ColumnLoads(29)
-
-        ColumnLoads(4) = Math.Round(ColumnLoads(3) / DepthTable(23), 3)
+        ' qu and qa of the original ground (ColumnLoads(3) and (4)).
+        Call SIZIRYOKU(ColumnLoads, 26, 27)
 
         ' The flag is set only when the pressure strictly exceeds the allowable value, so equality
         ' passes.

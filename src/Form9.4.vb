@@ -149,28 +149,37 @@ Partial Public Class Form9
     ''' three terms from T1 on.
     ''' </summary>
     Private Sub SIZIRYOKU(ByVal T() As Double, ByVal ZC As Integer, ByVal T1 As Integer)
+        ' The ratio is capped at 1. For example, 2/3 gives 0.667 and 3/2 gives 1.
         T(24) = T(5) / T(6)
         T(25) = Math.Min(1, T(24))
         T(7) = Math.Round(1 + 0.3 * T(25), 3)
         T(8) = Math.Round(1 - 0.4 * T(25), 3)
         T(9) = T(10) * T(13)
-        ' 1 ≦ C*, q* ≦ 10
+        ' 1 ≦ C*, q* ≦ 10. For example, 80 gives 8^(-1/3) = 0.5.
         T(14) = Math.Round(Math.Min(10, Math.Max(1, T(12) / 10)) ^ (-1 / 3), 3)
         T(15) = Math.Round(Math.Min(10, Math.Max(1, T(9) / 10)) ^ (-1 / 3), 3)
+        ' For example, a width of 8 gives 0.5.
         T(16) = Math.Round(Math.Max(1, T(5)) ^ (-1 / 3), 3)
         DEG = T(11) * (Math.PI / 180)
+        ' Nq is kept unrounded in D1 so that Nc and Nγ are not built from the rounded value. At
+        ' 30° Nq ≈ 18.4.
         D1 = (1 + Math.Sin(DEG)) / (1 - Math.Sin(DEG)) * Math.Exp(Math.PI * Math.Tan(DEG))
         T(18) = Math.Round(D1, 1)
+        ' At 0° the cotangent is infinite. (Nq − 1)·cotφ tends to π + 2 ≈ 5.14, so a fixed 5.1 is
+        ' used.
         If T(11) = 0 Then
             T(17) = 5.1
         Else
             T(17) = Math.Round((D1 - 1) * (1 / Math.Tan(DEG)), 1)
         End If
+        ' At 30° this gives 17.4 × tan 42° ≈ 15.7.
         T(19) = Math.Round((D1 - 1) * Math.Tan(1.4 * DEG), 1)
         T(20) = Math.Round(1 + 0.3 * (T(13) / T(5)), 3)
         T(T1) = Math.Round(T(7) * T(20) * T(12) * T(17) * T(14) * T(ZC), 3)
         T(T1 + 1) = Math.Round(T(20) * T(9) * T(18) * T(15), 3)
         T(T1 + 2) = Math.Round(0.5 * T(10) * T(8) * T(5) * T(19) * T(16), 3)
+        ' The cohesion, overburden and self-weight terms are added together. The sum is then
+        ' divided by DepthTable(23) to get the allowable pressure.
         T(3) = T(T1) + T(T1 + 1) + T(T1 + 2)
         T(4) = Math.Round(T(3) / DepthTable(23), 3)
     End Sub
