@@ -7,9 +7,13 @@ Public Class LoginTests
         Return Text.Encoding.Unicode.GetString(CType(k.GetValue(name), Byte()))
     End Function
 
+    ''' <summary>Enter as Windows routes it: key down through PreProcessMessage, then the character.</summary>
     Private Shared Sub PressEnter(box As Control)
         box.Focus()
-        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {New KeyPressEventArgs(ControlChars.Cr)})
+        Dim down = Message.Create(box.Handle, &H100, New IntPtr(13), IntPtr.Zero)
+        Dim character = Message.Create(box.Handle, &H102, New IntPtr(13), IntPtr.Zero)
+        If box.PreProcessMessage(down) OrElse box.PreProcessMessage(character) Then Exit Sub
+        GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {character})
     End Sub
 
     <Fact>
