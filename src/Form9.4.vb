@@ -26,17 +26,11 @@ Partial Public Class Form9
         FileClose(filenum)
 
         ' 改良地盤の支持力 (KFactors, laid out as ColumnLoads)
-        KFactors(0) = DepthTable(41)
-        KFactors(5) = DepthTable(42)
-        KFactors(6) = DepthTable(43)
-        KFactors(2) = 0
-        ' The improved layer has no soil type of its own: it takes that of the ground it is made in.
-        If UTable(0) = 1 Then
-            KFactors(26) = 1
-        Else
-            KFactors(26) = 0.55
-        End If
-        KFactors(1) = Math.Round(KFactors(0) * DepthTable(6) * DepthTable(7) / (KFactors(5) * KFactors(6)), 3)
+        ' Pmax, Pmax', B' and L' are those GENZIBAN has just computed. The improved layer has no
+        ' soil type of its own: its ζc is that of the ground it is made in.
+        For Each I In {0, 1, 2, 5, 6, 26}
+            KFactors(I) = ColumnLoads(I)
+        Next
         KFactors(10) = KTable(0, 1)
         KFactors(11) = KTable(0, 2)
         KFactors(12) = KTable(0, 3)
