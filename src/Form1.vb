@@ -87,10 +87,10 @@ Public Class Form1
             End If
         End If
         DepthTable(0) = 1
-        DialogResult = DialogResult.OK
         Me.Visible = False  'この画面を非表示にする。
         Dim form2 As New Form2
-        form2.ShowDialog()
+        ' OK opens a new menu and this one closes; キャンセル then いいえ brings this one back.
+        If form2.ShowDialog() = DialogResult.OK Then DialogResult = DialogResult.OK Else Me.Visible = True
     End Sub
 
     Private Sub Button102_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button102.Click
@@ -109,10 +109,10 @@ Public Class Form1
             End If
         End If
 
-        DialogResult = DialogResult.OK
         Me.Visible = False  'この画面を非表示にする。
         Dim form3 As New Form3
-        form3.ShowDialog()
+        ' OK opens a new menu and this one closes; キャンセル then いいえ brings this one back.
+        If form3.ShowDialog() = DialogResult.OK Then DialogResult = DialogResult.OK Else Me.Visible = True
     End Sub
 
     Private Sub Button103_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button103.Click
@@ -129,10 +129,10 @@ Public Class Form1
             End If
         End If
 
-        DialogResult = DialogResult.OK
         Me.Visible = False  'この画面を非表示にする。
         Dim form5 As New Form5
-        form5.ShowDialog()
+        ' OK opens a new menu and this one closes; キャンセル then いいえ brings this one back.
+        If form5.ShowDialog() = DialogResult.OK Then DialogResult = DialogResult.OK Else Me.Visible = True
 
     End Sub
 

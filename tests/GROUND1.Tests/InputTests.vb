@@ -26,6 +26,20 @@ Public Class InputTests
         Assert.All(readBack, Sub(b) Assert.True(b))
     End Sub
 
+    <Fact>
+    Public Sub CancelThenNoClosesBasicDataAndBringsBackTheMenu()
+        Flow.Fresh()
+        NEWF = 99999
+        Dim before = IO.File.ReadAllBytes(Flow.Working)
+        Dim ui As New Flow()
+        ui.On("Form1:", Sub(f) DirectCast(f, Form1).Button101.PerformClick()) _
+          .On("Form2:", Sub(f) DirectCast(f, Form2).Button202.PerformClick()) _
+          .Answer("データ再入力", DialogResult.No) _
+          .On("Form1:", Sub(f) Assert.True(f.Visible)) _
+          .Run(Sub() Call New Form1().ShowDialog())
+        Assert.Equal(before, IO.File.ReadAllBytes(Flow.Working))
+    End Sub
+
     ''' <summary>A crawler crane on 22 mm plates of 1.5 × 6 m at an effective area rate of 50 %.</summary>
     Private Shared Sub MachineData(method As Integer)
         Flow.Fresh()
