@@ -261,8 +261,8 @@ Partial Public Class GOPRI
 
                 J4 = J2 + J3 * 3
                 .DrawString("改良地盤の支持地盤の有効根入れ長", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
-                .DrawString("Fsp", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
-                .DrawString(PrintLines(28), FONTAP, Brushes.Black, LINEX(5) - 8, J4, stringFormat02)
+                .DrawString("Df2", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
+                .DrawString(PrintLines(33), FONTAP, Brushes.Black, LINEX(5) - 8, J4, stringFormat02)
                 .DrawString("ｍ", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
                 J7 = J2 + J3 * 4
             End If
@@ -288,8 +288,8 @@ Partial Public Class GOPRI
             If DepthTable(1) = 2 Then
                 J4 = J2 + J3 * 3
                 .DrawString("パンチング破壊安全率", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
-                .DrawString("Df2", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
-                .DrawString(PrintLines(33), FONTAP, Brushes.Black, LINEX(5) - 8, J4, stringFormat02)
+                .DrawString("Fsp", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
+                .DrawString(PrintLines(28), FONTAP, Brushes.Black, LINEX(5) - 8, J4, stringFormat02)
                 .DrawString("―", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
                 J7 = J2 + J3 * 4
             Else

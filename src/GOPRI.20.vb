@@ -341,14 +341,14 @@ Partial Public Class GOPRI
     Private Sub CheckBoxA_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxA.CheckedChanged
     End Sub
     ''' <summary>
-    ''' The page number is taken from the first two characters of the selected item, for example "12
-    ''' ..." gives 12 and "7 ..." gives 7. A result outside the NumericUpDown range throws, and no
-    ''' Try catches it here.
+    ''' The page number is the leading number of the selected item, for example " 12:..." gives 12
+    ''' and "  7:..." gives 7. A result outside the NumericUpDown range throws, and no Try catches it
+    ''' here.
     ''' </summary>
     Private Sub ListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.SelectedIndexChanged
         Dim BR As Object
         BR = ListBox1.SelectedItem
-        NumericUpDown1.Value = Val(Microsoft.VisualBasic.Left(BR, 2))
+        NumericUpDown1.Value = Val(Microsoft.VisualBasic.Left(BR, 4))
         PageSet()
     End Sub
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

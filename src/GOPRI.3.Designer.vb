@@ -114,6 +114,10 @@ Partial Class GOPRI
         CType(Me.NumericUpDown1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
+        'Timer1
+        '
+        Me.Timer1.Enabled = True
+        '
         'PrintPreviewControl1
         '
         Me.PrintPreviewControl1.AutoZoom = False

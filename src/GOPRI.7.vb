@@ -8,11 +8,12 @@ Partial Public Class GOPRI
 
     ''' <summary>
     ''' Mono's preview leaves its own print controller on the documents it drew, so a print after
-    ''' a preview would go to the preview again: the documents get the printer's controller back.
+    ''' a preview would go to the preview again: the documents get the printer's controller back,
+    ''' not wrapped in a status dialog, so that the next preview puts its own in place again.
     ''' </summary>
     Private Sub PRINTERSET()
         For Each doc As PrintDocument In {PrintDocument1, PrintDocument2, PrintDocument3, PrintDocument4, PrintDocument5, PrintDocument6, PrintDocument7, PrintDocument8, PrintDocument9, PrintDocument10, PrintDocument11, PrintDocument12, PrintDocument13, PrintDocument14, PrintDocument15, PrintDocument16, PrintDocument17, PrintDocument18, PrintDocument19, PrintDocument20}
-            doc.PrintController = New PrintControllerWithStatusDialog(New StandardPrintController())
+            doc.PrintController = New StandardPrintController()
         Next
     End Sub
 

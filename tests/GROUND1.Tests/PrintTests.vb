@@ -8,12 +8,17 @@ Public Class PrintTests
     End Function
 
     <Fact>
-    Public Sub ThePreviewPageGoesToTheDefaultPrinter()
+    Public Sub ThePreviewPageGoesToTheDefaultPrinterAndTheNextPageIsPreviewed()
         Project.Prepare(3)
         Dim before = Jobs()
         Project.EnterGround(New Flow()) _
             .On("Form1:", Sub(f) DirectCast(f, Form1).MenuItem12.PerformClick()) _
             .On("GOPRI:", Sub(f) DirectCast(f, GOPRI).Button4.PerformClick()) _
+            .On("GOPRI:", Sub(f)
+                              ' After a print, a page change is previewed again, not printed.
+                              DirectCast(f, GOPRI).NumericUpDown1.Value = 2
+                              DirectCast(f, GOPRI).PrintPreviewControl1.Refresh()
+                          End Sub) _
             .On("GOPRI:", Sub(f) Assert.True(f.Visible)) _
             .Run(Sub() Call New Form1().ShowDialog())
         Assert.Equal(before + 1, Jobs())

@@ -2,11 +2,27 @@ Imports System.Drawing.Printing
 
 Public Class ReportTests
 
+    Private Shared Function Render(doc As PrintDocument) As Drawing.Bitmap
+        doc.PrintController = New PreviewPrintController()
+        doc.Print()
+        Return CType(CType(doc.PrintController, PreviewPrintController).GetPreviewPageInfo()(0).Image, Drawing.Bitmap)
+    End Function
+
+    ''' <summary>The first pixel row of the page that changes when PrintLines(k) is left blank: the row that prints it.</summary>
+    Private Shared Function RowOf(doc As PrintDocument, k As Integer) As Integer
+        Dim shown = Render(doc)
+        Dim kept = PrintLines(k)
+        PrintLines(k) = ""
+        Dim blank = Render(doc)
+        PrintLines(k) = kept
+        Return Enumerable.Range(0, shown.Height).First(Function(y) Enumerable.Range(0, shown.Width).Any(Function(x) shown.GetPixel(x, y) <> blank.GetPixel(x, y)))
+    End Function
+
     <Fact>
     Public Sub EveryPageOfTheReportRendersWithTheStoredValues()
         Project.Prepare(2)
         Dim pages As New List(Of Integer)
-        Dim count As Integer, landscape As Boolean
+        Dim count As Integer, landscape As Boolean, rows As Integer() = Nothing
         Project.EnterGround(New Flow()) _
             .On("Form1:", Sub(f) DirectCast(f, Form1).Button107.PerformClick()) _
             .On("Form9:", Sub(f) DirectCast(f, Form9).Button901.PerformClick()) _
@@ -21,6 +37,15 @@ Public Class ReportTests
                                   doc.Print()
                                   pages.Add(CType(doc.PrintController, PreviewPrintController).GetPreviewPageInfo().Length)
                               Next
+                          End Sub) _
+            .On("GOPRI:", Sub(f)
+                              Dim report = DirectCast(f, GOPRI)
+                              ' The report is dated today.
+                              Assert.Equal(Today, report.DateTimePickerA.Value.Date)
+                              ' The contents item of §1.4 shows page 4: Df2 in the embedment rows, Fsp after Fs and Sea.
+                              report.ListBox1.SelectedItem = "  4:　4.地盤改良・根入れ長・安全率"
+                              Dim doc = report.PrintPreviewControl1.Document
+                              rows = {RowOf(doc, 33), RowOf(doc, 26), RowOf(doc, 27), RowOf(doc, 28)}
                               ' A click on the preview gives the page documents the form's page settings.
                               Dim settings = CType(GetType(GOPRI).GetField("PPrintSetting", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(report), PageSettings)
                               settings.Landscape = True
@@ -31,6 +56,7 @@ Public Class ReportTests
             .On("Form1:", Sub(f) Assert.True(f.Visible)) _
             .Run(Sub() Call New Form1().ShowDialog())
         Assert.True(landscape)
+        Assert.True(rows(0) < rows(1) AndAlso rows(1) < rows(2) AndAlso rows(2) < rows(3), String.Join(" ", rows))
         Assert.Equal(19, count)
         Assert.Equal(count, pages.Count)
         Assert.All(pages, Sub(n) Assert.True(n >= 1))
