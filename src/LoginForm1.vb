@@ -161,6 +161,12 @@ Public Class LoginForm1
                 DialogResult = Windows.Forms.DialogResult.OK
                 Dim Form16 As Form16 = New Form16()
                 Form16.ShowDialog()
+                ' The start goes on only when a full licence has now been stored.
+                RegReadPASS()
+                If PW2 <> 0 Then
+                    MsgBox("当プログラムの試用期間が終了しました。試用頂きありがとうございました。", MsgBoxStyle.OkOnly, Nothing)
+                    End
+                End If
                 ' ************************************************
                 Me.Hide()
             Else

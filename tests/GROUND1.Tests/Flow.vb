@@ -19,13 +19,6 @@ Public Class Flow
     ' owned form without failing and ending the run.
     Private ReadOnly Known As New HashSet(Of Form)
 
-    Shared Sub New()
-        ' Mono keeps its registry under HOME: the tests get their own.
-        Dim home As String = IO.Path.Combine(IO.Path.GetTempPath(), "ground1-tests-home")
-        IO.Directory.CreateDirectory(home)
-        Environment.SetEnvironmentVariable("HOME", home)
-    End Sub
-
     ''' <summary>A blank working file, no registry key and the module's state flags of a fresh start.</summary>
     Public Shared Sub Fresh()
         FileClose()
@@ -34,6 +27,14 @@ Public Class Flow
         NEWF = 0 : NEW1 = 0 : NEW2 = 0 : NEW3 = 0 : NEW5 = 0
         FilenameDir = ""
         Array.Clear(DepthTable, 0, DepthTable.Length)
+    End Sub
+
+    ''' <summary>A trial started on the day given, as the login stores it.</summary>
+    Public Shared Sub Trial(started As Date)
+        Dim key = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Talvenor\GROUND1")
+        key.SetValue("Key01", Text.Encoding.Unicode.GetBytes(started.ToString("yyyyMMdd")))
+        key.SetValue("Key02", Text.Encoding.Unicode.GetBytes(started.AddDays(30).ToString("yyyyMMdd")))
+        key.Close()
     End Sub
 
     Public Shared ReadOnly Property Working As String

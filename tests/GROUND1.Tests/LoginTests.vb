@@ -54,4 +54,14 @@ Public Class LoginTests
         Assert.Equal("山田", user)
         Assert.Equal(1, skip)
     End Sub
+
+    <Fact>
+    Public Sub AfterTheTrialEndedRegistrationClosedWithoutALicenceEndsTheProgram()
+        Flow.Fresh()
+        Flow.Trial(Today.AddDays(-60))
+        Dim program = New Child().On("ユーザー登録情報", "閉じる").Run()
+        ' The ended trial's question, user registration, the closing message; then the program ends.
+        Assert.Equal({"GROUND1", "ユーザー登録情報", "GROUND1"}, program.Titles)
+        Assert.Equal(0, program.ExitCode)
+    End Sub
 End Class
