@@ -1,5 +1,3 @@
-Imports Microsoft.Win32
-
 Public Class ExitTests
 
     <Fact>
@@ -15,11 +13,7 @@ Public Class ExitTests
     <Fact>
     Public Sub TheLoginButtonBringsBackTheLoginScreen()
         Flow.Fresh()
-        ' A trial started earlier today.
-        Dim key = Registry.CurrentUser.CreateSubKey("Software\Talvenor\GROUND1")
-        key.SetValue("Key01", Text.Encoding.Unicode.GetBytes(Today.ToString("yyyyMMdd")))
-        key.SetValue("Key02", Text.Encoding.Unicode.GetBytes(Today.AddDays(30).ToString("yyyyMMdd")))
-        key.Close()
+        Flow.Trial(Today)
         Dim ui As New Flow()
         ui.On("Form1:", Sub(f) DirectCast(f, Form1).Button1.PerformClick()) _
           .Answer("試用期間残り:　30 日です") _
@@ -27,5 +21,24 @@ Public Class ExitTests
           .Answer("仮ライセンスで起動します") _
           .On("LoginForm1:", Sub(f) Assert.True(f.Visible)) _
           .Run(Sub() Call New Form1().ShowDialog())
+    End Sub
+
+    <Fact>
+    Public Sub ExitWithNoProjectOpenEndsTheProgramCleanly()
+        Flow.Fresh()
+        Flow.Trial(Today)
+        ' A user stored by an earlier login, with "skip login next time" on.
+        Dim n = FreeFile()
+        FileOpen(n, Flow.Working, OpenMode.Random)
+        FilePut(n, "山田", 800)
+        FilePut(n, 1, 801)
+        FileClose(n)
+        Dim program = New Child().On("ログイン(建設機械支持地盤照査)", "OK(&O)") _
+                                 .On("建設機械支持地盤照査", "建設機械支持地盤照査", 15, 8) _
+                                 .On("Menu PopUp", "Menu PopUp", 20, 152) _
+                                 .Run()
+        Assert.Contains("建設機械支持地盤照査", program.Titles)
+        Assert.Equal(0, program.ExitCode)
+        Assert.DoesNotContain("FATAL", program.Errors)
     End Sub
 End Class
