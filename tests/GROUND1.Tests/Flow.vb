@@ -15,6 +15,9 @@ Public Class Flow
     Private Failure As String
     Private Done As Boolean
     Private ReadOnly Watch As New Stopwatch()
+    ' The window in front at the last tick, and whether a step waits for its timer to run.
+    Private Candidate As Form
+    Private Pending As Boolean
     ' Every window seen, disposed on the UI thread at the end: Mono's finalizer cannot dispose an
     ' owned form without failing and ending the run.
     Private ReadOnly Known As New HashSet(Of Form)
@@ -112,7 +115,13 @@ Public Class Flow
             Done = True
             CloseAll()
         End If
-        If f Is Nothing OrElse Done Then Exit Sub
+        If f Is Nothing OrElse Done OrElse Pending Then Exit Sub
+        ' A window is taken once it has stayed in front for a tick: Mono shows a modal form, and
+        ' runs timers, before the form's own loop has started.
+        If f IsNot Candidate Then
+            Candidate = f
+            Exit Sub
+        End If
         Dim text As String = Describe(f)
         If Environment.GetEnvironmentVariable("GROUND1_TRACE") IsNot Nothing Then Console.Error.WriteLine("front: " & text.Substring(0, Math.Min(60, text.Length)) & " | awaiting: " & If(Steps.Count > 0, Steps.Peek().Key, "-"))
         If Steps.Count = 0 Then
@@ -122,14 +131,18 @@ Public Class Flow
         End If
         Dim [step] = Steps.Peek()
         If text.Contains([step].Key) Then
-            Steps.Dequeue()
-            Seen.Add(text)
+            Pending = True
             ' Mono does not tick a timer again while its handler runs, so each step runs from a
             ' timer of its own and this one goes on answering the dialogs that the step raises.
             Dim once As New Windows.Forms.Timer With {.Interval = 1}
             AddHandler once.Tick,
                 Sub()
                     once.Stop()
+                    Pending = False
+                    ' A window that left the front before its step ran is waited for again.
+                    If Not f.Visible Then Exit Sub
+                    Steps.Dequeue()
+                    Seen.Add(text)
                     If Environment.GetEnvironmentVariable("GROUND1_TRACE") IsNot Nothing Then Console.Error.WriteLine("step: " & [step].Key)
                     Try
                         [step].Value.Invoke(f)
