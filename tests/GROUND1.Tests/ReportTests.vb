@@ -2,18 +2,19 @@ Imports System.Drawing.Printing
 
 Public Class ReportTests
 
-    Private Shared Function Render(doc As PrintDocument) As Drawing.Bitmap
+    ''' <summary>The pages that the document draws, as the preview renders them.</summary>
+    Private Shared Function Render(doc As PrintDocument) As PreviewPageInfo()
         doc.PrintController = New PreviewPrintController()
         doc.Print()
-        Return CType(CType(doc.PrintController, PreviewPrintController).GetPreviewPageInfo()(0).Image, Drawing.Bitmap)
+        Return CType(doc.PrintController, PreviewPrintController).GetPreviewPageInfo()
     End Function
 
     ''' <summary>The first pixel row of the page that changes when PrintLines(k) is left blank: the row that prints it.</summary>
     Private Shared Function RowOf(doc As PrintDocument, k As Integer) As Integer
-        Dim shown = Render(doc)
+        Dim shown = CType(Render(doc)(0).Image, Drawing.Bitmap)
         Dim kept = PrintLines(k)
         PrintLines(k) = ""
-        Dim blank = Render(doc)
+        Dim blank = CType(Render(doc)(0).Image, Drawing.Bitmap)
         PrintLines(k) = kept
         Return Enumerable.Range(0, shown.Height).First(Function(y) Enumerable.Range(0, shown.Width).Any(Function(x) shown.GetPixel(x, y) <> blank.GetPixel(x, y)))
     End Function
@@ -32,10 +33,7 @@ Public Class ReportTests
                               count = report.ListBox1.Items.Cast(Of String)().Where(Function(s) s.Contains(":")).Max(Function(s) CInt(s.Split(":"c)(0)))
                               For page = 1 To count
                                   report.NumericUpDown1.Value = page
-                                  Dim doc = report.PrintPreviewControl1.Document
-                                  doc.PrintController = New PreviewPrintController()
-                                  doc.Print()
-                                  pages.Add(CType(doc.PrintController, PreviewPrintController).GetPreviewPageInfo().Length)
+                                  pages.Add(Render(report.PrintPreviewControl1.Document).Length)
                               Next
                           End Sub) _
             .On("GOPRI:", Sub(f)
