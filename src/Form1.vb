@@ -269,10 +269,8 @@ Public Class Form1
                 filenum = FreeFile()
                 filename = OpenFileDialog1.FileName()
                 FilenameDir1 = System.IO.Path.GetFileName(filename)
-                ' TrimEnd removes any trailing run of '.', 'G' and 'R' characters, not the exact
-                ' ".GRR" suffix. For example, "BRIDGE.GRR" gives "BRIDGE" but "BIG.GRR" gives
-                ' "BI".
-                FilenameDir2 = FilenameDir1.TrimEnd(".", "G", "R", "R")
+                ' Only the extension is removed: "BIG.GRR" gives "BIG".
+                FilenameDir2 = System.IO.Path.GetFileNameWithoutExtension(FilenameDir1)
                 FilenameDir = FilenameDir2.TrimEnd(" ")
                 Me.Text = "建設機械支持地盤照査" & " (" + FilenameDir + ")"
                 FileOpen(filenum, filename, OpenMode.Random)
@@ -594,9 +592,11 @@ Public Class Form1
 
     Private Sub FileS()
         Msg = MsgBox("上書き保存しますか(" & filename & ")", MsgBoxStyle.OkCancel + MsgBoxStyle.Question, "上書き保存の確認")
-        ' 2 is Cancel. OK copies the working file over the file chosen with New, Open or Save As.
-        ' If filename is empty, FileCopy fails.
-        If Msg <> 2 Then
+        ' 2 is Cancel. OK copies the working file over the file chosen with New, Open or Save As;
+        ' before one is chosen there is nothing to copy to.
+        If Msg <> 2 And filename = "" Then
+            MsgBox("保存ファイルの作成・指定が未入力です", MsgBoxStyle.Exclamation, "保存ファイル作成・指定")
+        ElseIf Msg <> 2 Then
             FileCopy(savefile, filename)
         End If
 
@@ -723,7 +723,7 @@ Public Class Form1
                 J = I + 335
                 FilePut(filenum, HKTable(I), J)
                 I = I + 1
-            Loop Until I > 10
+            Loop Until I > 11
             I = 0
             Do
                 J = I + 350

@@ -10,10 +10,10 @@ Public Class Form2
             Me.Text = "基本データ (" & FilenameDir & ")"
 
             ' Record layout: 1 holds TITLE, 2 holds PONP, and 3 onward hold DepthTable(n) at
-            ' record n+3. Only DepthTable(0) to (3) are read here.
+            ' record n+3. DepthTable(0) to (5), the six groups that OK writes, are read here.
             I = 0
             J = 3
-            For I = 0 To 3
+            For I = 0 To 5
                 J = I + 3
                 FileGet(filenum, DepthTable(I), J)
             Next I

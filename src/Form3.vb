@@ -87,23 +87,22 @@ Public Class Form3
         ' ***  トラッククレーン・クローラクレーン・アウトリガー式・履帯式の場合　***
         Select Case DepthTable(0)
             ' DepthTable(0) is the machine type 1 to 5. It picks both the figures and the label
-            ' texts. Figures are read relative to CurDir, so a changed current directory changes
-            ' which file is found.
+            ' texts. Figures are read from the exe's folder.
             Case 1
-                GRAPPATH1 = CurDir() & "\Fig-1.bmp"
-                GRAPPATH2 = CurDir() & "\Fig-2.bmp"
+                GRAPPATH1 = Application.StartupPath & "\Fig-1.bmp"
+                GRAPPATH2 = Application.StartupPath & "\Fig-2.bmp"
             Case 2
-                GRAPPATH1 = CurDir() & "\Fig-10.bmp"
-                GRAPPATH2 = CurDir() & "\Fig-11.bmp"
+                GRAPPATH1 = Application.StartupPath & "\Fig-10.bmp"
+                GRAPPATH2 = Application.StartupPath & "\Fig-11.bmp"
             Case 3
-                GRAPPATH1 = CurDir() & "\Fig-19.bmp"
-                GRAPPATH2 = CurDir() & "\Fig-20.bmp"
+                GRAPPATH1 = Application.StartupPath & "\Fig-19.bmp"
+                GRAPPATH2 = Application.StartupPath & "\Fig-20.bmp"
             Case 4
-                GRAPPATH1 = CurDir() & "\Fig-8.bmp"
-                GRAPPATH2 = CurDir() & "\Fig-9.bmp"
+                GRAPPATH1 = Application.StartupPath & "\Fig-8.bmp"
+                GRAPPATH2 = Application.StartupPath & "\Fig-9.bmp"
             Case 5
-                GRAPPATH1 = CurDir() & "\Fig-26.bmp"
-                GRAPPATH2 = CurDir() & "\Fig-27.bmp"
+                GRAPPATH1 = Application.StartupPath & "\Fig-26.bmp"
+                GRAPPATH2 = Application.StartupPath & "\Fig-27.bmp"
         End Select
 
         ' Type 5 keeps the designer images, since no figure path is set for it.
@@ -275,9 +274,9 @@ Public Class Form3
             FileClose(filenum)
             Exit Sub
         End If
-        ' The text is converted implicitly to Double. The KeyPress filter lets only digits, "."
-        ' and backspace be typed into this box.
-        DepthTable(6) = TextBox402.Text
+        ' The KeyPress filter lets only digits, "." and backspace be typed into this box. A text
+        ' that is no number, such as ".", gives 0, which the check below rejects.
+        Double.TryParse(TextBox402.Text, DepthTable(6))
         ' B and L are divisors in the ground pressure below, so zero is rejected along with
         ' negatives.
         If DepthTable(6) <= 0 Then
@@ -343,7 +342,7 @@ Public Class Form3
             FileClose(filenum)
             Exit Sub
         End If
-        DepthTable(7) = TextBox403.Text
+        Double.TryParse(TextBox403.Text, DepthTable(7))
         If DepthTable(7) <= 0 Then
             Select Case DepthTable(0)
                 Case 1
@@ -405,7 +404,7 @@ Public Class Form3
             FileClose(filenum)
             Exit Sub
         End If
-        DepthTable(31) = TextBox2.Text
+        Double.TryParse(TextBox2.Text, DepthTable(31))
         If DepthTable(31) <= 0 Then
             Select Case DepthTable(0)
                 Case 1
@@ -442,7 +441,7 @@ Public Class Form3
             FileClose(filenum)
             Exit Sub
         End If
-        DepthTable(32) = TextBox3.Text
+        Double.TryParse(TextBox3.Text, DepthTable(32))
         ' Zero is accepted for the extra loads T1 to T3, unlike B, L and W.
         If DepthTable(32) < 0 Then
             Select Case DepthTable(0)
@@ -480,7 +479,7 @@ Public Class Form3
             FileClose(filenum)
             Exit Sub
         End If
-        DepthTable(33) = TextBox4.Text
+        Double.TryParse(TextBox4.Text, DepthTable(33))
         If DepthTable(33) < 0 Then
             Select Case DepthTable(0)
                 Case 1
@@ -517,7 +516,7 @@ Public Class Form3
             FileClose(filenum)
             Exit Sub
         End If
-        DepthTable(34) = TextBox5.Text
+        Double.TryParse(TextBox5.Text, DepthTable(34))
         If DepthTable(34) < 0 Then
             Select Case DepthTable(0)
                 Case 1
@@ -1181,6 +1180,7 @@ Public Class Form3
         TextBox406.Text = ""
         TextBox407.Text = ""
         TextBox408.Text = ""
+        TextBox409.Text = ""
         TextBox410.Text = ""
         TextBox21.Text = ""
         TextBox401.Text = ""

@@ -58,7 +58,7 @@ Public Class Form5
         Next
         FileClose(filenum)
 
-        PictureBox501.Image = Image.FromFile((CurDir() & "\Fig-7.bmp").Replace("\", IO.Path.DirectorySeparatorChar))
+        PictureBox501.Image = Image.FromFile((Application.StartupPath & "\Fig-7.bmp").Replace("\", IO.Path.DirectorySeparatorChar))
 
         ' ***  前回入力したデータを表示　***
         If DepthTable(26) > 0 Then

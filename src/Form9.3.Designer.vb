@@ -3219,7 +3219,7 @@ Partial Class Form9
         'Button902
         '
         Me.Button902.BackColor = System.Drawing.SystemColors.Control
-        Me.Button902.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.Button902.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.Button902.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Button902.Location = New System.Drawing.Point(688, 52)
         Me.Button902.Name = "Button902"

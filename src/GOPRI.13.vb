@@ -114,7 +114,7 @@ Partial Public Class GOPRI
             .DrawString("B' ", FONTAP, Brushes.Black, LINEX(5), Y5 + 60, StringFormat02)
             .DrawString("：敷鉄板の有効幅  B'＝ " & PrintLines(355) & " ｍ", FONTAP, Brushes.Black, LINEX(6), Y5 + 60)
             .DrawString("L' ", FONTAP, Brushes.Black, LINEX(5), Y5 + 80, StringFormat02)
-            .DrawString("：敷鉄板の有効長  L7＝ " & PrintLines(356) & " ｍ", FONTAP, Brushes.Black, LINEX(6), Y5 + 80)
+            .DrawString("：敷鉄板の有効長  L'＝ " & PrintLines(356) & " ｍ", FONTAP, Brushes.Black, LINEX(6), Y5 + 80)
             Y5 = Y5 + 100
             ' PLANX, PLANY, VIEWSCALE and GRAPPATH are not passed to VIEW1, so they must be
             ' assigned before the call. The caption at PLANY + 320 leaves room for the figure

@@ -306,7 +306,7 @@ Partial Public Class GOPRI
         g.DrawString("：敷鉄板の有効長" & "  L'＝ " & PrintLines(406) & " ｍ", FONTAP, Brushes.Black, LINEX(6), Y5 + 80)
 
         Y5 = Y5 + 100
-        g.DrawString("図－3.1　模　式　図", FONTAP, Brushes.Black, 360, PLANY + 400, stringFormat01)
+        g.DrawString("図－3.1　模　式　図", FONTAP, Brushes.Black, 360, Y5 + 410, stringFormat01)
         PLANX = 150 : PLANY = Y5 + 10
 
         ' The picture is chosen by DepthTable(1) (2 or other) crossed with DepthTable(0) (2, 1 or

@@ -160,7 +160,7 @@ Partial Public Class GOPRI
                 J5 = J5 + J3
             Next I
             '*** 合計 ***
-            .DrawString("合計", FONTAP, Brushes.Black, (LINEX(1) + LINEX(12)) / 2, J5, stringFormat01)
+            .DrawString("合計", FONTAP, Brushes.Black, (LINEX(1) + LINEX(3)) / 2, J5, stringFormat01)
             .DrawString("―", FONTAP, Brushes.Black, BreakPoints(3), J5, stringFormat01)
             ' Slot 22 holds the total improvement thickness printed under the Hi column.
             .DrawString(PrintLines(22), FONTAP, Brushes.Black, LINEX(5) - 4, J5, stringFormat02)

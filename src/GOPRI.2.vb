@@ -15,10 +15,9 @@ Partial Public Class GOPRI
         Location = New Point(WPIC / 2 - 481, HPIC / 2 - 365)
 
         Directory.GetCurrentDirectory()
-        ' The figure bitmaps are looked up in the current directory, not in APPATH, so they are
-        ' only found when the working directory holds them. Drive takes the first character of
-        ' this path, which is a backslash for a UNC path.
-        Dim STRDirectory As String = Directory.GetCurrentDirectory()
+        ' The figure bitmaps sit beside the exe, whatever the current directory. Drive takes the
+        ' first character of this path.
+        Dim STRDirectory As String = Application.StartupPath
         Drive = STRDirectory.Chars(0)
         APPATH = Application.StartupPath              'ｱﾌﾟﾘｹｰｼｮﾝﾊﾟｽ
         GRAPPATH1 = STRDirectory & "\Fig-1.bmp"

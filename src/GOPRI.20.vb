@@ -148,9 +148,9 @@ Partial Public Class GOPRI
                 .DrawString("                               必要となる。", FONTAP, Brushes.Red, 184, Y5 + 20)
             End If
             If DepthTable(57) > 6 Then
-                .DrawString("図－3.5　模　式　図", FONTAP, Brushes.Black, 420, PLANY + 400, stringFormat01)
+                .DrawString("図－3.5　模　式　図", FONTAP, Brushes.Black, 420, Y5 + 448, stringFormat01)
             Else
-                .DrawString("図－3.6　模　式　図", FONTAP, Brushes.Black, 420, PLANY + 400, stringFormat01)
+                .DrawString("図－3.6　模　式　図", FONTAP, Brushes.Black, 420, Y5 + 448, stringFormat01)
             End If
             ' VIEW1 reads PLANX, PLANY, VIEWSCALE and GRAPPATH, so all four must be set before the
             ' call. The figure starts 48 units below the verdict line.

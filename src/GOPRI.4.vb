@@ -211,6 +211,7 @@ Partial Public Class GOPRI
                 ' Row numbers are drawn right-aligned against the frame's left edge.
                 .DrawString(CountXA, FONTST, Brushes.Black, XXTOP - .MeasureString(CountXA, FONTST).Width, CountXA * CountXB + GridTopY + CountXB / 2 - .MeasureString(CountXA, FONTST).Height / 2)
             Next CountXA
+            P1.Dispose()
 
         End With
     End Sub

@@ -312,6 +312,7 @@ Partial Public Class GOPRI
             PL.DrawLine(Pens.Black, X1, Y1, X2, Y2)
             PL.DrawString(TBNO, FONTAP, Brushes.Black, X1, Y1)
         Next
+        P.Dispose()
 
     End Sub
 
@@ -343,7 +344,7 @@ Partial Public Class GOPRI
             g.DrawEllipse(Pens.Black, X1 - 6, Y1 - 6, 12, 12)
 
             '文字の座標
-            If YCoords(1, I) = 0 Then
+            If YCoords(2, I) = 0 Then
                 Y2 = Y1 - 16
             Else
                 Y2 = Y1 - 8

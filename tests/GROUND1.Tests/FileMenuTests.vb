@@ -61,6 +61,18 @@ Public Class FileMenuTests
     End Sub
 
     <Fact>
+    Public Sub SaveBeforeAFileIsChosenSaysSoAndKeepsTheMenu()
+        Flow.Fresh()
+        filename = ""
+        Dim ui As New Flow()
+        ui.On("Form1:", Sub(f) DirectCast(f, Form1).MenuItem6.PerformClick()) _
+          .Answer("上書き保存しますか()") _
+          .Answer("保存ファイルの作成・指定が未入力です") _
+          .On("Form1:", Sub(f) Assert.True(f.Visible)) _
+          .Run(Sub() Call New Form1().ShowDialog())
+    End Sub
+
+    <Fact>
     Public Sub AFileTooShortGivesTheCodesMessage()
         Flow.Fresh()
         Dim tooShort = Flow.TempFile("short.GRR")

@@ -59,6 +59,8 @@ Public Class InputTests
     <Fact>
     Public Sub MachineConditionsAreStoredWithTheirDerivedValues()
         MachineData(2)
+        ' Started from another folder, as from a shortcut: the figures are still found beside the exe.
+        IO.Directory.SetCurrentDirectory(IO.Path.GetTempPath())
         Dim shown As String = Nothing, label As String = Nothing
         Dim ui As New Flow()
         ui.On("Form1:", Sub(f) DirectCast(f, Form1).Button102.PerformClick()) _
@@ -79,7 +81,7 @@ Public Class InputTests
     End Sub
 
     <Fact>
-    Public Sub AnEmptyMachineBoxGivesItsMessageAndNothingPastItIsStored()
+    Public Sub AnEmptyOrDotOnlyMachineBoxGivesItsMessageAndNothingPastItIsStored()
         MachineData(2)
         Dim ui As New Flow()
         ui.On("Form1:", Sub(f) DirectCast(f, Form1).Button102.PerformClick()) _
@@ -89,6 +91,13 @@ Public Class InputTests
                             DirectCast(f, Form3).Button301.PerformClick()
                         End Sub) _
           .Answer("クローラ長辺長が未入力です") _
+          .On("Form3:", Sub(f)
+                            ' The key filter lets a lone "." through.
+                            Flow.Find(Of TextBox)(f, "TextBox402").Text = "."
+                            DirectCast(f, Form3).Button301.PerformClick()
+                        End Sub) _
+          .Answer("クローラ短辺長は+で入力です") _
+          .On("Form3:", Sub(f) Assert.True(f.Visible)) _
           .Run(Sub() Call New Form1().ShowDialog())
         Assert.Equal(0.9, Rec(9))
         Assert.Equal(0, Rec(10))

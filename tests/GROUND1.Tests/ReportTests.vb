@@ -9,6 +9,12 @@ Public Class ReportTests
         Return CType(doc.PrintController, PreviewPrintController).GetPreviewPageInfo()
     End Function
 
+    Private Shared Function Png(page As PreviewPageInfo) As Byte()
+        Dim stream As New IO.MemoryStream()
+        page.Image.Save(stream, Drawing.Imaging.ImageFormat.Png)
+        Return stream.ToArray()
+    End Function
+
     ''' <summary>The first pixel row of the page that changes when PrintLines(k) is left blank: the row that prints it.</summary>
     Private Shared Function RowOf(doc As PrintDocument, k As Integer) As Integer
         Dim shown = CType(Render(doc)(0).Image, Drawing.Bitmap)
@@ -22,8 +28,10 @@ Public Class ReportTests
     <Fact>
     Public Sub EveryPageOfTheReportRendersWithTheStoredValues()
         Project.Prepare(2)
+        ' Started from another folder, as from a shortcut: the figures are still found beside the exe.
+        IO.Directory.SetCurrentDirectory(IO.Path.GetTempPath())
         Dim pages As New List(Of Integer)
-        Dim count As Integer, landscape As Boolean, rows As Integer() = Nothing
+        Dim count As Integer, landscape As Boolean, rows As Integer() = Nothing, changed As New List(Of Integer)
         Project.EnterGround(New Flow()) _
             .On("Form1:", Sub(f) DirectCast(f, Form1).Button107.PerformClick()) _
             .On("Form9:", Sub(f) DirectCast(f, Form9).Button901.PerformClick()) _
@@ -33,7 +41,10 @@ Public Class ReportTests
                               count = report.ListBox1.Items.Cast(Of String)().Where(Function(s) s.Contains(":")).Max(Function(s) CInt(s.Split(":"c)(0)))
                               For page = 1 To count
                                   report.NumericUpDown1.Value = page
-                                  pages.Add(Render(report.PrintPreviewControl1.Document).Length)
+                                  Dim shown = Render(report.PrintPreviewControl1.Document)
+                                  pages.Add(shown.Length)
+                                  ' A page draws the same whatever page was drawn before it.
+                                  If Not Png(shown(0)).SequenceEqual(Png(Render(report.PrintPreviewControl1.Document)(0))) Then changed.Add(page)
                               Next
                           End Sub) _
             .On("GOPRI:", Sub(f)
@@ -53,6 +64,7 @@ Public Class ReportTests
                           End Sub) _
             .On("Form1:", Sub(f) Assert.True(f.Visible)) _
             .Run(Sub() Call New Form1().ShowDialog())
+        Assert.Empty(changed)
         Assert.True(landscape)
         Assert.True(rows(0) < rows(1) AndAlso rows(1) < rows(2) AndAlso rows(2) < rows(3), String.Join(" ", rows))
         Assert.Equal(19, count)
