@@ -594,10 +594,12 @@ Public Class Form1
         Msg = MsgBox("上書き保存しますか(" & filename & ")", MsgBoxStyle.OkCancel + MsgBoxStyle.Question, "上書き保存の確認")
         ' 2 is Cancel. OK copies the working file over the file chosen with New, Open or Save As;
         ' before one is chosen there is nothing to copy to.
-        If Msg <> 2 And filename = "" Then
-            MsgBox("保存ファイルの作成・指定が未入力です", MsgBoxStyle.Exclamation, "保存ファイル作成・指定")
-        ElseIf Msg <> 2 Then
-            FileCopy(savefile, filename)
+        If Msg <> 2 Then
+            If filename = "" Then
+                MsgBox("保存ファイルの作成・指定が未入力です", MsgBoxStyle.Exclamation, "保存ファイル作成・指定")
+            Else
+                FileCopy(savefile, filename)
+            End If
         End If
 
     End Sub
