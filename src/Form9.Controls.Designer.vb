@@ -76,6 +76,74 @@ Partial Class Form9
     Friend WithEvents TextBox54 As TextBox
     Friend WithEvents GroupBox5 As GroupBox
     Friend WithEvents TextBox55 As TextBox
+    Friend WithEvents Label86 As Label
+    Friend WithEvents TextBox88 As TextBox
+    Friend WithEvents Label87 As Label
+    Friend WithEvents Label88 As Label
+    Friend WithEvents TextBox89 As TextBox
+    Friend WithEvents TextBox90 As TextBox
+    Friend WithEvents TextBox91 As TextBox
+    Friend WithEvents Label89 As Label
+    Friend WithEvents Label90 As Label
+    Friend WithEvents Label91 As Label
+    Friend WithEvents TextBox92 As TextBox
+    Friend WithEvents TextBox93 As TextBox
+    Friend WithEvents Label92 As Label
+    Friend WithEvents Label93 As Label
+    Friend WithEvents TextBox94 As TextBox
+    Friend WithEvents TextBox95 As TextBox
+    Friend WithEvents TextBox96 As TextBox
+    Friend WithEvents Label94 As Label
+    Friend WithEvents Label95 As Label
+    Friend WithEvents Label96 As Label
+    Friend WithEvents TextBox97 As TextBox
+    Friend WithEvents Label97 As Label
+    Friend WithEvents TextBox98 As TextBox
+    Friend WithEvents Label98 As Label
+    Friend WithEvents Label99 As Label
+    Friend WithEvents TextBox99 As TextBox
+    Friend WithEvents TextBox100 As TextBox
+    Friend WithEvents TextBox101 As TextBox
+    Friend WithEvents Label100 As Label
+    Friend WithEvents Label101 As Label
+    Friend WithEvents Label102 As Label
+    Friend WithEvents Label103 As Label
+    Friend WithEvents TextBox102 As TextBox
+    Friend WithEvents GroupBox8 As GroupBox
+    Friend WithEvents Label2 As Label
+    Friend WithEvents TextBox6 As TextBox
+    Friend WithEvents Label3 As Label
+    Friend WithEvents Label4 As Label
+    Friend WithEvents TextBox7 As TextBox
+    Friend WithEvents TextBox8 As TextBox
+    Friend WithEvents TextBox9 As TextBox
+    Friend WithEvents Label5 As Label
+    Friend WithEvents Label6 As Label
+    Friend WithEvents Label7 As Label
+    Friend WithEvents Label8 As Label
+    Friend WithEvents TextBox10 As TextBox
+    Friend WithEvents Label9 As Label
+    Friend WithEvents TextBox11 As TextBox
+    Friend WithEvents TextBox13 As TextBox
+    Friend WithEvents TextBox15 As TextBox
+    Friend WithEvents Label104 As Label
+    Friend WithEvents Label105 As Label
+    Friend WithEvents Label106 As Label
+    Friend WithEvents TextBox16 As TextBox
+    Friend WithEvents TextBox12 As TextBox
+    Friend WithEvents Label10 As Label
+    Friend WithEvents TextBox103 As TextBox
+    Friend WithEvents Label107 As Label
+    Friend WithEvents PictureBox1 As PictureBox
+    Friend WithEvents TextBox3 As TextBox
+    Friend WithEvents Label109 As Label
+    Friend WithEvents RichTextBox1 As RichTextBox
+    Friend WithEvents RichTextBox2 As RichTextBox
+    Friend WithEvents RichTextBox4 As RichTextBox
+    Friend WithEvents RichTextBox3 As RichTextBox
+    Friend WithEvents RichTextBox5 As RichTextBox
+    Friend WithEvents RichTextBox6 As RichTextBox
+    Friend WithEvents Label11 As Label
     Private components As System.ComponentModel.IContainer
 
     Public Sub New()
