@@ -365,19 +365,19 @@ Public Class Form1
                 I = 0
                 Do
                     J = I + 350
-                    FileGet(filenum, ColumnLoads(I), J)
+                    FileGet(filenum, OriginalGroundTable(I), J)
                     I = I + 1
                 Loop Until I > 49
                 I = 0
                 Do
                     J = I + 400
-                    FileGet(filenum, KFactors(I), J)
+                    FileGet(filenum, ImprovedGroundTable(I), J)
                     I = I + 1
                 Loop Until I > 49
                 I = 0
                 Do
                     J = I + 450
-                    FileGet(filenum, GravityTable(I), J)
+                    FileGet(filenum, LowerGroundTable(I), J)
                     I = I + 1
                 Loop Until I > 65
                 J = 520
@@ -729,19 +729,19 @@ Public Class Form1
             I = 0
             Do
                 J = I + 350
-                FilePut(filenum, ColumnLoads(I), J)
+                FilePut(filenum, OriginalGroundTable(I), J)
                 I = I + 1
             Loop Until I > 49
             I = 0
             Do
                 J = I + 400
-                FilePut(filenum, KFactors(I), J)
+                FilePut(filenum, ImprovedGroundTable(I), J)
                 I = I + 1
             Loop Until I > 49
             I = 0
             Do
                 J = I + 450
-                FilePut(filenum, GravityTable(I), J)
+                FilePut(filenum, LowerGroundTable(I), J)
                 I = I + 1
             Loop Until I > 65
             J = 520

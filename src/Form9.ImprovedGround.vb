@@ -3,9 +3,9 @@ Partial Public Class Form9
 
     ''' <summary>
     ''' Checks the improved ground, as GENZIBAN checks the original ground: bearing capacity of the
-    ''' improved layer (KFactors), its immediate settlement (SectionEndTable1), the spread pressure
-    ''' qdn on the lower ground and that ground's bearing capacity (GravityTable 1..37), and for
-    ''' 地盤改良 the punching check (GravityTable 40..51). Runs after GENZIBAN, whose values
+    ''' improved layer (ImprovedGroundTable), its immediate settlement (SectionEndTable1), the spread pressure
+    ''' qdn on the lower ground and that ground's bearing capacity (LowerGroundTable 1..37), and for
+    ''' 地盤改良 the punching check (LowerGroundTable 40..51). Runs after GENZIBAN, whose values
     ''' (DepthTable(41..43) and the tables it read) it uses.
     ''' </summary>
     Private Sub KAIRYOUZIBAN()
@@ -25,51 +25,51 @@ Partial Public Class Form9
         Next
         FileClose(filenum)
 
-        ' 改良地盤の支持力 (KFactors, laid out as ColumnLoads)
+        ' 改良地盤の支持力 (ImprovedGroundTable, laid out as OriginalGroundTable)
         ' Pmax, Pmax', B' and L' are those GENZIBAN has just computed. The improved layer has no
         ' soil type of its own: its ζc is that of the ground it is made in.
         For Each I In {0, 1, 2, 5, 6, 26}
-            KFactors(I) = ColumnLoads(I)
+            ImprovedGroundTable(I) = OriginalGroundTable(I)
         Next
-        KFactors(10) = KTable(0, 1)
-        KFactors(11) = KTable(0, 2)
-        KFactors(12) = KTable(0, 3)
-        KFactors(13) = DepthTable(29)
-        Call SIZIRYOKU(KFactors, 26, 27)
-        If KFactors(1) > KFactors(4) Then
-            KFactors(21) = 1
+        ImprovedGroundTable(10) = KTable(0, 1)
+        ImprovedGroundTable(11) = KTable(0, 2)
+        ImprovedGroundTable(12) = KTable(0, 3)
+        ImprovedGroundTable(13) = DepthTable(29)
+        Call SIZIRYOKU(ImprovedGroundTable, 26, 27)
+        If ImprovedGroundTable(1) > ImprovedGroundTable(4) Then
+            ImprovedGroundTable(21) = 1
         Else
-            KFactors(21) = 0
+            ImprovedGroundTable(21) = 0
         End If
 
         ' 改良地盤の即時沈下量: row 0 of KTable is the improved layer, DepthTable(59) the row count.
-        KFactors(30) = DepthTable(13) / DepthTable(12)
-        KFactors(23) = SOKUJI(SectionEndTable1, KTable, HKTable, DepthTable(59) - 1, KFactors(30), KFactors(1))
-        If KFactors(23) > DepthTable(24) Then
-            KFactors(22) = 1
+        ImprovedGroundTable(30) = DepthTable(13) / DepthTable(12)
+        ImprovedGroundTable(23) = SOKUJI(SectionEndTable1, KTable, HKTable, DepthTable(59) - 1, ImprovedGroundTable(30), ImprovedGroundTable(1))
+        If ImprovedGroundTable(23) > DepthTable(24) Then
+            ImprovedGroundTable(22) = 1
         Else
-            KFactors(22) = 0
+            ImprovedGroundTable(22) = 0
         End If
 
         ' 下部地盤: the load spreads through the improved layer at θ onto Be × Le.
-        GravityTable(0) = KFactors(0)
-        GravityTable(1) = KFactors(1)
-        GravityTable(2) = 0
-        GravityTable(30) = DepthTable(19)
-        GravityTable(31) = KFactors(5)
-        GravityTable(32) = KFactors(6)
-        GravityTable(33) = DepthTable(22)
-        D1 = Math.Tan(GravityTable(33) * Math.PI / 180)
-        GravityTable(5) = Math.Round(GravityTable(31) + 2 * GravityTable(30) * D1, 3)
-        GravityTable(6) = Math.Round(GravityTable(32) + 2 * GravityTable(30) * D1, 3)
-        GravityTable(26) = Math.Round(GravityTable(1) * GravityTable(31) * GravityTable(32) / (GravityTable(5) * GravityTable(6)), 3)
+        LowerGroundTable(0) = ImprovedGroundTable(0)
+        LowerGroundTable(1) = ImprovedGroundTable(1)
+        LowerGroundTable(2) = 0
+        LowerGroundTable(30) = DepthTable(19)
+        LowerGroundTable(31) = ImprovedGroundTable(5)
+        LowerGroundTable(32) = ImprovedGroundTable(6)
+        LowerGroundTable(33) = DepthTable(22)
+        D1 = Math.Tan(LowerGroundTable(33) * Math.PI / 180)
+        LowerGroundTable(5) = Math.Round(LowerGroundTable(31) + 2 * LowerGroundTable(30) * D1, 3)
+        LowerGroundTable(6) = Math.Round(LowerGroundTable(32) + 2 * LowerGroundTable(30) * D1, 3)
+        LowerGroundTable(26) = Math.Round(LowerGroundTable(1) * LowerGroundTable(31) * LowerGroundTable(32) / (LowerGroundTable(5) * LowerGroundTable(6)), 3)
         D2 = 0
         For I = 0 To DepthTable(55)
             D2 = D2 + GapTable(I, 4)
         Next
-        GravityTable(34) = Math.Round(D2, 3)
-        GravityTable(27) = GravityTable(34)
-        GravityTable(29) = Math.Round(GravityTable(26) + GravityTable(27), 3)
+        LowerGroundTable(34) = Math.Round(D2, 3)
+        LowerGroundTable(27) = LowerGroundTable(34)
+        LowerGroundTable(29) = Math.Round(LowerGroundTable(26) + LowerGroundTable(27), 3)
 
         ' The lower ground is the first layer below the improvement: KTable row 1, which is the
         ' original layer K whose bottom lies below H.
@@ -78,38 +78,38 @@ Partial Public Class Form9
             K = K + 1
         Loop
         If UTable(K) = 1 Then
-            GravityTable(28) = 1
+            LowerGroundTable(28) = 1
         Else
-            GravityTable(28) = 0.55
+            LowerGroundTable(28) = 0.55
         End If
-        GravityTable(10) = KTable(1, 1)
-        GravityTable(11) = KTable(1, 2)
-        GravityTable(12) = KTable(1, 3)
-        GravityTable(13) = DepthTable(30)
-        Call SIZIRYOKU(GravityTable, 28, 35)
-        If GravityTable(29) > GravityTable(4) Then
-            GravityTable(21) = 1
+        LowerGroundTable(10) = KTable(1, 1)
+        LowerGroundTable(11) = KTable(1, 2)
+        LowerGroundTable(12) = KTable(1, 3)
+        LowerGroundTable(13) = DepthTable(30)
+        Call SIZIRYOKU(LowerGroundTable, 28, 35)
+        If LowerGroundTable(29) > LowerGroundTable(4) Then
+            LowerGroundTable(21) = 1
         Else
-            GravityTable(21) = 0
+            LowerGroundTable(21) = 0
         End If
 
         ' パンチング破壊 (地盤改良 only): Qap = 2·C·H·(B'+L')/(B'·L')/Fsp + qa
         If DepthTable(1) = 2 Then
-            GravityTable(40) = KFactors(1)
-            GravityTable(41) = DepthTable(25)
-            GravityTable(42) = KFactors(5)
-            GravityTable(43) = KFactors(6)
-            GravityTable(44) = DepthTable(20)
-            GravityTable(45) = Math.Round(GravityTable(44) / 2, 3)
-            GravityTable(46) = DepthTable(19)
-            GravityTable(47) = Math.Round(2 * GravityTable(45) * GravityTable(46) * (GravityTable(42) + GravityTable(43)) / (GravityTable(42) * GravityTable(43)), 3)
-            GravityTable(51) = Math.Round(GravityTable(47) / GravityTable(41), 3)
-            GravityTable(48) = GravityTable(4)
-            GravityTable(49) = Math.Round(GravityTable(51) + GravityTable(48), 3)
-            If GravityTable(40) > GravityTable(49) Then
-                GravityTable(50) = 1
+            LowerGroundTable(40) = ImprovedGroundTable(1)
+            LowerGroundTable(41) = DepthTable(25)
+            LowerGroundTable(42) = ImprovedGroundTable(5)
+            LowerGroundTable(43) = ImprovedGroundTable(6)
+            LowerGroundTable(44) = DepthTable(20)
+            LowerGroundTable(45) = Math.Round(LowerGroundTable(44) / 2, 3)
+            LowerGroundTable(46) = DepthTable(19)
+            LowerGroundTable(47) = Math.Round(2 * LowerGroundTable(45) * LowerGroundTable(46) * (LowerGroundTable(42) + LowerGroundTable(43)) / (LowerGroundTable(42) * LowerGroundTable(43)), 3)
+            LowerGroundTable(51) = Math.Round(LowerGroundTable(47) / LowerGroundTable(41), 3)
+            LowerGroundTable(48) = LowerGroundTable(4)
+            LowerGroundTable(49) = Math.Round(LowerGroundTable(51) + LowerGroundTable(48), 3)
+            If LowerGroundTable(40) > LowerGroundTable(49) Then
+                LowerGroundTable(50) = 1
             Else
-                GravityTable(50) = 0
+                LowerGroundTable(50) = 0
             End If
         End If
 
@@ -121,10 +121,10 @@ Partial Public Class Form9
         filenum = FreeFile()
         FileOpen(filenum, Module1.savefile, OpenMode.Random)
         For I = 0 To 49
-            FilePut(filenum, KFactors(I), I + 400)
+            FilePut(filenum, ImprovedGroundTable(I), I + 400)
         Next
         For I = 0 To 65
-            FilePut(filenum, GravityTable(I), I + 450)
+            FilePut(filenum, LowerGroundTable(I), I + 450)
         Next
         J = 720
         For I = 0 To 10
@@ -139,7 +139,7 @@ Partial Public Class Form9
 
     ''' <summary>
     ''' Bearing capacity qu = α·k·C·Nc·Sc·ζc + k·q·Nq·Sq + ½·γ·β·B·Nγ·Sγ and qa = qu / Fs, on a table
-    ''' laid out as ColumnLoads: B and L at 5 and 6, γ, φ, C and Df at 10 to 13, ζc at ZC and the
+    ''' laid out as OriginalGroundTable: B and L at 5 and 6, γ, φ, C and Df at 10 to 13, ζc at ZC and the
     ''' three terms from T1 on.
     ''' </summary>
     Private Sub SIZIRYOKU(ByVal T() As Double, ByVal ZC As Integer, ByVal T1 As Integer)

@@ -85,15 +85,15 @@ Partial Public Class Form9
         Next
         For I = 0 To 49
             J = I + 350
-            FileGet(filenum, ColumnLoads(I), J)
+            FileGet(filenum, OriginalGroundTable(I), J)
         Next
         For I = 0 To 49
             J = I + 400
-            FileGet(filenum, KFactors(I), J)
+            FileGet(filenum, ImprovedGroundTable(I), J)
         Next
         For I = 0 To 65
             J = I + 450
-            FileGet(filenum, GravityTable(I), J)
+            FileGet(filenum, LowerGroundTable(I), J)
         Next
 
         'データ６
@@ -164,36 +164,36 @@ Partial Public Class Form9
         ' "1,234.500" and 0.5 as "0.500".
         TextBox76.Text = Format(DepthTable(8), "###,##0.000")
 
-        TextBox75.Text = Format(ColumnLoads(0), "###,##0.000")
+        TextBox75.Text = Format(OriginalGroundTable(0), "###,##0.000")
         ' BSE2 keeps the formatted string, so the box and the message show the same text.
-        BSE2 = Format(ColumnLoads(1), "###,##0.000")
+        BSE2 = Format(OriginalGroundTable(1), "###,##0.000")
         TextBox78.Text = BSE2
 
-        TextBox79.Text = Format(ColumnLoads(5), "###,##0.000")
-        TextBox77.Text = Format(ColumnLoads(6), "###,##0.000")
-        TextBox71.Text = Format(ColumnLoads(5), "###,##0.000")
-        TextBox70.Text = Format(ColumnLoads(6), "###,##0.000")
-        TextBox73.Text = Format(ColumnLoads(7), "###,##0.000")
-        TextBox74.Text = Format(ColumnLoads(8), "###,##0.000")
-        TextBox72.Text = Format(ColumnLoads(9), "###,##0.000")
-        TextBox66.Text = Format(ColumnLoads(10), "###,##0.0")
-        TextBox65.Text = Format(ColumnLoads(11), "###,##0.00")
-        TextBox68.Text = Format(ColumnLoads(12), "###,##0.000")
-        TextBox69.Text = Format(ColumnLoads(13), "###,##0.0")
-        TextBox67.Text = Format(ColumnLoads(14), "###,##0.000")
-        TextBox61.Text = Format(ColumnLoads(15), "###,##0.000")
-        TextBox60.Text = Format(ColumnLoads(16), "###,##0.000")
-        TextBox63.Text = Format(ColumnLoads(17), "###,##0.000")
-        TextBox64.Text = Format(ColumnLoads(18), "###,##0.000")
-        TextBox62.Text = Format(ColumnLoads(19), "###,##0.000")
-        TextBox58.Text = Format(ColumnLoads(20), "###,##0.000")
-        TextBox57.Text = Format(ColumnLoads(3), "###,##0.000")
-        BSE3 = Format(ColumnLoads(4), "###,##0.000")
+        TextBox79.Text = Format(OriginalGroundTable(5), "###,##0.000")
+        TextBox77.Text = Format(OriginalGroundTable(6), "###,##0.000")
+        TextBox71.Text = Format(OriginalGroundTable(5), "###,##0.000")
+        TextBox70.Text = Format(OriginalGroundTable(6), "###,##0.000")
+        TextBox73.Text = Format(OriginalGroundTable(7), "###,##0.000")
+        TextBox74.Text = Format(OriginalGroundTable(8), "###,##0.000")
+        TextBox72.Text = Format(OriginalGroundTable(9), "###,##0.000")
+        TextBox66.Text = Format(OriginalGroundTable(10), "###,##0.0")
+        TextBox65.Text = Format(OriginalGroundTable(11), "###,##0.00")
+        TextBox68.Text = Format(OriginalGroundTable(12), "###,##0.000")
+        TextBox69.Text = Format(OriginalGroundTable(13), "###,##0.0")
+        TextBox67.Text = Format(OriginalGroundTable(14), "###,##0.000")
+        TextBox61.Text = Format(OriginalGroundTable(15), "###,##0.000")
+        TextBox60.Text = Format(OriginalGroundTable(16), "###,##0.000")
+        TextBox63.Text = Format(OriginalGroundTable(17), "###,##0.000")
+        TextBox64.Text = Format(OriginalGroundTable(18), "###,##0.000")
+        TextBox62.Text = Format(OriginalGroundTable(19), "###,##0.000")
+        TextBox58.Text = Format(OriginalGroundTable(20), "###,##0.000")
+        TextBox57.Text = Format(OriginalGroundTable(3), "###,##0.000")
+        BSE3 = Format(OriginalGroundTable(4), "###,##0.000")
         TextBox59.Text = BSE3
-        ' The verdict comes only from the flag in ColumnLoads(21): zero is OK and any other value
+        ' The verdict comes only from the flag in OriginalGroundTable(21): zero is OK and any other value
         ' is NG. The sign in the message follows the flag, not a comparison of the two numbers
         ' shown.
-        If ColumnLoads(21) = 0.0 Then
+        If OriginalGroundTable(21) = 0.0 Then
 
             TextBox55.Text = "OK"
             RichTextBox1.Text = "  Pmax'=" & BSE2 & " kN/m2" & vbCrLf & "       < Qa = " & BSE3 & " kN/m2"
@@ -208,16 +208,16 @@ Partial Public Class Form9
             RichTextBox1.SelectionColor = Color.Red
         End If
 
-        TextBox51.Text = Format(ColumnLoads(1), "###,##0.000")
+        TextBox51.Text = Format(OriginalGroundTable(1), "###,##0.000")
         TextBox50.Text = Format(DepthTable(12), "###,##0.000")
         TextBox53.Text = Format(DepthTable(13), "###,##0.000")
         ' This gives six decimals without grouping, so 0.0123 shows as "0.012300".
-        BSE4 = Format(ColumnLoads(23), "#0.000000")
+        BSE4 = Format(OriginalGroundTable(23), "#0.000000")
         BSE5 = Format(DepthTable(24), "#0.000")
         TextBox54.Text = BSE4
         TextBox52.Text = BSE5
-        ' ColumnLoads(22) is the settlement flag and is read the same way: zero is OK.
-        If ColumnLoads(22) = 0.0 Then
+        ' OriginalGroundTable(22) is the settlement flag and is read the same way: zero is OK.
+        If OriginalGroundTable(22) = 0.0 Then
             ANS4 = "OK"
             ANS5 = " Se=" & BSE4 & " m < Sea= " & BSE5 & " m"
 
@@ -237,38 +237,38 @@ Partial Public Class Form9
     Private Sub KAIRYOUZIBANVIEW()
         TextBox901.Text = Format(DepthTable(8), "###,##0.000")
 
-        TextBox902.Text = Format(KFactors(0), "###,##0.000")
-        BSE6 = Format(KFactors(1), "###,##0.000")
+        TextBox902.Text = Format(ImprovedGroundTable(0), "###,##0.000")
+        BSE6 = Format(ImprovedGroundTable(1), "###,##0.000")
         TextBox903.Text = BSE6
 
-        TextBox904.Text = Format(KFactors(5), "###,##0.000")
-        TextBox905.Text = Format(KFactors(6), "###,##0.000")
-        ' TextBox3 shows GravityTable(29), the qdn value that is used again in the RichTextBox4
+        TextBox904.Text = Format(ImprovedGroundTable(5), "###,##0.000")
+        TextBox905.Text = Format(ImprovedGroundTable(6), "###,##0.000")
+        ' TextBox3 shows LowerGroundTable(29), the qdn value that is used again in the RichTextBox4
         ' message.
-        BSE7 = Format(GravityTable(29), "###,##0.000")
+        BSE7 = Format(LowerGroundTable(29), "###,##0.000")
         TextBox3.Text = BSE7
-        TextBox30.Text = Format(KFactors(5), "###,##0.000")
-        TextBox29.Text = Format(KFactors(6), "###,##0.000")
-        TextBox32.Text = Format(KFactors(7), "###,##0.000")
-        TextBox33.Text = Format(KFactors(8), "###,##0.000")
-        TextBox31.Text = Format(KFactors(9), "###,##0.000")
-        TextBox35.Text = Format(KFactors(10), "###,##0.0")
-        TextBox34.Text = Format(KFactors(11), "###,##0.00")
-        TextBox37.Text = Format(KFactors(12), "###,##0.000")
-        TextBox38.Text = Format(KFactors(13), "###,##0.000")
-        TextBox36.Text = Format(KFactors(14), "###,##0.000")
-        TextBox40.Text = Format(KFactors(15), "###,##0.000")
-        TextBox39.Text = Format(KFactors(16), "###,##0.000")
-        TextBox42.Text = Format(KFactors(17), "###,##0.000")
-        TextBox43.Text = Format(KFactors(18), "###,##0.000")
-        TextBox41.Text = Format(KFactors(19), "###,##0.000")
-        TextBox45.Text = Format(KFactors(20), "###,##0.000")
-        TextBox44.Text = Format(KFactors(3), "###,##0.000")
-        BSE8 = Format(KFactors(4), "###,##0.000")
+        TextBox30.Text = Format(ImprovedGroundTable(5), "###,##0.000")
+        TextBox29.Text = Format(ImprovedGroundTable(6), "###,##0.000")
+        TextBox32.Text = Format(ImprovedGroundTable(7), "###,##0.000")
+        TextBox33.Text = Format(ImprovedGroundTable(8), "###,##0.000")
+        TextBox31.Text = Format(ImprovedGroundTable(9), "###,##0.000")
+        TextBox35.Text = Format(ImprovedGroundTable(10), "###,##0.0")
+        TextBox34.Text = Format(ImprovedGroundTable(11), "###,##0.00")
+        TextBox37.Text = Format(ImprovedGroundTable(12), "###,##0.000")
+        TextBox38.Text = Format(ImprovedGroundTable(13), "###,##0.000")
+        TextBox36.Text = Format(ImprovedGroundTable(14), "###,##0.000")
+        TextBox40.Text = Format(ImprovedGroundTable(15), "###,##0.000")
+        TextBox39.Text = Format(ImprovedGroundTable(16), "###,##0.000")
+        TextBox42.Text = Format(ImprovedGroundTable(17), "###,##0.000")
+        TextBox43.Text = Format(ImprovedGroundTable(18), "###,##0.000")
+        TextBox41.Text = Format(ImprovedGroundTable(19), "###,##0.000")
+        TextBox45.Text = Format(ImprovedGroundTable(20), "###,##0.000")
+        TextBox44.Text = Format(ImprovedGroundTable(3), "###,##0.000")
+        BSE8 = Format(ImprovedGroundTable(4), "###,##0.000")
         TextBox47.Text = BSE8
-        ' The improved-ground flags are in KFactors(21) and KFactors(22), at the same indexes as
-        ' the original-ground flags in ColumnLoads.
-        If KFactors(21) = 0.0 Then
+        ' The improved-ground flags are in ImprovedGroundTable(21) and ImprovedGroundTable(22), at the same indexes as
+        ' the original-ground flags in OriginalGroundTable.
+        If ImprovedGroundTable(21) = 0.0 Then
             TextBox922.Text = "OK"
             RichTextBox3.Text = "  Pmax'=" & BSE6 & " kN/m2" & vbCrLf & "       < Qa = " & BSE8 & " kN/m2"
             RichTextBox3.SelectAll()
@@ -281,17 +281,17 @@ Partial Public Class Form9
         End If
 
 
-        TextBox46.Text = Format(KFactors(1), "###,##0.000")
+        TextBox46.Text = Format(ImprovedGroundTable(1), "###,##0.000")
 
         TextBox5.Text = Format(DepthTable(12), "###,##0.000")
         TextBox49.Text = Format(DepthTable(13), "###,##0.000")
         ' This gives five decimals, so 0.0123 shows as "0.01230".
-        BSE9 = Format(KFactors(23), "#0.00000")
+        BSE9 = Format(ImprovedGroundTable(23), "#0.00000")
         BSE10 = Format(DepthTable(24), "#0.000")
         TextBox82.Text = BSE9
         TextBox48.Text = BSE10
 
-        If KFactors(22) = 0.0 Then
+        If ImprovedGroundTable(22) = 0.0 Then
             TextBox1.Text = "OK"
 
             RichTextBox5.Text = " Se =" + BSE9 + " m < Sea = " + BSE10 + " m"
@@ -305,31 +305,31 @@ Partial Public Class Form9
             RichTextBox5.SelectionColor = Color.Red
         End If
 
-        TextBox99.Text = Format(GravityTable(5), "###,##0.000")
-        TextBox98.Text = Format(GravityTable(6), "###,##0.000")
-        TextBox101.Text = Format(GravityTable(7), "###,##0.000")
-        TextBox102.Text = Format(GravityTable(8), "###,##0.000")
-        TextBox100.Text = Format(GravityTable(9), "###,##0.000")
-        TextBox94.Text = Format(GravityTable(10), "###,##0.0")
-        TextBox93.Text = Format(GravityTable(11), "###,##0.00")
-        TextBox96.Text = Format(GravityTable(12), "###,##0.000")
-        TextBox97.Text = Format(GravityTable(13), "###,##0.000")
-        TextBox95.Text = Format(GravityTable(14), "###,##0.000")
-        TextBox89.Text = Format(GravityTable(15), "###,##0.000")
-        TextBox88.Text = Format(GravityTable(16), "###,##0.000")
-        TextBox91.Text = Format(GravityTable(17), "###,##0.000")
-        TextBox92.Text = Format(GravityTable(18), "###,##0.000")
-        TextBox90.Text = Format(GravityTable(19), "###,##0.000")
-        TextBox86.Text = Format(GravityTable(20), "###,##0.000")
-        TextBox85.Text = Format(GravityTable(3), "###,##0.000")
+        TextBox99.Text = Format(LowerGroundTable(5), "###,##0.000")
+        TextBox98.Text = Format(LowerGroundTable(6), "###,##0.000")
+        TextBox101.Text = Format(LowerGroundTable(7), "###,##0.000")
+        TextBox102.Text = Format(LowerGroundTable(8), "###,##0.000")
+        TextBox100.Text = Format(LowerGroundTable(9), "###,##0.000")
+        TextBox94.Text = Format(LowerGroundTable(10), "###,##0.0")
+        TextBox93.Text = Format(LowerGroundTable(11), "###,##0.00")
+        TextBox96.Text = Format(LowerGroundTable(12), "###,##0.000")
+        TextBox97.Text = Format(LowerGroundTable(13), "###,##0.000")
+        TextBox95.Text = Format(LowerGroundTable(14), "###,##0.000")
+        TextBox89.Text = Format(LowerGroundTable(15), "###,##0.000")
+        TextBox88.Text = Format(LowerGroundTable(16), "###,##0.000")
+        TextBox91.Text = Format(LowerGroundTable(17), "###,##0.000")
+        TextBox92.Text = Format(LowerGroundTable(18), "###,##0.000")
+        TextBox90.Text = Format(LowerGroundTable(19), "###,##0.000")
+        TextBox86.Text = Format(LowerGroundTable(20), "###,##0.000")
+        TextBox85.Text = Format(LowerGroundTable(3), "###,##0.000")
         ' BSE11 is shared with PUNCHINGVIEW, which overwrites it, so it holds this Qa only until
         ' that routine runs.
-        BSE11 = Format(GravityTable(4), "###,##0.000")
-        BSE7 = Format(GravityTable(29), "###,##0.000")
+        BSE11 = Format(LowerGroundTable(4), "###,##0.000")
+        BSE7 = Format(LowerGroundTable(29), "###,##0.000")
 
         TextBox87.Text = BSE11
-        ' GravityTable(21) is the flag for the qdn check: zero is OK.
-        If GravityTable(21) = 0 Then
+        ' LowerGroundTable(21) is the flag for the qdn check: zero is OK.
+        If LowerGroundTable(21) = 0 Then
             TextBox83.Text = "OK"
             RichTextBox4.Text = "  qdn =" + BSE7 + " kN/m2" + vbCrLf + "       < Qa = " + BSE11 + " kN/m2"
             RichTextBox4.SelectAll()
@@ -345,22 +345,22 @@ Partial Public Class Form9
     Private Sub PUNCHINGVIEW()
 
         ' BSE11 is reused here for the punching Pmax', replacing the Qa text set earlier.
-        BSE11 = Format(GravityTable(40), "###,##0.000")
+        BSE11 = Format(LowerGroundTable(40), "###,##0.000")
 
         TextBox7.Text = BSE11
-        TextBox6.Text = Format(GravityTable(41), "###,##0.000")
-        TextBox9.Text = Format(GravityTable(42), "###,##0.000")
-        TextBox10.Text = Format(GravityTable(43), "###,##0.000")
-        TextBox8.Text = Format(GravityTable(44), "###,##0.000")
-        TextBox11.Text = Format(GravityTable(45), "###,##0.000")
-        TextBox12.Text = Format(GravityTable(46), "###,##0.000")
-        ' TextBox103 shows GravityTable(51), and index 47 is not shown.
-        TextBox103.Text = Format(GravityTable(51), "###,##0.000")
-        TextBox15.Text = Format(GravityTable(48), "###,##0.000")
-        BSE12 = Format(GravityTable(49), "###,##0.000")
+        TextBox6.Text = Format(LowerGroundTable(41), "###,##0.000")
+        TextBox9.Text = Format(LowerGroundTable(42), "###,##0.000")
+        TextBox10.Text = Format(LowerGroundTable(43), "###,##0.000")
+        TextBox8.Text = Format(LowerGroundTable(44), "###,##0.000")
+        TextBox11.Text = Format(LowerGroundTable(45), "###,##0.000")
+        TextBox12.Text = Format(LowerGroundTable(46), "###,##0.000")
+        ' TextBox103 shows LowerGroundTable(51), and index 47 is not shown.
+        TextBox103.Text = Format(LowerGroundTable(51), "###,##0.000")
+        TextBox15.Text = Format(LowerGroundTable(48), "###,##0.000")
+        BSE12 = Format(LowerGroundTable(49), "###,##0.000")
         TextBox16.Text = BSE12
-        ' GravityTable(50) is the punching flag: zero is OK and any other value is NG.
-        If GravityTable(50) = 0.0 Then
+        ' LowerGroundTable(50) is the punching flag: zero is OK and any other value is NG.
+        If LowerGroundTable(50) = 0.0 Then
             TextBox13.Text = "OK"
 
             RichTextBox6.Text = "  Pmax'=" & BSE11 & " kN/m2" & vbCrLf & "       < Qap = " & BSE12 & " kN/m2"

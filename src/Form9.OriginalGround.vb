@@ -73,12 +73,12 @@ Partial Public Class Form9
 
         For I = 0 To 49
             J = I + 400
-            FileGet(filenum, Module1.KFactors(I), J)
+            FileGet(filenum, Module1.ImprovedGroundTable(I), J)
         Next
 
         For I = 0 To 65
             J = I + 450
-            FileGet(filenum, Module1.GravityTable(I), J)
+            FileGet(filenum, Module1.LowerGroundTable(I), J)
         Next
 
         J = 520
@@ -122,51 +122,51 @@ Partial Public Class Form9
         DepthTable(43) = DepthTable(17)
 
 
-        ColumnLoads(0) = DepthTable(41)
-        ColumnLoads(5) = DepthTable(42)
-        ColumnLoads(6) = DepthTable(43)
+        OriginalGroundTable(0) = DepthTable(41)
+        OriginalGroundTable(5) = DepthTable(42)
+        OriginalGroundTable(6) = DepthTable(43)
 
-        ColumnLoads(2) = 0
+        OriginalGroundTable(2) = 0
 
         If UTable(0) = 1 Then
-            ColumnLoads(26) = 1
+            OriginalGroundTable(26) = 1
         Else
-            ColumnLoads(26) = 0.55
+            OriginalGroundTable(26) = 0.55
         End If
 
-        ColumnLoads(1) = Math.Round(ColumnLoads(0) * DepthTable(6) * DepthTable(7) / (ColumnLoads(5) * ColumnLoads(6)), 3)
+        OriginalGroundTable(1) = Math.Round(OriginalGroundTable(0) * DepthTable(6) * DepthTable(7) / (OriginalGroundTable(5) * OriginalGroundTable(6)), 3)
 
-        ColumnLoads(10) = TensionTable(0, 1)
+        OriginalGroundTable(10) = TensionTable(0, 1)
 
-        ColumnLoads(11) = TensionTable(0, 2)
+        OriginalGroundTable(11) = TensionTable(0, 2)
 
-        ColumnLoads(12) = TensionTable(0, 3)
+        OriginalGroundTable(12) = TensionTable(0, 3)
 
-        ColumnLoads(13) = DepthTable(28)
+        OriginalGroundTable(13) = DepthTable(28)
 
-        ' qu and qa of the original ground (ColumnLoads(3) and (4)).
-        Call SIZIRYOKU(ColumnLoads, 26, 27)
+        ' qu and qa of the original ground (OriginalGroundTable(3) and (4)).
+        Call SIZIRYOKU(OriginalGroundTable, 26, 27)
 
         ' The flag is set only when the pressure strictly exceeds the allowable value, so equality
         ' passes.
-        If ColumnLoads(1) > ColumnLoads(4) Then
+        If OriginalGroundTable(1) > OriginalGroundTable(4) Then
 
-            ColumnLoads(21) = 1
+            OriginalGroundTable(21) = 1
         Else
-            ColumnLoads(21) = 0
+            OriginalGroundTable(21) = 0
 
         End If
 
-        ColumnLoads(30) = DepthTable(13) / DepthTable(12)
+        OriginalGroundTable(30) = DepthTable(13) / DepthTable(12)
 
         ' Immediate settlement of the original layers 0 to DepthTable(53), an inclusive bound that
         ' must stay at 10 or below, because the tables hold 11 rows.
-        ColumnLoads(23) = SOKUJI(SectionEndTable, TensionTable, HeightScaleTable, DepthTable(53), ColumnLoads(30), ColumnLoads(1))
+        OriginalGroundTable(23) = SOKUJI(SectionEndTable, TensionTable, HeightScaleTable, DepthTable(53), OriginalGroundTable(30), OriginalGroundTable(1))
 
-        If (ColumnLoads(23) > DepthTable(24)) Then
-            ColumnLoads(22) = 1
+        If (OriginalGroundTable(23) > DepthTable(24)) Then
+            OriginalGroundTable(22) = 1
         Else
-            ColumnLoads(22) = 0
+            OriginalGroundTable(22) = 0
 
         End If
 
@@ -183,11 +183,11 @@ Partial Public Class Form9
         FilePut(filenum, DepthTable(43), 46)
 
 
-        ' The 50 ColumnLoads values fill records 350–399 and end just before KFactors at 400.
+        ' The 50 OriginalGroundTable values fill records 350–399 and end just before ImprovedGroundTable at 400.
         J = 350
 
         For I = 0 To 49
-            FilePut(filenum, ColumnLoads(I), J)
+            FilePut(filenum, OriginalGroundTable(I), J)
             J = J + 1
         Next
 
@@ -200,8 +200,8 @@ Partial Public Class Form9
             Next
         Next
 
-        D1 = ColumnLoads(29)
-        D2 = ColumnLoads(27)
+        D1 = OriginalGroundTable(29)
+        D2 = OriginalGroundTable(27)
 
         J = 70
 

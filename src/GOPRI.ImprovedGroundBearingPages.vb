@@ -230,7 +230,7 @@ Partial Public Class GOPRI
 
             ' The pass or fail result is read from this flag, not compared here. Only 0 means
             ' pass. Any other value prints the failure line in red.
-            If KFactors(21) = 0 Then
+            If ImprovedGroundTable(21) = 0 Then
                 .DrawString("・判定　　qa ≧ Pmax' となるので地盤改良は適当である。", FONTAP, Brushes.Black, LINEX(4), Y5)
             Else
                 .DrawString("・判定　　qa ＜ Pmax' となるので地盤改良を見直す必要がある。", FONTAP, Brushes.Red, LINEX(4), Y5)

@@ -301,9 +301,9 @@ Partial Public Class GOPRI
             .DrawString("・許容即時沈下量 ", FONTAP, Brushes.Black, 184, Y5 + 60)
             .DrawString("Sea ＝ " & PrintLines(27) & " ｍ", FONTAP, Brushes.Black, 350, Y5 + 60, stringFormat03)
             Y5 = Y5 + 92
-            ' The verdict comes from the KFactors(22) flag, not from comparing the two printed
+            ' The verdict comes from the ImprovedGroundTable(22) flag, not from comparing the two printed
             ' values. Any nonzero value prints the failure text in red.
-            If KFactors(22) = 0 Then
+            If ImprovedGroundTable(22) = 0 Then
                 .DrawString("・判定　　Sea ≧ Se で沈下に対しては安全となる。", FONTAP, Brushes.Black, 184, Y5)          ' 判定印字
             Else
                 .DrawString("・判定　　Sea ＜ Se で沈下に対しては不安定で地盤改良等の見直しが必要となる。", FONTAP, Brushes.Red, 184, Y5)          ' 判定印字

@@ -132,17 +132,17 @@ Partial Public Class GOPRI
 
         For I = 0 To 49
             J = I + 350
-            FileGet(filenum, ColumnLoads(I), J)
+            FileGet(filenum, OriginalGroundTable(I), J)
         Next I
 
         For I = 0 To 49
             J = I + 400
-            FileGet(filenum, KFactors(I), J)
+            FileGet(filenum, ImprovedGroundTable(I), J)
         Next I
 
         For I = 0 To 65
             J = I + 450
-            FileGet(filenum, GravityTable(I), J)
+            FileGet(filenum, LowerGroundTable(I), J)
         Next I
 
         J = 520
@@ -287,23 +287,23 @@ Partial Public Class GOPRI
             J = J + 1
         Next I
 
-        ' ColumnLoads(I) is record 350 + I, so index 17 goes to entry 367.
-        PrintLines(367) = Format(ColumnLoads(17), "##0.0")
-        PrintLines(368) = Format(ColumnLoads(18), "##0.0")
-        PrintLines(369) = Format(ColumnLoads(19), "##0.0")
-        PrintLines(373) = Format(ColumnLoads(23), "##0.00000")
+        ' OriginalGroundTable(I) is record 350 + I, so index 17 goes to entry 367.
+        PrintLines(367) = Format(OriginalGroundTable(17), "##0.0")
+        PrintLines(368) = Format(OriginalGroundTable(18), "##0.0")
+        PrintLines(369) = Format(OriginalGroundTable(19), "##0.0")
+        PrintLines(373) = Format(OriginalGroundTable(23), "##0.00000")
 
-        ' KFactors(I) is record 400 + I.
-        PrintLines(417) = Format(KFactors(17), "##0.0")
-        PrintLines(418) = Format(KFactors(18), "##0.0")
-        PrintLines(419) = Format(KFactors(19), "##0.0")
-        PrintLines(423) = Format(KFactors(23), "##0.00000")
+        ' ImprovedGroundTable(I) is record 400 + I.
+        PrintLines(417) = Format(ImprovedGroundTable(17), "##0.0")
+        PrintLines(418) = Format(ImprovedGroundTable(18), "##0.0")
+        PrintLines(419) = Format(ImprovedGroundTable(19), "##0.0")
+        PrintLines(423) = Format(ImprovedGroundTable(23), "##0.00000")
 
-        ' GravityTable(I) is record 450 + I.
-        PrintLines(467) = Format(GravityTable(17), "##0.0")
-        PrintLines(468) = Format(GravityTable(18), "##0.0")
-        PrintLines(469) = Format(GravityTable(19), "##0.0")
-        PrintLines(473) = Format(GravityTable(23), "##0.00000")
+        ' LowerGroundTable(I) is record 450 + I.
+        PrintLines(467) = Format(LowerGroundTable(17), "##0.0")
+        PrintLines(468) = Format(LowerGroundTable(18), "##0.0")
+        PrintLines(469) = Format(LowerGroundTable(19), "##0.0")
+        PrintLines(473) = Format(LowerGroundTable(23), "##0.00000")
 
         PLANXMIN = 0
         PLANYMIN = 0

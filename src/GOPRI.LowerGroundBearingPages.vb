@@ -223,10 +223,10 @@ Partial Public Class GOPRI
         g.DrawString("qdn ＝ " & PrintLines(479) & " kN/㎡", FONTAP, Brushes.Black, LINEX(4) + LINE3, Y5 + 80)
         Y5 = Y5 + 112
 
-        ' The verdict is not recomputed from qa and qdn here; it depends only on GravityTable(21).
+        ' The verdict is not recomputed from qa and qdn here; it depends only on LowerGroundTable(21).
         ' A value of 0 prints the adequate text in black, and any other value prints the revision
         ' text in red.
-        If GravityTable(21) = 0 Then
+        If LowerGroundTable(21) = 0 Then
             g.DrawString("・判定　　qa ≧ qdn となるので地盤改良は適当である。", FONTAP, Brushes.Black, LINEX(4), Y5)
         Else
             g.DrawString("・判定　　qa ＜ qdn となるので地盤改良を見直す必要がある。", FONTAP, Brushes.Red, LINEX(4), Y5)

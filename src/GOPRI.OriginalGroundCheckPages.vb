@@ -62,10 +62,10 @@ Partial Public Class GOPRI
         g.DrawString("Pmax' ＝ " & PrintLines(351) & " kN/㎡", FONTAP, Brushes.Black, LINEX(4) + LINE3, Y5 + 80)
 
         Y5 = Y5 + 112
-        ' The verdict text and its colour follow the ColumnLoads(21) flag, not a comparison of the
+        ' The verdict text and its colour follow the OriginalGroundTable(21) flag, not a comparison of the
         ' printed qa and Pmax' strings, so the flag and PrintLines(354)/(351) must be set
         ' together.
-        If ColumnLoads(21) = 0 Then
+        If OriginalGroundTable(21) = 0 Then
             g.DrawString("・判定　　qa ≧ Pmax' となるので地盤改良等は不要となる。", FONTAP, Brushes.Black, LINEX(4), Y5)
         Else
             g.DrawString("・判定　　qa ＜ Pmax' となるので地盤改良等が必要となる。", FONTAP, Brushes.Red, LINEX(4), Y5)

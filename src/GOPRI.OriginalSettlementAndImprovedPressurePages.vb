@@ -182,7 +182,7 @@ Partial Public Class GOPRI
         Y5 = Y5 + 92
         ' Zero prints the pass wording. Any other value prints the fail wording in red. The
         ' comparison between Sea and Se is not made here.
-        If ColumnLoads(22) = 0 Then
+        If OriginalGroundTable(22) = 0 Then
             g.DrawString("・判定" & "　　" & "Sea ≧ Se で沈下に対しては安全となる。", FONTAP, Brushes.Black, 116 + 68, Y5)
         Else
             g.DrawString("・判定" & "　　" & "Sea ＜ Se で沈下に対しては不安定で地盤改良等が必要となる。", FONTAP, Brushes.Red, 116 + 68, Y5)

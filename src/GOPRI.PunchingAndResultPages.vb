@@ -135,10 +135,10 @@ Partial Public Class GOPRI
             .DrawString("・敷鉄板下面の接地圧", FONTAP, Brushes.Black, 184, Y5 + 60)
             .DrawString("Pmax' ＝ " & PrintLines(490) & " kN/㎡", FONTAP, Brushes.Black, 184 + LINE3, Y5 + 60)
             Y5 = Y5 + 84
-            ' Zero in GravityTable(50) means the punching check passed, and any other value prints
+            ' Zero in LowerGroundTable(50) means the punching check passed, and any other value prints
             ' the red failure text. The summary page reads the same flag, so both pages always
             ' agree.
-            If GravityTable(50) = 0 Then
+            If LowerGroundTable(50) = 0 Then
                 .DrawString("・判定　　Qap ≧ Pmax' でパンチング破壊に対しては安全となる。", FONTAP, Brushes.Black, 184, Y5)
             Else
                 .DrawString("・判定　　Qap ＜ Pmax' でパンチング破壊に対しては不安定で地盤改良等の変更が", FONTAP, Brushes.Red, 184, Y5)
@@ -187,9 +187,9 @@ Partial Public Class GOPRI
             Y5 = J1 + J3 * 3
             .DrawString("・敷鉄板下面の接地圧  " & "Pmax' ＝ " & PrintLines(351) & " kN/㎡", FONTAP, Brushes.Black, LINEX(4), Y5)
             Y5 = J1 + J3 * 4
-            ' Zero in ColumnLoads(21) means original-ground bearing passed, and any other value
+            ' Zero in OriginalGroundTable(21) means original-ground bearing passed, and any other value
             ' prints in red.
-            If ColumnLoads(21) = 0 Then
+            If OriginalGroundTable(21) = 0 Then
                 .DrawString("・判定　　qa ≧ Pmax' となるので地盤改良等は不要となる。", FONTAP, Brushes.Black, LINEX(4), Y5)
             Else
                 .DrawString("・判定　　qa ＜ Pmax' となるので地盤改良等が必要となる。", FONTAP, Brushes.Red, LINEX(4), Y5)
@@ -204,7 +204,7 @@ Partial Public Class GOPRI
             ' improved-ground settlement checks.
             .DrawString("・許容即時沈下量   " & " Sea ＝  " & PrintLines(27) & " ｍ", FONTAP, Brushes.Black, LINEX(4), Y5)
             Y5 = J1 + J3 * 8
-            If ColumnLoads(22) = 0 Then
+            If OriginalGroundTable(22) = 0 Then
                 .DrawString("・判定　　Sea ≧ Se で沈下に対しては安全となる。", FONTAP, Brushes.Black, LINEX(4), Y5)
             Else
                 .DrawString("・判定　　Sea ＜ Se で沈下に対しては不安定で地盤改良等が必要となる。", FONTAP, Brushes.Red, LINEX(4), Y5)
@@ -218,9 +218,9 @@ Partial Public Class GOPRI
                 Y5 = J1 + J3 * 11
                 .DrawString("・敷鉄板下面の接地圧   " & "Pmax' ＝  " & PrintLines(401) & " kN/㎡", FONTAP, Brushes.Black, LINEX(4), Y5)
                 Y5 = J1 + J3 * 12
-                ' Zero in KFactors(21) means improved-ground bearing passed, and any other value
+                ' Zero in ImprovedGroundTable(21) means improved-ground bearing passed, and any other value
                 ' prints in red.
-                If KFactors(21) = 0 Then
+                If ImprovedGroundTable(21) = 0 Then
                     .DrawString("・判定　　qa ≧ Pmax' となるので地盤改良は適当である。", FONTAP, Brushes.Black, LINEX(4), Y5)
                 Else
                     .DrawString("・判定　　qa ＜ Pmax' となるので地盤改良を見直す必要がある。", FONTAP, Brushes.Red, LINEX(4), Y5)
@@ -234,9 +234,9 @@ Partial Public Class GOPRI
                 Y5 = J1 + J3 * 15
                 .DrawString("・下部地盤に作用する接地圧  qdn ＝ " & PrintLines(479) & " kN/㎡", FONTAP, Brushes.Black, LINEX(4), Y5)
                 Y5 = J1 + J3 * 16
-                ' Zero in GravityTable(21) means lower-ground bearing passed, and any other value
+                ' Zero in LowerGroundTable(21) means lower-ground bearing passed, and any other value
                 ' prints in red.
-                If GravityTable(21) = 0 Then
+                If LowerGroundTable(21) = 0 Then
                     .DrawString("・判定　　qa ≧ qdn となるので地盤改良は適当である。", FONTAP, Brushes.Black, LINEX(4), Y5)
                 Else
                     .DrawString("・判定　　qa ＜ qdn となるので地盤改良等を見直す必要がある。", FONTAP, Brushes.Red, LINEX(4), Y5)
@@ -249,9 +249,9 @@ Partial Public Class GOPRI
                 Y5 = J1 + J3 * 19
                 .DrawString("・許容即時沈下量      " & "Sea ＝ " & PrintLines(27) & " ｍ", FONTAP, Brushes.Black, 184, Y5)
                 Y5 = J1 + J3 * 20
-                ' Zero in KFactors(22) means improved-ground settlement passed, and any other
+                ' Zero in ImprovedGroundTable(22) means improved-ground settlement passed, and any other
                 ' value prints in red.
-                If KFactors(22) = 0 Then
+                If ImprovedGroundTable(22) = 0 Then
                     .DrawString("・判定　　Sea ≧ Se で沈下に対しては安全となる。", FONTAP, Brushes.Black, 184, Y5)
                 Else
                     .DrawString("・判定　　Sea ＜ Se で沈下に対しては不安定で地盤改良等が必要となる。", FONTAP, Brushes.Red, 184, Y5)
@@ -270,7 +270,7 @@ Partial Public Class GOPRI
                 Y5 = J1 + J3 * 23
                 .DrawString("・敷鉄板下面の接地圧        " & " Pmax' ＝ " & PrintLines(490) & " kN/㎡", FONTAP, Brushes.Black, 184, Y5)
                 Y5 = J1 + J3 * 24
-                If GravityTable(50) = 0 Then
+                If LowerGroundTable(50) = 0 Then
                     .DrawString("・判定　　Qap ≧ Pmax' でパンチング破壊に対しては安全となる。", FONTAP, Brushes.Black, 184, Y5)
                 Else
                     .DrawString("・判定　　Qap ＜ Pmax' でパンチング破壊に対しては不安定で地盤改良等の変更が", FONTAP, Brushes.Red, 184, Y5)

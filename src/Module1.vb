@@ -14,13 +14,13 @@ Module Module1
     ''' all.
     ''' </summary>
     Public TensionTable(11, 6) As Double
-    Public ColumnLoads(49) As Double
+    Public OriginalGroundTable(49) As Double
     Public DepthTensionTable(9, 6) As Double
-    Public GravityTable(65) As Double
+    Public LowerGroundTable(65) As Double
     Public KTable(11, 6) As Double
     Public GapTable(11, 6) As Double
     Public HeightTable(9) As Double
-    Public KFactors(49) As Double
+    Public ImprovedGroundTable(49) As Double
     ''' <summary>
     ''' XCoords and YCoords have the same shape (4 by 41), so one pair of indices addresses a
     ''' matching X and Y.
