@@ -316,7 +316,7 @@ Public Class Form1
                 Do
                     I1 = 0
                     Do
-                        FileGet(filenum, DepthTensionTable(I, I1), J + I1)
+                        FileGet(filenum, LayerInputTable(I, I1), J + I1)
                         I1 = I1 + 1
                     Loop Until I1 > 6
                     J = J + 7
@@ -333,7 +333,7 @@ Public Class Form1
                 Do
                     I1 = 0
                     Do
-                        FileGet(filenum, TensionTable(I, I1), J + I1)
+                        FileGet(filenum, LayerTable(I, I1), J + I1)
                         I1 = I1 + 1
                     Loop Until I1 > 6
                     J = J + 7
@@ -342,7 +342,7 @@ Public Class Form1
                 I = 0
                 Do
                     J = I + 238
-                    FileGet(filenum, HeightScaleTable(I), J)
+                    FileGet(filenum, LayerBottomTable(I), J)
                     I = I + 1
                 Loop Until I > 10
                 J = 250
@@ -350,7 +350,7 @@ Public Class Form1
                 Do
                     I1 = 0
                     Do
-                        FileGet(filenum, KTable(I, I1), J + I1)
+                        FileGet(filenum, ImprovedLayerTable(I, I1), J + I1)
                         I1 = I1 + 1
                     Loop Until I1 > 6
                     J = J + 7
@@ -359,7 +359,7 @@ Public Class Form1
                 I = 0
                 Do
                     J = I + 335
-                    FileGet(filenum, HKTable(I), J)
+                    FileGet(filenum, ImprovedLayerBottomTable(I), J)
                     I = I + 1
                 Loop Until I > 11
                 I = 0
@@ -385,7 +385,7 @@ Public Class Form1
                 Do
                     I1 = 0
                     Do
-                        FileGet(filenum, GapTable(I, I1), J + I1)
+                        FileGet(filenum, LayerInImprovementTable(I, I1), J + I1)
                         I1 = I1 + 1
                     Loop Until I1 > 6
                     J = J + 7
@@ -394,7 +394,7 @@ Public Class Form1
                 I = 0
                 Do
                     J = I + 630
-                    FileGet(filenum, UTable(I), J)
+                    FileGet(filenum, SoilTypeTable(I), J)
                     I = I + 1
                 Loop Until I > 9
                 J = 520
@@ -402,7 +402,7 @@ Public Class Form1
                 Do
                     I1 = 0
                     Do
-                        FileGet(filenum, GapTable(I, I1), J + I1)
+                        FileGet(filenum, LayerInImprovementTable(I, I1), J + I1)
                         I1 = I1 + 1
                     Loop Until I1 > 6
                     J = J + 7
@@ -413,7 +413,7 @@ Public Class Form1
                 Do
                     I1 = 0
                     Do
-                        FileGet(filenum, SectionEndTable(I, I1), J + I1)
+                        FileGet(filenum, SettlementTable(I, I1), J + I1)
                         I1 = I1 + 1
                     Loop Until I1 > 6
                     J = J + 7
@@ -424,7 +424,7 @@ Public Class Form1
                 Do
                     I1 = 0
                     Do
-                        FileGet(filenum, SectionEndTable1(I, I1), J + I1)
+                        FileGet(filenum, ImprovedSettlementTable(I, I1), J + I1)
                         I1 = I1 + 1
                     Loop Until I1 > 6
                     J = J + 7
@@ -673,14 +673,14 @@ Public Class Form1
             FilePut(filenum, GroundWater, 67)
             FilePut(filenum, Improvement, 68)
             ' Two-dimensional tables are stored row by row, seven records per row.
-            ' DepthTensionTable(I, I1) goes to record 70 + 7*I + I1, for example (2, 3) goes to 87
+            ' LayerInputTable(I, I1) goes to record 70 + 7*I + I1, for example (2, 3) goes to 87
             ' and (9, 6) to 139, the last one.
             J = 70
             I = 0
             Do
                 I1 = 0
                 Do
-                    FilePut(filenum, DepthTensionTable(I, I1), J + I1)
+                    FilePut(filenum, LayerInputTable(I, I1), J + I1)
                     I1 = I1 + 1
                 Loop Until I1 > 6
                 J = J + 7
@@ -697,7 +697,7 @@ Public Class Form1
             Do
                 I1 = 0
                 Do
-                    FilePut(filenum, TensionTable(I, I1), J + I1)
+                    FilePut(filenum, LayerTable(I, I1), J + I1)
                     I1 = I1 + 1
                 Loop Until I1 > 6
                 J = J + 7
@@ -706,7 +706,7 @@ Public Class Form1
             I = 0
             Do
                 J = I + 238
-                FilePut(filenum, HeightScaleTable(I), J)
+                FilePut(filenum, LayerBottomTable(I), J)
                 I = I + 1
             Loop Until I > 10
             J = 250
@@ -714,7 +714,7 @@ Public Class Form1
             Do
                 I1 = 0
                 Do
-                    FilePut(filenum, KTable(I, I1), J + I1)
+                    FilePut(filenum, ImprovedLayerTable(I, I1), J + I1)
                     I1 = I1 + 1
                 Loop Until I1 > 6
                 J = J + 7
@@ -723,7 +723,7 @@ Public Class Form1
             I = 0
             Do
                 J = I + 335
-                FilePut(filenum, HKTable(I), J)
+                FilePut(filenum, ImprovedLayerBottomTable(I), J)
                 I = I + 1
             Loop Until I > 11
             I = 0
@@ -749,7 +749,7 @@ Public Class Form1
             Do
                 I1 = 0
                 Do
-                    FilePut(filenum, GapTable(I, I1), J + I1)
+                    FilePut(filenum, LayerInImprovementTable(I, I1), J + I1)
                     I1 = I1 + 1
                 Loop Until I1 > 6
                 J = J + 7
@@ -758,7 +758,7 @@ Public Class Form1
             I = 0
             Do
                 J = I + 630
-                FilePut(filenum, UTable(I), J)
+                FilePut(filenum, SoilTypeTable(I), J)
                 I = I + 1
             Loop Until I > 9
             J = 640
@@ -766,7 +766,7 @@ Public Class Form1
             Do
                 I1 = 0
                 Do
-                    FilePut(filenum, SectionEndTable(I, I1), J + I1)
+                    FilePut(filenum, SettlementTable(I, I1), J + I1)
                     I1 = I1 + 1
                 Loop Until I1 > 6
                 J = J + 7
@@ -777,7 +777,7 @@ Public Class Form1
             Do
                 I1 = 0
                 Do
-                    FilePut(filenum, SectionEndTable1(I, I1), J + I1)
+                    FilePut(filenum, ImprovedSettlementTable(I, I1), J + I1)
                     I1 = I1 + 1
                 Loop Until I1 > 6
                 J = J + 7

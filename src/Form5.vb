@@ -1,8 +1,8 @@
 ''' <summary>
-''' 地盤・安定の条件. Enters the layers (DepthTensionTable, UTable, DepthTable(26)), the water level,
+''' 地盤・安定の条件. Enters the layers (LayerInputTable, SoilTypeTable, DepthTable(26)), the water level,
 ''' the improvement, the embedment lengths and the safety factors, and derives what the
-''' calculation reads: TensionTable, HeightScaleTable, DepthTable(53) and, for 置き換え and
-''' 地盤改良, the improved-ground profile KTable, HKTable, GapTable, DepthTable(55) and (59).
+''' calculation reads: LayerTable, LayerBottomTable, DepthTable(53) and, for 置き換え and
+''' 地盤改良, the improved-ground profile ImprovedLayerTable, ImprovedLayerBottomTable, LayerInImprovementTable, DepthTable(55) and (59).
 ''' </summary>
 Public Class Form5
 
@@ -51,10 +51,10 @@ Public Class Form5
         J = 70
         For I = 0 To 9
             For I1 = 0 To 6
-                FileGet(filenum, DepthTensionTable(I, I1), J)
+                FileGet(filenum, LayerInputTable(I, I1), J)
                 J = J + 1
             Next
-            FileGet(filenum, UTable(I), I + 630)
+            FileGet(filenum, SoilTypeTable(I), I + 630)
         Next
         FileClose(filenum)
 
@@ -65,12 +65,12 @@ Public Class Form5
             TextBox501.Text = Format(DepthTable(26), "0")
         End If
         For I = 0 To DepthTable(26) - 1
-            Layer(I, 0).Text = Format(DepthTensionTable(I, 0), "###,##0.000")
-            Layer(I, 1).Text = Format(UTable(I), "0")
+            Layer(I, 0).Text = Format(LayerInputTable(I, 0), "###,##0.000")
+            Layer(I, 1).Text = Format(SoilTypeTable(I), "0")
             For I1 = 1 To 5
-                Layer(I, I1 + 1).Text = Format(DepthTensionTable(I, I1), "###,##0.000")
+                Layer(I, I1 + 1).Text = Format(LayerInputTable(I, I1), "###,##0.000")
             Next
-            Layer(I, 7).Text = Format(DepthTensionTable(I, 6), "###,###,###,##0")
+            Layer(I, 7).Text = Format(LayerInputTable(I, 6), "###,###,###,##0")
         Next
         For I = 0 To 12
             Boxes(I).Text = Format(DepthTable(Slots(I)), "###,##0.000")
@@ -137,11 +137,11 @@ Public Class Form5
                     Exit Sub
                 End If
                 If I1 = 1 Then
-                    UTable(I) = V
-                    FilePut(filenum, UTable(I), I + 630)
+                    SoilTypeTable(I) = V
+                    FilePut(filenum, SoilTypeTable(I), I + 630)
                 Else
-                    DepthTensionTable(I, I1 - Math.Sign(I1)) = V
-                    FilePut(filenum, DepthTensionTable(I, I1 - Math.Sign(I1)), 70 + 7 * I + I1 - Math.Sign(I1))
+                    LayerInputTable(I, I1 - Math.Sign(I1)) = V
+                    FilePut(filenum, LayerInputTable(I, I1 - Math.Sign(I1)), 70 + 7 * I + I1 - Math.Sign(I1))
                 End If
             Next
         Next
@@ -156,60 +156,60 @@ Public Class Form5
             End If
         Next
 
-        ' ** 計算用の地層 **  TensionTable (T, γ, φ, C, ν, E) and the depth to each layer's bottom.
+        ' ** 計算用の地層 **  LayerTable (T, γ, φ, C, ν, E) and the depth to each layer's bottom.
         For I = 0 To 10
             For I1 = 0 To 6
                 If I >= DepthTable(26) Then
-                    If I < 10 Then DepthTensionTable(I, I1) = 0
-                    TensionTable(I, I1) = 0
+                    If I < 10 Then LayerInputTable(I, I1) = 0
+                    LayerTable(I, I1) = 0
                 ElseIf I1 < 6 Then
-                    TensionTable(I, I1) = DepthTensionTable(I, I1 + Math.Sign(I1 \ 2))
+                    LayerTable(I, I1) = LayerInputTable(I, I1 + Math.Sign(I1 \ 2))
                 End If
             Next
-            If I >= DepthTable(26) And I < 10 Then UTable(I) = 0
-            HeightScaleTable(I) = 0
-            If I < DepthTable(26) Then HeightScaleTable(I) = TensionTable(I, 0) + If(I > 0, HeightScaleTable(I - 1), 0)
+            If I >= DepthTable(26) And I < 10 Then SoilTypeTable(I) = 0
+            LayerBottomTable(I) = 0
+            If I < DepthTable(26) Then LayerBottomTable(I) = LayerTable(I, 0) + If(I > 0, LayerBottomTable(I - 1), 0)
         Next
         DepthTable(53) = DepthTable(26) - 1
 
-        ' ** 改良地盤の地層 **  Row 0 of KTable is the improved layer of thickness H; the original
-        ' layers below H follow. GapTable holds the part of each layer inside H.
-        Array.Clear(KTable, 0, KTable.Length)
-        Array.Clear(HKTable, 0, HKTable.Length)
-        Array.Clear(GapTable, 0, GapTable.Length)
+        ' ** 改良地盤の地層 **  Row 0 of ImprovedLayerTable is the improved layer of thickness H; the original
+        ' layers below H follow. LayerInImprovementTable holds the part of each layer inside H.
+        Array.Clear(ImprovedLayerTable, 0, ImprovedLayerTable.Length)
+        Array.Clear(ImprovedLayerBottomTable, 0, ImprovedLayerBottomTable.Length)
+        Array.Clear(LayerInImprovementTable, 0, LayerInImprovementTable.Length)
         DepthTable(55) = 0
         DepthTable(59) = 0
         If DepthTable(1) = 1 Or DepthTable(1) = 2 Then
-            If DepthTable(19) >= HeightScaleTable(DepthTable(53)) Then
+            If DepthTable(19) >= LayerBottomTable(DepthTable(53)) Then
                 Msg = MsgBox("改良地盤改良厚さは地層の深さ未満で入力です", , "改良地盤改良厚さ入力ミス")
                 FileClose(filenum)
                 Exit Sub
             End If
-            KTable(0, 0) = DepthTable(19)
-            KTable(0, 1) = TensionTable(0, 1)
-            KTable(0, 2) = DepthTable(21)
-            KTable(0, 3) = DepthTable(20) / 2
-            KTable(0, 4) = DepthTable(47)
-            KTable(0, 5) = DepthTable(27)
-            HKTable(0) = DepthTable(19)
+            ImprovedLayerTable(0, 0) = DepthTable(19)
+            ImprovedLayerTable(0, 1) = LayerTable(0, 1)
+            ImprovedLayerTable(0, 2) = DepthTable(21)
+            ImprovedLayerTable(0, 3) = DepthTable(20) / 2
+            ImprovedLayerTable(0, 4) = DepthTable(47)
+            ImprovedLayerTable(0, 5) = DepthTable(27)
+            ImprovedLayerBottomTable(0) = DepthTable(19)
             J = 1
             J1 = 0
             For I = 0 To DepthTable(53)
-                D1 = If(I > 0, HeightScaleTable(I - 1), 0)
+                D1 = If(I > 0, LayerBottomTable(I - 1), 0)
                 If D1 < DepthTable(19) Then
-                    GapTable(J1, 0) = TensionTable(I, 0)
-                    GapTable(J1, 1) = HeightScaleTable(I)
-                    GapTable(J1, 2) = Math.Min(HeightScaleTable(I), DepthTable(19)) - D1
-                    GapTable(J1, 3) = TensionTable(I, 1)
-                    GapTable(J1, 4) = Math.Round(GapTable(J1, 3) * GapTable(J1, 2), 3)
+                    LayerInImprovementTable(J1, 0) = LayerTable(I, 0)
+                    LayerInImprovementTable(J1, 1) = LayerBottomTable(I)
+                    LayerInImprovementTable(J1, 2) = Math.Min(LayerBottomTable(I), DepthTable(19)) - D1
+                    LayerInImprovementTable(J1, 3) = LayerTable(I, 1)
+                    LayerInImprovementTable(J1, 4) = Math.Round(LayerInImprovementTable(J1, 3) * LayerInImprovementTable(J1, 2), 3)
                     J1 = J1 + 1
                 End If
-                If HeightScaleTable(I) > DepthTable(19) Then
-                    KTable(J, 0) = HeightScaleTable(I) - Math.Max(DepthTable(19), D1)
+                If LayerBottomTable(I) > DepthTable(19) Then
+                    ImprovedLayerTable(J, 0) = LayerBottomTable(I) - Math.Max(DepthTable(19), D1)
                     For I1 = 1 To 5
-                        KTable(J, I1) = TensionTable(I, I1)
+                        ImprovedLayerTable(J, I1) = LayerTable(I, I1)
                     Next
-                    HKTable(J) = HeightScaleTable(I)
+                    ImprovedLayerBottomTable(J) = LayerBottomTable(I)
                     J = J + 1
                 End If
             Next
@@ -226,19 +226,19 @@ Public Class Form5
         J = 70
         For I = 0 To 9
             For I1 = 0 To 6
-                FilePut(filenum, DepthTensionTable(I, I1), J)
+                FilePut(filenum, LayerInputTable(I, I1), J)
                 J = J + 1
             Next
-            FilePut(filenum, UTable(I), I + 630)
+            FilePut(filenum, SoilTypeTable(I), I + 630)
         Next
         For I = 0 To 11
             For I1 = 0 To 6
-                If I <= 10 Then FilePut(filenum, TensionTable(I, I1), 160 + 7 * I + I1)
-                FilePut(filenum, KTable(I, I1), 250 + 7 * I + I1)
-                FilePut(filenum, GapTable(I, I1), 520 + 7 * I + I1)
+                If I <= 10 Then FilePut(filenum, LayerTable(I, I1), 160 + 7 * I + I1)
+                FilePut(filenum, ImprovedLayerTable(I, I1), 250 + 7 * I + I1)
+                FilePut(filenum, LayerInImprovementTable(I, I1), 520 + 7 * I + I1)
             Next
-            If I <= 10 Then FilePut(filenum, HeightScaleTable(I), I + 238)
-            FilePut(filenum, HKTable(I), I + 335)
+            If I <= 10 Then FilePut(filenum, LayerBottomTable(I), I + 238)
+            FilePut(filenum, ImprovedLayerBottomTable(I), I + 335)
         Next
 
         If Msg = MsgBoxResult.No Then

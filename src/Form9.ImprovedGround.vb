@@ -3,25 +3,25 @@ Partial Public Class Form9
 
     ''' <summary>
     ''' Checks the improved ground, as GENZIBAN checks the original ground: bearing capacity of the
-    ''' improved layer (ImprovedGroundTable), its immediate settlement (SectionEndTable1), the spread pressure
+    ''' improved layer (ImprovedGroundTable), its immediate settlement (ImprovedSettlementTable), the spread pressure
     ''' qdn on the lower ground and that ground's bearing capacity (LowerGroundTable 1..37), and for
     ''' 地盤改良 the punching check (LowerGroundTable 40..51). Runs after GENZIBAN, whose values
     ''' (DepthTable(41..43) and the tables it read) it uses.
     ''' </summary>
     Private Sub KAIRYOUZIBAN()
 
-        ' The improved-ground profile has up to 12 rows; GENZIBAN reads only 11 and HKTable(0..9).
+        ' The improved-ground profile has up to 12 rows; GENZIBAN reads only 11 and ImprovedLayerBottomTable(0..9).
         filenum = FreeFile()
         FileOpen(filenum, Module1.savefile, OpenMode.Random)
         J = 250
         For I = 0 To 11
             For I1 = 0 To 6
-                FileGet(filenum, Module1.KTable(I, I1), J)
+                FileGet(filenum, Module1.ImprovedLayerTable(I, I1), J)
                 J = J + 1
             Next
         Next
         For I = 0 To 11
-            FileGet(filenum, Module1.HKTable(I), I + 335)
+            FileGet(filenum, Module1.ImprovedLayerBottomTable(I), I + 335)
         Next
         FileClose(filenum)
 
@@ -31,9 +31,9 @@ Partial Public Class Form9
         For Each I In {0, 1, 2, 5, 6, 26}
             ImprovedGroundTable(I) = OriginalGroundTable(I)
         Next
-        ImprovedGroundTable(10) = KTable(0, 1)
-        ImprovedGroundTable(11) = KTable(0, 2)
-        ImprovedGroundTable(12) = KTable(0, 3)
+        ImprovedGroundTable(10) = ImprovedLayerTable(0, 1)
+        ImprovedGroundTable(11) = ImprovedLayerTable(0, 2)
+        ImprovedGroundTable(12) = ImprovedLayerTable(0, 3)
         ImprovedGroundTable(13) = DepthTable(29)
         Call SIZIRYOKU(ImprovedGroundTable, 26, 27)
         If ImprovedGroundTable(1) > ImprovedGroundTable(4) Then
@@ -42,9 +42,9 @@ Partial Public Class Form9
             ImprovedGroundTable(21) = 0
         End If
 
-        ' 改良地盤の即時沈下量: row 0 of KTable is the improved layer, DepthTable(59) the row count.
+        ' 改良地盤の即時沈下量: row 0 of ImprovedLayerTable is the improved layer, DepthTable(59) the row count.
         ImprovedGroundTable(30) = DepthTable(13) / DepthTable(12)
-        ImprovedGroundTable(23) = SOKUJI(SectionEndTable1, KTable, HKTable, DepthTable(59) - 1, ImprovedGroundTable(30), ImprovedGroundTable(1))
+        ImprovedGroundTable(23) = SOKUJI(ImprovedSettlementTable, ImprovedLayerTable, ImprovedLayerBottomTable, DepthTable(59) - 1, ImprovedGroundTable(30), ImprovedGroundTable(1))
         If ImprovedGroundTable(23) > DepthTable(24) Then
             ImprovedGroundTable(22) = 1
         Else
@@ -65,26 +65,26 @@ Partial Public Class Form9
         LowerGroundTable(26) = Math.Round(LowerGroundTable(1) * LowerGroundTable(31) * LowerGroundTable(32) / (LowerGroundTable(5) * LowerGroundTable(6)), 3)
         D2 = 0
         For I = 0 To DepthTable(55)
-            D2 = D2 + GapTable(I, 4)
+            D2 = D2 + LayerInImprovementTable(I, 4)
         Next
         LowerGroundTable(34) = Math.Round(D2, 3)
         LowerGroundTable(27) = LowerGroundTable(34)
         LowerGroundTable(29) = Math.Round(LowerGroundTable(26) + LowerGroundTable(27), 3)
 
-        ' The lower ground is the first layer below the improvement: KTable row 1, which is the
+        ' The lower ground is the first layer below the improvement: ImprovedLayerTable row 1, which is the
         ' original layer K whose bottom lies below H.
         Dim K As Integer = 0
-        Do While K < DepthTable(53) And HeightScaleTable(K) <= DepthTable(19)
+        Do While K < DepthTable(53) And LayerBottomTable(K) <= DepthTable(19)
             K = K + 1
         Loop
-        If UTable(K) = 1 Then
+        If SoilTypeTable(K) = 1 Then
             LowerGroundTable(28) = 1
         Else
             LowerGroundTable(28) = 0.55
         End If
-        LowerGroundTable(10) = KTable(1, 1)
-        LowerGroundTable(11) = KTable(1, 2)
-        LowerGroundTable(12) = KTable(1, 3)
+        LowerGroundTable(10) = ImprovedLayerTable(1, 1)
+        LowerGroundTable(11) = ImprovedLayerTable(1, 2)
+        LowerGroundTable(12) = ImprovedLayerTable(1, 3)
         LowerGroundTable(13) = DepthTable(30)
         Call SIZIRYOKU(LowerGroundTable, 28, 35)
         If LowerGroundTable(29) > LowerGroundTable(4) Then
@@ -129,7 +129,7 @@ Partial Public Class Form9
         J = 720
         For I = 0 To 10
             For I1 = 0 To 6
-                FilePut(filenum, SectionEndTable1(I, I1), J)
+                FilePut(filenum, ImprovedSettlementTable(I, I1), J)
                 J = J + 1
             Next
         Next

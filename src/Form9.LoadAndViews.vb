@@ -34,11 +34,11 @@ Partial Public Class Form9
         'データ2 
         J = 70
         ' Two-dimensional tables are read row by row with the column index inner, so the record is
-        ' start + I*7 + I1. For example, DepthTensionTable(2, 3) is record 70 + 14 + 3 = 87, and
+        ' start + I*7 + I1. For example, LayerInputTable(2, 3) is record 70 + 14 + 3 = 87, and
         ' this 10 x 7 block ends at 139.
         For I = 0 To 9
             For I1 = 0 To 6
-                FileGet(filenum, DepthTensionTable(I, I1), J)
+                FileGet(filenum, LayerInputTable(I, I1), J)
                 J = J + 1
             Next
         Next
@@ -51,29 +51,29 @@ Partial Public Class Form9
 
         'データ3
         J = 160
-        ' TensionTable is 11 x 7, in records 160 to 236. The next block starts at 238.
+        ' LayerTable is 11 x 7, in records 160 to 236. The next block starts at 238.
         For I = 0 To 10
             For I1 = 0 To 6
-                FileGet(filenum, TensionTable(I, I1), J)
+                FileGet(filenum, LayerTable(I, I1), J)
                 J = J + 1
             Next
         Next
         ' D1, D2 and D3 copy column 4 of rows 0, 1 and 4, so they must be taken after the
-        ' TensionTable loop has filled them.
-        D1 = TensionTable(0, 4)
-        D2 = TensionTable(1, 4)
-        D3 = TensionTable(4, 4)
+        ' LayerTable loop has filled them.
+        D1 = LayerTable(0, 4)
+        D2 = LayerTable(1, 4)
+        D3 = LayerTable(4, 4)
 
         For I = 0 To 10
             J = I + 238
-            FileGet(filenum, HeightScaleTable(I), J)
+            FileGet(filenum, LayerBottomTable(I), J)
         Next
         'データ4
         J = 250
-        ' KTable is in records 250 to 326. HKTable then starts at 335.
+        ' ImprovedLayerTable is in records 250 to 326. ImprovedLayerBottomTable then starts at 335.
         For I = 0 To 10
             For I1 = 0 To 6
-                FileGet(filenum, KTable(I, I1), J)
+                FileGet(filenum, ImprovedLayerTable(I, I1), J)
                 J = J + 1
             Next
         Next
@@ -81,7 +81,7 @@ Partial Public Class Form9
         'データ5
         For I = 0 To 9
             J = I + 335
-            FileGet(filenum, HKTable(I), J)
+            FileGet(filenum, ImprovedLayerBottomTable(I), J)
         Next
         For I = 0 To 49
             J = I + 350
@@ -98,25 +98,25 @@ Partial Public Class Form9
 
         'データ６
         J = 520
-        ' GapTable has 12 rows, not 11, so it is in records 520 to 603.
+        ' LayerInImprovementTable has 12 rows, not 11, so it is in records 520 to 603.
         For I = 0 To 11
             For I1 = 0 To 6
-                FileGet(filenum, GapTable(I, I1), J)
+                FileGet(filenum, LayerInImprovementTable(I, I1), J)
                 J = J + 1
             Next
         Next
 
         For I = 0 To 9
             J = I + 630
-            FileGet(filenum, UTable(I), J)
+            FileGet(filenum, SoilTypeTable(I), J)
         Next
 
         'データ7
         J = 640
-        ' SectionEndTable is in records 640 to 716 and SectionEndTable1 in records 720 to 796.
+        ' SettlementTable is in records 640 to 716 and ImprovedSettlementTable in records 720 to 796.
         For I = 0 To 10
             For I1 = 0 To 6
-                FileGet(filenum, SectionEndTable(I, I1), J)
+                FileGet(filenum, SettlementTable(I, I1), J)
                 J = J + 1
             Next
         Next
@@ -125,7 +125,7 @@ Partial Public Class Form9
         J = 720
         For I = 0 To 10
             For I1 = 0 To 6
-                FileGet(filenum, SectionEndTable1(I, I1), J)
+                FileGet(filenum, ImprovedSettlementTable(I, I1), J)
                 J = J + 1
             Next
         Next

@@ -31,7 +31,7 @@ Partial Public Class Form9
         J = 70
         For I = 0 To 9
             For I1 = 0 To 6
-                FileGet(filenum, Module1.DepthTensionTable(I, I1), J)
+                FileGet(filenum, Module1.LayerInputTable(I, I1), J)
                 J = J + 1
             Next
         Next
@@ -45,30 +45,30 @@ Partial Public Class Form9
         J = 160
         For I = 0 To 10
             For I1 = 0 To 6
-                FileGet(filenum, Module1.TensionTable(I, I1), J)
+                FileGet(filenum, Module1.LayerTable(I, I1), J)
                 J = J + 1
             Next
         Next
-        D1 = Module1.TensionTable(0, 4)
-        D2 = Module1.TensionTable(1, 4)
-        D3 = Module1.TensionTable(4, 4)
+        D1 = Module1.LayerTable(0, 4)
+        D2 = Module1.LayerTable(1, 4)
+        D3 = Module1.LayerTable(4, 4)
 
         For I = 0 To 10
             J = I + 238
-            FileGet(filenum, Module1.HeightScaleTable(I), J)
+            FileGet(filenum, Module1.LayerBottomTable(I), J)
         Next
 
         J = 250
         For I = 0 To 10
             For I1 = 0 To 6
-                FileGet(filenum, Module1.KTable(I, I1), J)
+                FileGet(filenum, Module1.ImprovedLayerTable(I, I1), J)
                 J = J + 1
             Next
         Next
 
         For I = 0 To 9
             J = I + 335
-            FileGet(filenum, Module1.HKTable(I), J)
+            FileGet(filenum, Module1.ImprovedLayerBottomTable(I), J)
         Next
 
         For I = 0 To 49
@@ -84,21 +84,21 @@ Partial Public Class Form9
         J = 520
         For I = 0 To 11
             For I1 = 0 To 6
-                FileGet(filenum, Module1.GapTable(I, I1), J)
+                FileGet(filenum, Module1.LayerInImprovementTable(I, I1), J)
                 J = J + 1
             Next
         Next
 
         For I = 0 To 9
             J = I + 630
-            FileGet(filenum, Module1.UTable(I), J)
+            FileGet(filenum, Module1.SoilTypeTable(I), J)
         Next
 
         J = 640
 
         For I = 0 To 10
             For I1 = 0 To 6
-                FileGet(filenum, Module1.SectionEndTable(I, I1), J)
+                FileGet(filenum, Module1.SettlementTable(I, I1), J)
                 J = J + 1
             Next
         Next
@@ -108,7 +108,7 @@ Partial Public Class Form9
 
         For I = 0 To 10
             For I1 = 0 To 6
-                FileGet(filenum, Module1.SectionEndTable1(I, I1), J)
+                FileGet(filenum, Module1.ImprovedSettlementTable(I, I1), J)
                 J = J + 1
             Next
         Next
@@ -128,7 +128,7 @@ Partial Public Class Form9
 
         OriginalGroundTable(2) = 0
 
-        If UTable(0) = 1 Then
+        If SoilTypeTable(0) = 1 Then
             OriginalGroundTable(26) = 1
         Else
             OriginalGroundTable(26) = 0.55
@@ -136,11 +136,11 @@ Partial Public Class Form9
 
         OriginalGroundTable(1) = Math.Round(OriginalGroundTable(0) * DepthTable(6) * DepthTable(7) / (OriginalGroundTable(5) * OriginalGroundTable(6)), 3)
 
-        OriginalGroundTable(10) = TensionTable(0, 1)
+        OriginalGroundTable(10) = LayerTable(0, 1)
 
-        OriginalGroundTable(11) = TensionTable(0, 2)
+        OriginalGroundTable(11) = LayerTable(0, 2)
 
-        OriginalGroundTable(12) = TensionTable(0, 3)
+        OriginalGroundTable(12) = LayerTable(0, 3)
 
         OriginalGroundTable(13) = DepthTable(28)
 
@@ -161,7 +161,7 @@ Partial Public Class Form9
 
         ' Immediate settlement of the original layers 0 to DepthTable(53), an inclusive bound that
         ' must stay at 10 or below, because the tables hold 11 rows.
-        OriginalGroundTable(23) = SOKUJI(SectionEndTable, TensionTable, HeightScaleTable, DepthTable(53), OriginalGroundTable(30), OriginalGroundTable(1))
+        OriginalGroundTable(23) = SOKUJI(SettlementTable, LayerTable, LayerBottomTable, DepthTable(53), OriginalGroundTable(30), OriginalGroundTable(1))
 
         If (OriginalGroundTable(23) > DepthTable(24)) Then
             OriginalGroundTable(22) = 1
@@ -195,7 +195,7 @@ Partial Public Class Form9
 
         For I = 0 To 10
             For I1 = 0 To 6
-                FilePut(filenum, SectionEndTable(I, I1), J)
+                FilePut(filenum, SettlementTable(I, I1), J)
                 J = J + 1
             Next
         Next
@@ -207,7 +207,7 @@ Partial Public Class Form9
 
         For I = 0 To 9
             For I1 = 0 To 6
-                FilePut(filenum, DepthTensionTable(I, I1), J)
+                FilePut(filenum, LayerInputTable(I, I1), J)
                 J = J + 1
             Next
         Next
@@ -221,41 +221,41 @@ Partial Public Class Form9
         J = 160
         For I = 0 To 10
             For I1 = 0 To 6
-                FilePut(filenum, TensionTable(I, I1), J)
+                FilePut(filenum, LayerTable(I, I1), J)
                 J = J + 1
             Next
-            D3 = TensionTable(I, 4)
-            D4 = TensionTable(I, 5)
+            D3 = LayerTable(I, 4)
+            D4 = LayerTable(I, 5)
         Next
         J = 238
         For I = 0 To 10
-            FilePut(filenum, HeightScaleTable(I), J)
+            FilePut(filenum, LayerBottomTable(I), J)
             J = J + 1
         Next
 
         J = 250
         For I = 0 To 11
             For I1 = 0 To 6
-                FilePut(filenum, KTable(I, I1), J)
+                FilePut(filenum, ImprovedLayerTable(I, I1), J)
                 J = J + 1
             Next
         Next
         J = 335
         For I = 0 To 11
-            FilePut(filenum, HKTable(I), J)
+            FilePut(filenum, ImprovedLayerBottomTable(I), J)
             J = J + 1
         Next
 
         J = 520
         For I = 0 To 11
             For I1 = 0 To 6
-                FilePut(filenum, GapTable(I, I1), J)
+                FilePut(filenum, LayerInImprovementTable(I, I1), J)
                 J = J + 1
             Next
         Next
         J = 630
         For I = 0 To 9
-            FilePut(filenum, UTable(I), J)
+            FilePut(filenum, SoilTypeTable(I), J)
             J = J + 1
         Next
 

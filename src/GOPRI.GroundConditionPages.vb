@@ -90,7 +90,7 @@ Partial Public Class GOPRI
                 ' Thickness uses the rule at LINEX(3), the end of column 2.
                 .DrawString(PrintLines(J6), FONTAP, Brushes.Black, LINEX(3) - 4, J5, stringFormat02)
 
-                If UTable(I - 1) = 1 Then
+                If SoilTypeTable(I - 1) = 1 Then
                     .DrawString("砂質土", FONTAP, Brushes.Black, BreakPoints(3), J5, stringFormat01)
                 Else
                     .DrawString("粘性土", FONTAP, Brushes.Black, BreakPoints(3), J5, stringFormat01)

@@ -88,7 +88,7 @@ Partial Public Class GOPRI
         For I = 0 To 9
             For I1 = 0 To 6
                 ' Stored row by row, seven records per row. The 10 rows fill records 70 to 139.
-                FileGet(filenum, DepthTensionTable(I, I1), J)
+                FileGet(filenum, LayerInputTable(I, I1), J)
                 J = J + 1
             Next I1
         Next I
@@ -102,32 +102,32 @@ Partial Public Class GOPRI
         For I = 0 To 10
             For I1 = 0 To 6
                 ' Eleven rows of seven fill records 160 to 236.
-                FileGet(filenum, TensionTable(I, I1), J)
+                FileGet(filenum, LayerTable(I, I1), J)
                 J = J + 1
             Next I1
         Next I
 
-        D1 = TensionTable(0, 4)
-        D2 = TensionTable(1, 4)
-        D3 = TensionTable(4, 4)
+        D1 = LayerTable(0, 4)
+        D2 = LayerTable(1, 4)
+        D3 = LayerTable(4, 4)
 
         For I = 0 To 10
             J = I + 238
-            FileGet(filenum, HeightScaleTable(I), J)
+            FileGet(filenum, LayerBottomTable(I), J)
         Next I
 
         J = 250
         For I = 0 To 11
             For I1 = 0 To 6
                 ' Twelve rows of seven fill records 250 to 333.
-                FileGet(filenum, KTable(I, I1), J)
+                FileGet(filenum, ImprovedLayerTable(I, I1), J)
                 J = J + 1
             Next I1
         Next I
 
         For I = 0 To 11
             J = I + 335
-            FileGet(filenum, HKTable(I), J)
+            FileGet(filenum, ImprovedLayerBottomTable(I), J)
         Next I
 
         For I = 0 To 49
@@ -149,34 +149,34 @@ Partial Public Class GOPRI
         For I = 0 To 11
             For I1 = 0 To 6
                 ' Twelve rows of seven fill records 520 to 603.
-                FileGet(filenum, GapTable(I, I1), J)
+                FileGet(filenum, LayerInImprovementTable(I, I1), J)
                 J = J + 1
             Next I1
         Next I
 
         For I = 0 To 9
             J = I + 630
-            FileGet(filenum, UTable(I), J)
+            FileGet(filenum, SoilTypeTable(I), J)
         Next I
 
         J = 640
         For I = 0 To 10
             For I1 = 0 To 6
                 ' Eleven rows of seven fill records 640 to 716.
-                FileGet(filenum, SectionEndTable(I, I1), J)
+                FileGet(filenum, SettlementTable(I, I1), J)
                 J = J + 1
             Next I1
         Next I
 
-        D1 = SectionEndTable(0, 1)
-        D1 = SectionEndTable(0, 2)
+        D1 = SettlementTable(0, 1)
+        D1 = SettlementTable(0, 2)
 
         J = 720
         For I = 0 To 10
             For I1 = 0 To 6
                 ' Eleven rows of seven fill records 720 to 796. Record 800, read next, lies past
                 ' this block.
-                FileGet(filenum, SectionEndTable1(I, I1), J)
+                FileGet(filenum, ImprovedSettlementTable(I, I1), J)
                 J = J + 1
             Next I1
         Next I
@@ -216,39 +216,39 @@ Partial Public Class GOPRI
         ' Steps of 7 from 70 to 133 give 10 rows, matching J from 0 to 9. The last row writes
         ' entries 133 to 139.
         For I = 70 To 133 Step 7
-            PrintLines(I) = Format(DepthTensionTable(J, 0), "##0.000")
-            PrintLines(I + 1) = Format(DepthTensionTable(J, 1), "##0.00")
-            PrintLines(I + 2) = Format(DepthTensionTable(J, 2), "##0.00")
-            PrintLines(I + 3) = Format(DepthTensionTable(J, 3), "##0.00")
-            PrintLines(I + 4) = Format(DepthTensionTable(J, 4), "##0.00")
-            PrintLines(I + 5) = Format(DepthTensionTable(J, 5), "##0.000")
-            PrintLines(I + 6) = Format(DepthTensionTable(J, 6), "0.000e+00")
+            PrintLines(I) = Format(LayerInputTable(J, 0), "##0.000")
+            PrintLines(I + 1) = Format(LayerInputTable(J, 1), "##0.00")
+            PrintLines(I + 2) = Format(LayerInputTable(J, 2), "##0.00")
+            PrintLines(I + 3) = Format(LayerInputTable(J, 3), "##0.00")
+            PrintLines(I + 4) = Format(LayerInputTable(J, 4), "##0.00")
+            PrintLines(I + 5) = Format(LayerInputTable(J, 5), "##0.000")
+            PrintLines(I + 6) = Format(LayerInputTable(J, 6), "0.000e+00")
             J = J + 1
         Next I
 
         J = 0
         ' Steps of 7 from 160 to 230 give 11 rows. The last row writes entries 230 to 236.
         For I = 160 To 230 Step 7
-            PrintLines(I) = Format(TensionTable(J, 0), "##0.000")
-            PrintLines(I + 1) = Format(TensionTable(J, 1), "##0.00")
-            PrintLines(I + 2) = Format(TensionTable(J, 2), "##0.00")
-            PrintLines(I + 3) = Format(TensionTable(J, 3), "##0.00")
-            PrintLines(I + 4) = Format(TensionTable(J, 4), "##0.000")
-            PrintLines(I + 5) = Format(TensionTable(J, 5), "0.000e+00")
-            PrintLines(I + 6) = Format(TensionTable(J, 6), "###,##0.000")
+            PrintLines(I) = Format(LayerTable(J, 0), "##0.000")
+            PrintLines(I + 1) = Format(LayerTable(J, 1), "##0.00")
+            PrintLines(I + 2) = Format(LayerTable(J, 2), "##0.00")
+            PrintLines(I + 3) = Format(LayerTable(J, 3), "##0.00")
+            PrintLines(I + 4) = Format(LayerTable(J, 4), "##0.000")
+            PrintLines(I + 5) = Format(LayerTable(J, 5), "0.000e+00")
+            PrintLines(I + 6) = Format(LayerTable(J, 6), "###,##0.000")
             J = J + 1
         Next I
 
         J = 0
         ' Steps of 7 from 250 to 327 give 12 rows. The last row writes entries 327 to 333.
         For I = 250 To 327 Step 7
-            PrintLines(I) = Format(KTable(J, 0), "##0.000")
-            PrintLines(I + 1) = Format(KTable(J, 1), "##0.00")
-            PrintLines(I + 2) = Format(KTable(J, 2), "##0.00")
-            PrintLines(I + 3) = Format(KTable(J, 3), "##0.00")
-            PrintLines(I + 4) = Format(KTable(J, 4), "##0.000")
-            PrintLines(I + 5) = Format(KTable(J, 5), "0.000e+00")
-            PrintLines(I + 6) = Format(KTable(J, 6), "###,##0.000")
+            PrintLines(I) = Format(ImprovedLayerTable(J, 0), "##0.000")
+            PrintLines(I + 1) = Format(ImprovedLayerTable(J, 1), "##0.00")
+            PrintLines(I + 2) = Format(ImprovedLayerTable(J, 2), "##0.00")
+            PrintLines(I + 3) = Format(ImprovedLayerTable(J, 3), "##0.00")
+            PrintLines(I + 4) = Format(ImprovedLayerTable(J, 4), "##0.000")
+            PrintLines(I + 5) = Format(ImprovedLayerTable(J, 5), "0.000e+00")
+            PrintLines(I + 6) = Format(ImprovedLayerTable(J, 6), "###,##0.000")
             J = J + 1
         Next I
 
@@ -262,13 +262,13 @@ Partial Public Class GOPRI
         J = 0
         ' Eleven rows, ending at entries 710 to 716.
         For I = 640 To 710 Step 7
-            PrintLines(I) = Format(SectionEndTable(J, 0), "##0.0000")
-            PrintLines(I + 1) = Format(SectionEndTable(J, 1), "##0.0000")
-            PrintLines(I + 2) = Format(SectionEndTable(J, 2), "##0.00000")
-            PrintLines(I + 3) = Format(SectionEndTable(J, 3), "##0.000")
-            PrintLines(I + 4) = Format(SectionEndTable(J, 4), "##0.0000")
-            PrintLines(I + 5) = Format(SectionEndTable(J, 5), "##0.0000")
-            PrintLines(I + 6) = Format(SectionEndTable(J, 6), "##0.0000")
+            PrintLines(I) = Format(SettlementTable(J, 0), "##0.0000")
+            PrintLines(I + 1) = Format(SettlementTable(J, 1), "##0.0000")
+            PrintLines(I + 2) = Format(SettlementTable(J, 2), "##0.00000")
+            PrintLines(I + 3) = Format(SettlementTable(J, 3), "##0.000")
+            PrintLines(I + 4) = Format(SettlementTable(J, 4), "##0.0000")
+            PrintLines(I + 5) = Format(SettlementTable(J, 5), "##0.0000")
+            PrintLines(I + 6) = Format(SettlementTable(J, 6), "##0.0000")
             J = J + 1
         Next I
 
@@ -277,13 +277,13 @@ Partial Public Class GOPRI
         ' Eleven rows, ending at entries 790 to 796. These lie beyond the default loop, so this
         ' loop is their only source.
         For I = 720 To 790 Step 7
-            PrintLines(I) = Format(SectionEndTable1(J, 0), "##0.0000")
-            PrintLines(I + 1) = Format(SectionEndTable1(J, 1), "##0.0000")
-            PrintLines(I + 2) = Format(SectionEndTable1(J, 2), "##0.00000")
-            PrintLines(I + 3) = Format(SectionEndTable1(J, 3), "##0.000")
-            PrintLines(I + 4) = Format(SectionEndTable1(J, 4), "##0.0000")
-            PrintLines(I + 5) = Format(SectionEndTable1(J, 5), "##0.0000")
-            PrintLines(I + 6) = Format(SectionEndTable1(J, 6), "##0.0000")
+            PrintLines(I) = Format(ImprovedSettlementTable(J, 0), "##0.0000")
+            PrintLines(I + 1) = Format(ImprovedSettlementTable(J, 1), "##0.0000")
+            PrintLines(I + 2) = Format(ImprovedSettlementTable(J, 2), "##0.00000")
+            PrintLines(I + 3) = Format(ImprovedSettlementTable(J, 3), "##0.000")
+            PrintLines(I + 4) = Format(ImprovedSettlementTable(J, 4), "##0.0000")
+            PrintLines(I + 5) = Format(ImprovedSettlementTable(J, 5), "##0.0000")
+            PrintLines(I + 6) = Format(ImprovedSettlementTable(J, 6), "##0.0000")
             J = J + 1
         Next I
 

@@ -13,12 +13,12 @@ Module Module1
     ''' Both bounds are inclusive, so this is 12 by 7: rows 0 to 11, columns 0 to 6, 84 cells in
     ''' all.
     ''' </summary>
-    Public TensionTable(11, 6) As Double
+    Public LayerTable(11, 6) As Double
     Public OriginalGroundTable(49) As Double
-    Public DepthTensionTable(9, 6) As Double
+    Public LayerInputTable(9, 6) As Double
     Public LowerGroundTable(65) As Double
-    Public KTable(11, 6) As Double
-    Public GapTable(11, 6) As Double
+    Public ImprovedLayerTable(11, 6) As Double
+    Public LayerInImprovementTable(11, 6) As Double
     Public HeightTable(9) As Double
     Public ImprovedGroundTable(49) As Double
     ''' <summary>
@@ -35,16 +35,16 @@ Module Module1
     Public SectionXTable(2, 40) As Double
     Public WidthTable(1, 40) As Double
     Public SVIEW(20) As Double
-    Public HeightScaleTable(20) As Double
+    Public LayerBottomTable(20) As Double
     Public WidthRatioTable(10) As Double
     Public ZTable(10) As Double
-    Public UTable(50) As Double
-    Public HKTable(20) As Double
+    Public SoilTypeTable(50) As Double
+    Public ImprovedLayerBottomTable(20) As Double
     Public WidthRatioSquared(20) As Double
     Public WidthRatioTotal(20) As Double
     Public DrawWidthTable(40, 10) As Double
-    Public SectionEndTable(10, 6) As Double
-    Public SectionEndTable1(10, 6) As Double
+    Public SettlementTable(10, 6) As Double
+    Public ImprovedSettlementTable(10, 6) As Double
     Public DrawHeightTable(10) As Double
     Public LINEX(40) As Integer
     Public LINEY(40) As Integer

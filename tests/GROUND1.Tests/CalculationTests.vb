@@ -21,7 +21,7 @@ Public Class CalculationTests
         ' Pmax', qa and verdict; Se and verdict; qdn, lower-ground qa and verdict; Qap and verdict; original ground verdict and Se
         Assert.Equal({"36.000", "79.886", "OK", "0.00089", "OK", "37.965", "221.148", "OK", "596.148", "OK", "NG", "0.001800"}, first)
         Assert.Equal({"600.000", "79.886", "NG", "0.01483", "OK", "241.088", "221.148", "NG", "596.148", "NG", "NG", "0.029970"}, heavy)
-        ' Stored where the report reads them: ImprovedGroundTable, LowerGroundTable, SectionEndTable1
+        ' Stored where the report reads them: ImprovedGroundTable, LowerGroundTable, ImprovedSettlementTable
         Assert.Equal(600, Rec(401))
         Assert.Equal(596.148, Rec(499))
         Assert.Equal(1, Rec(500))

@@ -12,11 +12,11 @@ Public Class GroundTests
         ' TW, H, qu, φ, θ, Fs, Sea, Fsp, Df, Df1, Df2, ν, E
         Assert.Equal({1.0, 1.5, 300, 0, 30, 3, 0.05, 1, 0.5, 0.5, 1.5}, Enumerable.Range(21, 13).Where(Function(r) r <> 29 AndAlso r <> 30).Select(Function(r) Rec(r)))
         Assert.Equal({0.25, 50000}, {Rec(50), Rec(30)})
-        ' TensionTable (T, γ, φ, C, ν, E), depth to each bottom, last index
+        ' LayerTable (T, γ, φ, C, ν, E), depth to each bottom, last index
         Assert.Equal({1.0, 16, 0, 30, 0.4, 5000, 0, 5, 18, 30, 0, 0.3, 20000}, Enumerable.Range(160, 13).Select(Function(r) Rec(r)))
         Assert.Equal({1.0, 6, 0}, {Rec(238), Rec(239), Rec(240)})
         Assert.Equal(1, Rec(56))
-        ' KTable: the improved layer, then the sand below H; HKTable; GapTable; rows
+        ' ImprovedLayerTable: the improved layer, then the sand below H; ImprovedLayerBottomTable; LayerInImprovementTable; rows
         Assert.Equal({1.5, 16, 0, 150, 0.25, 50000, 0, 4.5, 18, 30, 0, 0.3, 20000}, Enumerable.Range(250, 13).Select(Function(r) Rec(r)))
         Assert.Equal({1.5, 6}, {Rec(335), Rec(336)})
         Assert.Equal({1.0, 1, 1, 16, 16, 0, 0, 5, 6, 0.5, 18, 9}, Enumerable.Range(520, 12).Select(Function(r) Rec(r)))
