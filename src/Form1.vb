@@ -48,7 +48,7 @@ Public Class Form1
         Folder = CurDir()
         APPATH = Application.StartupPath
         ' This is the working copy in the startup folder. Open copies the chosen file's header and
-        ' RadiusTable records into it, and Save copies it over the chosen file. Only what is in
+        ' RecordTable records into it, and Save copies it over the chosen file. Only what is in
         ' this file at save time is saved.
         savefile = APPATH & "\GROUND1DAT.GRR"
         filenum = FreeFile()
@@ -86,7 +86,7 @@ Public Class Form1
                 Exit Sub
             End If
         End If
-        DepthTable(0) = 1
+        ConditionTable(0) = 1
         Me.Visible = False  'この画面を非表示にする。
         Dim form2 As New Form2
         ' OK opens a new menu and this one closes; キャンセル then いいえ brings this one back.
@@ -184,11 +184,11 @@ Public Class Form1
         TITLE = "GROUND1"
         PONP = Now.ToLongDateString
         ComName = UserID
-        ' RadiusTable(0 to 1100) is cleared so that a new file starts with every data record at
+        ' RecordTable(0 to 1100) is cleared so that a new file starts with every data record at
         ' its default value.
         I = 0
         Do
-            RadiusTable(I) = 0
+            RecordTable(I) = 0
             I = I + 1
         Loop Until I > 1100
 
@@ -202,15 +202,15 @@ Public Class Form1
             filenum = FreeFile()
             filename = SaveFileDialog1.FileName()
             FileOpen(filenum, filename, OpenMode.Random)
-            ' Record layout: 1 is TITLE, 2 is PONP, 3 to 799 hold RadiusTable(0 to 796), 800 to
-            ' 802 hold the user and password values, 803 to 1099 hold RadiusTable at their own
+            ' Record layout: 1 is TITLE, 2 is PONP, 3 to 799 hold RecordTable(0 to 796), 800 to
+            ' 802 hold the user and password values, 803 to 1099 hold RecordTable at their own
             ' index, and 1100 holds FilenameDir.
             FilePut(filenum, TITLE, 1)
             FilePut(filenum, PONP, 2)
             I = 0
             Do
                 J = I + 3
-                FilePut(filenum, RadiusTable(I), J)
+                FilePut(filenum, RecordTable(I), J)
                 I = I + 1
             Loop Until I > 797
             FilePut(filenum, ComName, 800)
@@ -219,7 +219,7 @@ Public Class Form1
             FilePut(filenum, FilenameDir, 1100)
             I = 803
             Do
-                FilePut(filenum, RadiusTable(I), I)
+                FilePut(filenum, RecordTable(I), I)
                 I = I + 1
             Loop Until I > 1099
         End If
@@ -233,7 +233,7 @@ Public Class Form1
         I = 0
         Do
             J = I + 3
-            FilePut(filenum, RadiusTable(I), J)
+            FilePut(filenum, RecordTable(I), J)
             I = I + 1
         Loop Until I > 796
         FilePut(filenum, ComName, 800)
@@ -242,7 +242,7 @@ Public Class Form1
         FilePut(filenum, FilenameDir, 1100)
         I = 803
         Do
-            FilePut(filenum, RadiusTable(I), I)
+            FilePut(filenum, RecordTable(I), I)
             I = I + 1
         Loop Until I > 1099
         FileClose(filenum)
@@ -288,12 +288,12 @@ Public Class Form1
                 I = 0
                 Do
                     J = I + 3
-                    FileGet(filenum, RadiusTable(I), J)
+                    FileGet(filenum, RecordTable(I), J)
                     I = I + 1
                 Loop Until I > 796
                 I = 803
                 Do
-                    FileGet(filenum, RadiusTable(I), I)
+                    FileGet(filenum, RecordTable(I), I)
                     I = I + 1
                 Loop Until I > 1099
                 FileGet(filenum, TITLE, 1)
@@ -302,11 +302,11 @@ Public Class Form1
                 'データ入力の部分ファイルの読み込み
                 I = 0
                 ' The named input tables reread records 3 to 799, which were just loaded into
-                ' RadiusTable, so both views hold the same data. The record numbers used here must
+                ' RecordTable, so both views hold the same data. The record numbers used here must
                 ' match those used in FileA.
                 Do
                     J = I + 3
-                    FileGet(filenum, DepthTable(I), J)
+                    FileGet(filenum, ConditionTable(I), J)
                     I = I + 1
                 Loop Until I > 60
                 FileGet(filenum, GroundWater, 67)
@@ -435,7 +435,7 @@ Public Class Form1
 
                 '書き込み用
                 filenum = FreeFile()
-                ' Only the header and RadiusTable records are copied to the working copy. The
+                ' Only the header and RecordTable records are copied to the working copy. The
                 ' named tables read above share those same record numbers.
                 FileOpen(filenum, savefile, OpenMode.Random)
                 FilePut(filenum, TITLE, 1)
@@ -443,7 +443,7 @@ Public Class Form1
                 I = 0
                 Do
                     J = I + 3
-                    FilePut(filenum, RadiusTable(I), J)
+                    FilePut(filenum, RecordTable(I), J)
                     I = I + 1
                 Loop Until I > 796
                 FilePut(filenum, ComName, 800)
@@ -452,7 +452,7 @@ Public Class Form1
                 FilePut(filenum, FilenameDir, 1100)
                 I = 803
                 Do
-                    FilePut(filenum, RadiusTable(I), I)
+                    FilePut(filenum, RecordTable(I), I)
                     I = I + 1
                 Loop Until I > 1099
 
@@ -605,7 +605,7 @@ Public Class Form1
     End Sub
 
     Private Sub FileA()
-        ' The working copy is read back first so that Save As writes the header and RadiusTable
+        ' The working copy is read back first so that Save As writes the header and RecordTable
         ' records as they are now.
         filenum = FreeFile()
         FileOpen(filenum, savefile, OpenMode.Random)
@@ -620,12 +620,12 @@ Public Class Form1
         I = 0
         Do
             J = I + 3
-            FileGet(filenum, RadiusTable(I), J)
+            FileGet(filenum, RecordTable(I), J)
             I = I + 1
         Loop Until I > 796
         I = 803
         Do
-            FileGet(filenum, RadiusTable(I), I)
+            FileGet(filenum, RecordTable(I), I)
             I = I + 1
         Loop Until I > 1099
         FileClose(filenum)
@@ -652,22 +652,22 @@ Public Class Form1
             I = 0
             Do
                 J = I + 3
-                FilePut(filenum, RadiusTable(I), J)
+                FilePut(filenum, RecordTable(I), J)
                 I = I + 1
             Loop Until I > 796
             I = 803
             Do
-                FilePut(filenum, RadiusTable(I), I)
+                FilePut(filenum, RecordTable(I), I)
                 I = I + 1
             Loop Until I > 1099
             'データ入力部分のデータの書き込み
             I = 0
-            ' These records overlap records 3 to 799, which RadiusTable has just written. Because
-            ' they are written afterwards, their values replace RadiusTable's in the same record
+            ' These records overlap records 3 to 799, which RecordTable has just written. Because
+            ' they are written afterwards, their values replace RecordTable's in the same record
             ' numbers, so keep this order.
             Do
                 J = I + 3
-                FilePut(filenum, DepthTable(I), J)
+                FilePut(filenum, ConditionTable(I), J)
                 I = I + 1
             Loop Until I > 60
             FilePut(filenum, GroundWater, 67)

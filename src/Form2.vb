@@ -9,61 +9,61 @@ Public Class Form2
             FileGet(filenum, PONP, 2)
             Me.Text = "基本データ (" & FilenameDir & ")"
 
-            ' Record layout: 1 holds TITLE, 2 holds PONP, and 3 onward hold DepthTable(n) at
-            ' record n+3. DepthTable(0) to (5), the six groups that OK writes, are read here.
+            ' Record layout: 1 holds TITLE, 2 holds PONP, and 3 onward hold ConditionTable(n) at
+            ' record n+3. ConditionTable(0) to (5), the six groups that OK writes, are read here.
             I = 0
             J = 3
             For I = 0 To 5
                 J = I + 3
-                FileGet(filenum, DepthTable(I), J)
+                FileGet(filenum, ConditionTable(I), J)
             Next I
             FileClose(filenum)
 
             If NEWF <> 999999 Then
                 TextBox201.Text = TITLE
-                If DepthTable(0) = 1 Then
+                If ConditionTable(0) = 1 Then
                     Radio204.Checked = True
-                ElseIf DepthTable(0) = 2 Then
+                ElseIf ConditionTable(0) = 2 Then
                     Radio205.Checked = True
-                ElseIf DepthTable(0) = 3 Then
+                ElseIf ConditionTable(0) = 3 Then
                     Radio206.Checked = True
                     ' Pile drivers (codes 3 and 4) force the crane-load method to 2, the input
                     ' value.
-                    DepthTable(4) = 2
-                ElseIf DepthTable(0) = 4 Then
+                    ConditionTable(4) = 2
+                ElseIf ConditionTable(0) = 4 Then
                     RadioButton6.Checked = True
-                    DepthTable(4) = 2
-                ElseIf DepthTable(0) = 5 Then
+                    ConditionTable(4) = 2
+                ElseIf ConditionTable(0) = 5 Then
                     Radio207.Checked = True
                 End If
 
-                If DepthTable(1) = 1 Then
+                If ConditionTable(1) = 1 Then
                     Radio208.Checked = True
-                ElseIf DepthTable(1) = 3 Then
+                ElseIf ConditionTable(1) = 3 Then
                     Radio209.Checked = True
-                ElseIf DepthTable(1) = 2 Then
+                ElseIf ConditionTable(1) = 2 Then
                     RadioButton11.Checked = True
                 End If
 
-                If DepthTable(2) = 1 Then
+                If ConditionTable(2) = 1 Then
                     Radio210.Checked = True
-                ElseIf DepthTable(2) = 2 Then
+                ElseIf ConditionTable(2) = 2 Then
                     Radio211.Checked = True
                 End If
 
-                If DepthTable(3) = 1 Then
+                If ConditionTable(3) = 1 Then
                     Radio201.Checked = True
-                ElseIf DepthTable(3) = 2 Then
+                ElseIf ConditionTable(3) = 2 Then
                     RadioButton4.Checked = True
                 End If
-                If DepthTable(4) = 1 Then
+                If ConditionTable(4) = 1 Then
                     RadioButton2.Checked = True
-                ElseIf DepthTable(4) = 2 Then
+                ElseIf ConditionTable(4) = 2 Then
                     RadioButton1.Checked = True
                 End If
-                If DepthTable(5) = 1 Then
+                If ConditionTable(5) = 1 Then
                     RadioButton5.Checked = True
-                ElseIf DepthTable(5) = 2 Then
+                ElseIf ConditionTable(5) = 2 Then
                     RadioButton3.Checked = True
                 End If
             End If
@@ -78,49 +78,49 @@ Public Class Form2
         For I = 0 To 3
             ' Only slots 0 to 3 are cleared. If a group has nothing checked, its slot is saved as
             ' 0, while slots 4 and 5 keep their earlier values.
-            DepthTable(I) = 0
+            ConditionTable(I) = 0
         Next
         TITLE = TextBox201.Text
         If Radio204.Checked = True Then
-            DepthTable(0) = 1
+            ConditionTable(0) = 1
         ElseIf Radio205.Checked = True Then
-            DepthTable(0) = 2
+            ConditionTable(0) = 2
         ElseIf Radio206.Checked = True Then
-            DepthTable(0) = 3
+            ConditionTable(0) = 3
         ElseIf RadioButton6.Checked = True Then
-            DepthTable(0) = 4
+            ConditionTable(0) = 4
         ElseIf Radio207.Checked = True Then
-            DepthTable(0) = 5
+            ConditionTable(0) = 5
         End If
 
         If Radio208.Checked = True Then
-            DepthTable(1) = 1
+            ConditionTable(1) = 1
         ElseIf Radio209.Checked = True Then
-            DepthTable(1) = 3
+            ConditionTable(1) = 3
         ElseIf RadioButton11.Checked = True Then
-            DepthTable(1) = 2
+            ConditionTable(1) = 2
         End If
 
         If Radio210.Checked = True Then
-            DepthTable(2) = 1
+            ConditionTable(2) = 1
         ElseIf Radio211.Checked = True Then
-            DepthTable(2) = 2
+            ConditionTable(2) = 2
         End If
 
         If Radio201.Checked = True Then
-            DepthTable(3) = 1
+            ConditionTable(3) = 1
         ElseIf RadioButton4.Checked = True Then
-            DepthTable(3) = 2
+            ConditionTable(3) = 2
         End If
         If RadioButton2.Checked = True Then
-            DepthTable(4) = 1
+            ConditionTable(4) = 1
         ElseIf RadioButton1.Checked = True Then
-            DepthTable(4) = 2
+            ConditionTable(4) = 2
         End If
         If RadioButton5.Checked = True Then
-            DepthTable(5) = 1
+            ConditionTable(5) = 1
         ElseIf RadioButton3.Checked = True Then
-            DepthTable(5) = 2
+            ConditionTable(5) = 2
         End If
         filenum = FreeFile()                           ' ファイル番号取得
         FileOpen(filenum, savefile, OpenMode.Random)
@@ -129,7 +129,7 @@ Public Class Form2
 
         For I = 0 To 5
             J = I + 3
-            FilePut(filenum, DepthTable(I), J)
+            FilePut(filenum, ConditionTable(I), J)
         Next
         FileClose(filenum)
         NEW2 = 9999

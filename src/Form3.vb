@@ -79,14 +79,14 @@ Public Class Form3
         '   ** 計算項目の呼び出し **
         For I = 0 To 60
             J = I + 3
-            FileGet(filenum, DepthTable(I), J)
+            FileGet(filenum, ConditionTable(I), J)
         Next I
 
         FileClose(filenum)
 
         ' ***  トラッククレーン・クローラクレーン・アウトリガー式・履帯式の場合　***
-        Select Case DepthTable(0)
-            ' DepthTable(0) is the machine type 1 to 5. It picks both the figures and the label
+        Select Case ConditionTable(0)
+            ' ConditionTable(0) is the machine type 1 to 5. It picks both the figures and the label
             ' texts. Figures are read from the exe's folder.
             Case 1
                 GRAPPATH1 = Application.StartupPath & "\Fig-1.bmp"
@@ -106,14 +106,14 @@ Public Class Form3
         End Select
 
         ' Type 5 keeps the designer images, since no figure path is set for it.
-        If DepthTable(0) <> 5 Then
+        If ConditionTable(0) <> 5 Then
             PictureBox1.SizeMode = PictureBoxSizeMode.StretchImage
             PictureBox301.SizeMode = PictureBoxSizeMode.StretchImage
             PictureBox1.Image = Image.FromFile(GRAPPATH1.Replace("\", IO.Path.DirectorySeparatorChar))
             PictureBox301.Image = Image.FromFile(GRAPPATH2.Replace("\", IO.Path.DirectorySeparatorChar))
         End If
 
-        Select Case DepthTable(0)
+        Select Case ConditionTable(0)
             Case 1
                 Label402.Text = "クローラ短辺長　　　　Ｂ (m)"
                 Label403.Text = "クローラ長辺長　　　　Ｌ (m)"
@@ -177,44 +177,44 @@ Public Class Form3
         TextBox301.Text = PONP
 
         '   ** 施工機械寸法の指定 **
-        TextBox402.Text = Format(DepthTable(6), "###,##0.000")
-        TextBox403.Text = Format(DepthTable(7), "###,##0.000")
-        TextBox2.Text = Format(DepthTable(31), "###,##0.000")
-        TextBox3.Text = Format(DepthTable(32), "###,##0.000")
-        TextBox4.Text = Format(DepthTable(33), "###,##0.000")
-        TextBox5.Text = Format(DepthTable(34), "###,##0.000")
+        TextBox402.Text = Format(ConditionTable(6), "###,##0.000")
+        TextBox403.Text = Format(ConditionTable(7), "###,##0.000")
+        TextBox2.Text = Format(ConditionTable(31), "###,##0.000")
+        TextBox3.Text = Format(ConditionTable(32), "###,##0.000")
+        TextBox4.Text = Format(ConditionTable(33), "###,##0.000")
+        TextBox5.Text = Format(ConditionTable(34), "###,##0.000")
         ' The total weight is never typed: the box is enabled only while its text is set, then
         ' greyed out.
         TextBox6.BackColor = Color.White
         TextBox6.Enabled = True
-        TextBox6.Text = Format(DepthTable(35), "###,##0.000")
+        TextBox6.Text = Format(ConditionTable(35), "###,##0.000")
         TextBox6.Enabled = False
         TextBox6.BackColor = Color.DarkGray
 
         '   ** 敷鉄板データの指定 **
-        If DepthTable(4) = 1 Then
-            TextBox404.Text = Format(DepthTable(8), "###,##0.000")
+        If ConditionTable(4) = 1 Then
+            TextBox404.Text = Format(ConditionTable(8), "###,##0.000")
             TextBox404.Enabled = False
             TextBox404.BackColor = Color.DarkGray
         Else
             TextBox404.BackColor = Color.White
             TextBox404.Enabled = True
-            TextBox404.Text = Format(DepthTable(8), "###,##0.000")
+            TextBox404.Text = Format(ConditionTable(8), "###,##0.000")
         End If
-        TextBox405.Text = Format(DepthTable(9), "###,##0.000")
-        TextBox406.Text = Format(DepthTable(11), "###,##0.000")
-        TextBox407.Text = Format(DepthTable(12), "###,##0.000")
-        TextBox408.Text = Format(DepthTable(13), "###,##0.000")
+        TextBox405.Text = Format(ConditionTable(9), "###,##0.000")
+        TextBox406.Text = Format(ConditionTable(11), "###,##0.000")
+        TextBox407.Text = Format(ConditionTable(12), "###,##0.000")
+        TextBox408.Text = Format(ConditionTable(13), "###,##0.000")
         ' E is shown without decimals, e.g. 200,000,000.
-        TextBox409.Text = Format(DepthTable(14), "###,###,###,##0")
-        TextBox410.Text = Format(DepthTable(15), "###,##0.000")
+        TextBox409.Text = Format(ConditionTable(14), "###,###,###,##0")
+        TextBox410.Text = Format(ConditionTable(15), "###,##0.000")
 
         '   ** 敷鉄板載荷有効寸法 **
-        TextBox21.Text = Format(DepthTable(16), "###,##0.000")
-        TextBox401.Text = Format(DepthTable(17), "###,##0.000")
-        ' DepthTable(3) = 1 means the area rate and the loaded width and length are derived, so
+        TextBox21.Text = Format(ConditionTable(16), "###,##0.000")
+        TextBox401.Text = Format(ConditionTable(17), "###,##0.000")
+        ' ConditionTable(3) = 1 means the area rate and the loaded width and length are derived, so
         ' their boxes are read-only.
-        If DepthTable(3) = 1 Then
+        If ConditionTable(3) = 1 Then
             TextBox410.BackColor = Color.DarkGray
             TextBox410.ReadOnly = True
             TextBox21.BackColor = Color.DarkGray
@@ -259,7 +259,7 @@ Public Class Form3
         '   ** 施工機械寸法の入力 **
         '   ** ｱｳﾄﾘｶﾞｰﾌﾛｰﾄ短辺長必須入力ｱｳﾄﾘｶﾞｰﾌﾛｰﾄ短辺長 **
         If TextBox402.Text = "" Then
-            Select Case DepthTable(0)
+            Select Case ConditionTable(0)
                 Case 1
                     Msg = MsgBox("クローラ短辺長が未入力です", , "クローラ短辺長入力ミス")
                 Case 2
@@ -276,11 +276,11 @@ Public Class Form3
         End If
         ' The KeyPress filter lets only digits, "." and backspace be typed into this box. A text
         ' that is no number, such as ".", gives 0, which the check below rejects.
-        Double.TryParse(TextBox402.Text, DepthTable(6))
+        Double.TryParse(TextBox402.Text, ConditionTable(6))
         ' B and L are divisors in the ground pressure below, so zero is rejected along with
         ' negatives.
-        If DepthTable(6) <= 0 Then
-            Select Case DepthTable(0)
+        If ConditionTable(6) <= 0 Then
+            Select Case ConditionTable(0)
                 Case 1
                     Msg = MsgBox("クローラ短辺長は+で入力です", , "クローラ短辺長入力ミス")
                 Case 2
@@ -297,8 +297,8 @@ Public Class Form3
             Exit Sub
         End If
         '   ** ｱｳﾄﾘｶﾞｰﾌﾛｰﾄ短辺長任意入力確認入力ｱｳﾄﾘｶﾞｰﾌﾛｰﾄ短辺長 **
-        If DepthTable(6) > 2 Then
-            Select Case DepthTable(0)
+        If ConditionTable(6) > 2 Then
+            Select Case ConditionTable(0)
                 Case 1
                     Msg = MsgBox("クローラ短辺長はが２ｍ以上ですが修正しますか？", vbYesNo, _
                         "クローラ短辺長の確認")
@@ -321,13 +321,13 @@ Public Class Form3
             End If
         End If
 
-        '   ** DepthTable(6) save file **
-        FilePut(filenum, DepthTable(6), 9)
+        '   ** ConditionTable(6) save file **
+        FilePut(filenum, ConditionTable(6), 9)
 
 
         '   ** ｱｳﾄﾘｶﾞｰﾌﾛｰﾄ長辺長必須入力ｱｳﾄﾘｶﾞｰﾌﾛｰﾄ長辺長 **
         If TextBox403.Text = "" Then
-            Select Case DepthTable(0)
+            Select Case ConditionTable(0)
                 Case 1
                     Msg = MsgBox("クローラ長辺長が未入力です", , "クローラ長辺長入力ミス")
                 Case 2
@@ -342,9 +342,9 @@ Public Class Form3
             FileClose(filenum)
             Exit Sub
         End If
-        Double.TryParse(TextBox403.Text, DepthTable(7))
-        If DepthTable(7) <= 0 Then
-            Select Case DepthTable(0)
+        Double.TryParse(TextBox403.Text, ConditionTable(7))
+        If ConditionTable(7) <= 0 Then
+            Select Case ConditionTable(0)
                 Case 1
                     Msg = MsgBox("クローラ長辺長は+で入力です", , "クローラ長辺長入力ミス")
                 Case 2
@@ -360,8 +360,8 @@ Public Class Form3
             Exit Sub
         End If
         ' A long side over 12 m asks for confirmation, like the 2 m check on the short side.
-        If DepthTable(7) > 12 Then
-            Select Case DepthTable(0)
+        If ConditionTable(7) > 12 Then
+            Select Case ConditionTable(0)
                 Case 1
                     Msg = MsgBox("クローラ長辺長はが12ｍ以上ですが修正しますか？", vbYesNo, _
                         "クローラ長辺長の確認")
@@ -384,12 +384,12 @@ Public Class Form3
             End If
         End If
 
-        '   ** DepthTable(7) save file **
-        FilePut(filenum, DepthTable(7), 10)
+        '   ** ConditionTable(7) save file **
+        FilePut(filenum, ConditionTable(7), 10)
 
         '   ** ｸﾚｰﾝ自重必須入力クレーン自重 **
         If TextBox2.Text = "" Then
-            Select Case DepthTable(0)
+            Select Case ConditionTable(0)
                 Case 1
                     Msg = MsgBox("クレーン自重が未入力です", , "クレーン自重入力ミス")
                 Case 2
@@ -404,9 +404,9 @@ Public Class Form3
             FileClose(filenum)
             Exit Sub
         End If
-        Double.TryParse(TextBox2.Text, DepthTable(31))
-        If DepthTable(31) <= 0 Then
-            Select Case DepthTable(0)
+        Double.TryParse(TextBox2.Text, ConditionTable(31))
+        If ConditionTable(31) <= 0 Then
+            Select Case ConditionTable(0)
                 Case 1
                     Msg = MsgBox("クレーン自重は+で入力です", , "クレーン自重入力ミス")
                 Case 2
@@ -421,12 +421,12 @@ Public Class Form3
             FileClose(filenum)
             Exit Sub
         End If
-        '   ** DepthTable(31) save file **
-        FilePut(filenum, DepthTable(31), 34)
+        '   ** ConditionTable(31) save file **
+        FilePut(filenum, ConditionTable(31), 34)
 
         '   ** 吊り荷重必須入力吊り荷重 **
         If TextBox3.Text = "" Then
-            Select Case DepthTable(0)
+            Select Case ConditionTable(0)
                 Case 1
                     Msg = MsgBox("吊り荷重が未入力です", , "吊り荷重入力ミス")
                 Case 2
@@ -441,10 +441,10 @@ Public Class Form3
             FileClose(filenum)
             Exit Sub
         End If
-        Double.TryParse(TextBox3.Text, DepthTable(32))
+        Double.TryParse(TextBox3.Text, ConditionTable(32))
         ' Zero is accepted for the extra loads T1 to T3, unlike B, L and W.
-        If DepthTable(32) < 0 Then
-            Select Case DepthTable(0)
+        If ConditionTable(32) < 0 Then
+            Select Case ConditionTable(0)
                 Case 1
                     Msg = MsgBox("吊り荷重は+で入力です", , "吊り荷重入力ミス")
                 Case 2
@@ -459,12 +459,12 @@ Public Class Form3
             FileClose(filenum)
             Exit Sub
         End If
-        '   ** DepthTable(32) save file **
-        FilePut(filenum, DepthTable(32), 35)
+        '   ** ConditionTable(32) save file **
+        FilePut(filenum, ConditionTable(32), 35)
 
         '   ** 吊り金具他必須入力吊り金具他 **
         If TextBox4.Text = "" Then
-            Select Case DepthTable(0)
+            Select Case ConditionTable(0)
                 Case 1
                     Msg = MsgBox("吊り金具他が未入力です", , "吊り金具他入力ミス")
                 Case 2
@@ -479,9 +479,9 @@ Public Class Form3
             FileClose(filenum)
             Exit Sub
         End If
-        Double.TryParse(TextBox4.Text, DepthTable(33))
-        If DepthTable(33) < 0 Then
-            Select Case DepthTable(0)
+        Double.TryParse(TextBox4.Text, ConditionTable(33))
+        If ConditionTable(33) < 0 Then
+            Select Case ConditionTable(0)
                 Case 1
                     Msg = MsgBox("吊り金具他は+で入力です", , "吊り金具他入力ミス")
                 Case 2
@@ -496,12 +496,12 @@ Public Class Form3
             FileClose(filenum)
             Exit Sub
         End If
-        '   ** DepthTable(33) save file **
-        FilePut(filenum, DepthTable(33), 36)
+        '   ** ConditionTable(33) save file **
+        FilePut(filenum, ConditionTable(33), 36)
 
         '   ** その他荷重必須入力その他荷重 **
         If TextBox5.Text = "" Then
-            Select Case DepthTable(0)
+            Select Case ConditionTable(0)
                 Case 1
                     Msg = MsgBox("その他荷重が未入力です", , "その他荷重入力ミス")
                 Case 2
@@ -516,9 +516,9 @@ Public Class Form3
             FileClose(filenum)
             Exit Sub
         End If
-        Double.TryParse(TextBox5.Text, DepthTable(34))
-        If DepthTable(34) < 0 Then
-            Select Case DepthTable(0)
+        Double.TryParse(TextBox5.Text, ConditionTable(34))
+        If ConditionTable(34) < 0 Then
+            Select Case ConditionTable(0)
                 Case 1
                     Msg = MsgBox("その他荷重は+で入力です", , "その他荷重入力ミス")
                 Case 2
@@ -533,74 +533,74 @@ Public Class Form3
             FileClose(filenum)
             Exit Sub
         End If
-        '   ** DepthTable(34) save file **
-        FilePut(filenum, DepthTable(34), 37)
-        DepthTable(35) = DepthTable(31) + DepthTable(32) + DepthTable(33) + DepthTable(34)
+        '   ** ConditionTable(34) save file **
+        FilePut(filenum, ConditionTable(34), 37)
+        ConditionTable(35) = ConditionTable(31) + ConditionTable(32) + ConditionTable(33) + ConditionTable(34)
         ' ΣW is the machine weight plus the three extra loads, all in kN. Entry 36 is the mean
         ' ground pressure: the full weight over B × L for type 4, and half of it for the other
         ' types. Example: ΣW = 400, B = 1, L = 4 gives 0.5 × 400 / 4 = 50.000.
-        If DepthTable(0) = 4 Then
-            DepthTable(36) = Math.Round(DepthTable(35) / (DepthTable(6) * DepthTable(7)), 3)
+        If ConditionTable(0) = 4 Then
+            ConditionTable(36) = Math.Round(ConditionTable(35) / (ConditionTable(6) * ConditionTable(7)), 3)
         Else
-            DepthTable(36) = Math.Round(0.5 * DepthTable(35) / (DepthTable(6) * DepthTable(7)), 3)
+            ConditionTable(36) = Math.Round(0.5 * ConditionTable(35) / (ConditionTable(6) * ConditionTable(7)), 3)
         End If
         ' In computed mode the candidates 37, 38 and 39 are worked out per machine type. The
-        ' largest becomes the maximum ground pressure 40 and is copied to DepthTable(8), and 45
+        ' largest becomes the maximum ground pressure 40 and is copied to ConditionTable(8), and 45
         ' records which candidate won (2, 3 or 4).
-        If DepthTable(4) = 1 Then
+        If ConditionTable(4) = 1 Then
             TextBox6.BackColor = Color.White
             TextBox6.Enabled = True
-            TextBox6.Text = Format(DepthTable(35), "###,##0.000")
+            TextBox6.Text = Format(ConditionTable(35), "###,##0.000")
             TextBox6.Enabled = False
             TextBox6.BackColor = Color.DarkGray
-            Select Case DepthTable(0)
+            Select Case ConditionTable(0)
                 Case 1
                     ' Example for type 1 with ΣW = 400, B = 1, L = 4: 37 = 0.75 × 400 / 4 =
                     ' 75.000, 38 = 0.5 × 400 / 3 × 2 = 133.333, 39 = 0.7 × 400 / 3.6 × 2 =
                     ' 155.556. So 40 = 155.556 and 45 = 4.
-                    DepthTable(37) = Math.Round(0.75 * DepthTable(35) / (DepthTable(6) * DepthTable(7)), 3)
-                    DepthTable(38) = Math.Round(0.5 * DepthTable(35) / (0.75 * DepthTable(6) * DepthTable(7)) * 2, 3)
-                    DepthTable(39) = Math.Round(0.7 * DepthTable(35) / (0.9 * DepthTable(6) * DepthTable(7)) * 2, 3)
+                    ConditionTable(37) = Math.Round(0.75 * ConditionTable(35) / (ConditionTable(6) * ConditionTable(7)), 3)
+                    ConditionTable(38) = Math.Round(0.5 * ConditionTable(35) / (0.75 * ConditionTable(6) * ConditionTable(7)) * 2, 3)
+                    ConditionTable(39) = Math.Round(0.7 * ConditionTable(35) / (0.9 * ConditionTable(6) * ConditionTable(7)) * 2, 3)
                 Case 2
-                    DepthTable(37) = Math.Round(0.375 * DepthTable(35) / (DepthTable(6) * DepthTable(7)), 3)
-                    DepthTable(38) = Math.Round(0.375 * DepthTable(35) / (DepthTable(6) * DepthTable(7)), 3)
-                    DepthTable(39) = Math.Round(0.7 * DepthTable(35) / (DepthTable(6) * DepthTable(7)), 3)
+                    ConditionTable(37) = Math.Round(0.375 * ConditionTable(35) / (ConditionTable(6) * ConditionTable(7)), 3)
+                    ConditionTable(38) = Math.Round(0.375 * ConditionTable(35) / (ConditionTable(6) * ConditionTable(7)), 3)
+                    ConditionTable(39) = Math.Round(0.7 * ConditionTable(35) / (ConditionTable(6) * ConditionTable(7)), 3)
                 Case 3
-                    DepthTable(37) = Math.Round(0.5 * DepthTable(35) / (DepthTable(6) * DepthTable(7)), 3)
-                    DepthTable(38) = Math.Round(0.5 * DepthTable(35) / (DepthTable(6) * DepthTable(7)), 3)
-                    DepthTable(39) = Math.Round(0.5 * DepthTable(35) / (DepthTable(6) * DepthTable(7)), 3)
+                    ConditionTable(37) = Math.Round(0.5 * ConditionTable(35) / (ConditionTable(6) * ConditionTable(7)), 3)
+                    ConditionTable(38) = Math.Round(0.5 * ConditionTable(35) / (ConditionTable(6) * ConditionTable(7)), 3)
+                    ConditionTable(39) = Math.Round(0.5 * ConditionTable(35) / (ConditionTable(6) * ConditionTable(7)), 3)
                 Case 4
-                    DepthTable(37) = Math.Round(DepthTable(35) / (DepthTable(6) * DepthTable(7)), 3)
-                    DepthTable(38) = Math.Round(DepthTable(35) / (DepthTable(6) * DepthTable(7)), 3)
-                    DepthTable(39) = Math.Round(DepthTable(35) / (DepthTable(6) * DepthTable(7)), 3)
+                    ConditionTable(37) = Math.Round(ConditionTable(35) / (ConditionTable(6) * ConditionTable(7)), 3)
+                    ConditionTable(38) = Math.Round(ConditionTable(35) / (ConditionTable(6) * ConditionTable(7)), 3)
+                    ConditionTable(39) = Math.Round(ConditionTable(35) / (ConditionTable(6) * ConditionTable(7)), 3)
                 Case 5
                     ' Type 5 computes no candidates, so the maximum ground pressure saved is 0 and
                     ' 45 ends as 3.
-                    DepthTable(37) = 0
-                    DepthTable(38) = 0
-                    DepthTable(39) = 0
+                    ConditionTable(37) = 0
+                    ConditionTable(38) = 0
+                    ConditionTable(39) = 0
             End Select
             ' On a tie between 39 and 38, 38 is taken and 45 becomes 3. Entry 37 takes over only
             ' when it is strictly larger than the winner.
-            If DepthTable(39) > DepthTable(38) Then
-                DepthTable(40) = DepthTable(39)
-                DepthTable(45) = 4
+            If ConditionTable(39) > ConditionTable(38) Then
+                ConditionTable(40) = ConditionTable(39)
+                ConditionTable(45) = 4
             Else
-                DepthTable(40) = DepthTable(38)
-                DepthTable(45) = 3
+                ConditionTable(40) = ConditionTable(38)
+                ConditionTable(45) = 3
             End If
-            If DepthTable(40) < DepthTable(37) Then
-                DepthTable(40) = DepthTable(37)
-                DepthTable(45) = 2
+            If ConditionTable(40) < ConditionTable(37) Then
+                ConditionTable(40) = ConditionTable(37)
+                ConditionTable(45) = 2
             End If
-            DepthTable(8) = DepthTable(40)
-            '   ** DepthTable(8) save file **
-            FilePut(filenum, DepthTable(8), 11)
-            FilePut(filenum, DepthTable(36), 39)
-            FilePut(filenum, DepthTable(37), 40)
-            FilePut(filenum, DepthTable(38), 41)
-            FilePut(filenum, DepthTable(39), 42)
-            FilePut(filenum, DepthTable(40), 43)
+            ConditionTable(8) = ConditionTable(40)
+            '   ** ConditionTable(8) save file **
+            FilePut(filenum, ConditionTable(8), 11)
+            FilePut(filenum, ConditionTable(36), 39)
+            FilePut(filenum, ConditionTable(37), 40)
+            FilePut(filenum, ConditionTable(38), 41)
+            FilePut(filenum, ConditionTable(39), 42)
+            FilePut(filenum, ConditionTable(40), 43)
         Else
             '   ** 機械をベースにした短辺長必須入力最大接地圧 **
             ANS1 = TextBox404.Text
@@ -608,12 +608,12 @@ Public Class Form3
                 Msg = MsgBox("最大接地圧が未入力です", , "最大接地圧入力ミス")
                 FileClose(filenum)
                 Exit Sub
-            ElseIf Double.TryParse(ANS1, DepthTable(8)) = True Then
-                If DepthTable(8) < 0 Then
+            ElseIf Double.TryParse(ANS1, ConditionTable(8)) = True Then
+                If ConditionTable(8) < 0 Then
                     Msg = MsgBox("最大接地圧は+で入力です", , "最大接地圧の入力ミス")
                     FileClose(filenum)
                     Exit Sub
-                ElseIf DepthTable(8) > 1000 Then
+                ElseIf ConditionTable(8) > 1000 Then
                     Msg = MsgBox("最大接地圧が１０００kN/m2以上ですが修正しますか？", vbYesNo, _
                         "最大接地圧の確認")
                     If Msg = vbYes Then
@@ -628,30 +628,30 @@ Public Class Form3
             End If
             ' When the pressure is typed in, entries 36 to 40 all take that same value, whatever
             ' the machine type.
-            DepthTable(36) = DepthTable(8)
-            DepthTable(37) = DepthTable(8)
-            DepthTable(38) = DepthTable(8)
-            DepthTable(39) = DepthTable(8)
-            DepthTable(40) = DepthTable(8)
-            '   ** DepthTable(8) save file **
-            FilePut(filenum, DepthTable(8), 11)
-            FilePut(filenum, DepthTable(36), 39)
-            FilePut(filenum, DepthTable(37), 40)
-            FilePut(filenum, DepthTable(38), 41)
-            FilePut(filenum, DepthTable(39), 42)
-            FilePut(filenum, DepthTable(40), 43)
+            ConditionTable(36) = ConditionTable(8)
+            ConditionTable(37) = ConditionTable(8)
+            ConditionTable(38) = ConditionTable(8)
+            ConditionTable(39) = ConditionTable(8)
+            ConditionTable(40) = ConditionTable(8)
+            '   ** ConditionTable(8) save file **
+            FilePut(filenum, ConditionTable(8), 11)
+            FilePut(filenum, ConditionTable(36), 39)
+            FilePut(filenum, ConditionTable(37), 40)
+            FilePut(filenum, ConditionTable(38), 41)
+            FilePut(filenum, ConditionTable(39), 42)
+            FilePut(filenum, ConditionTable(40), 43)
         End If
 
 
         ' In computed mode the box now shows the new maximum ground pressure.
-        If DepthTable(4) = 1 Then
-            TextBox404.Text = Format(DepthTable(8), "###,##0.000")
+        If ConditionTable(4) = 1 Then
+            TextBox404.Text = Format(ConditionTable(8), "###,##0.000")
             TextBox404.Enabled = False
             TextBox404.BackColor = Color.DarkGray
         Else
             TextBox404.BackColor = Color.White
             TextBox404.Enabled = True
-            TextBox404.Text = Format(DepthTable(8), "###,##0.000")
+            TextBox404.Text = Format(ConditionTable(8), "###,##0.000")
         End If
 
         '   ** 衝撃係数必須入力衝撃係数 **
@@ -660,12 +660,12 @@ Public Class Form3
             Msg = MsgBox("衝撃係数が未入力です", , "衝撃係数入力ミス")
             FileClose(filenum)
             Exit Sub
-        ElseIf Double.TryParse(ANS1, DepthTable(9)) = True Then
-            If DepthTable(9) < 0 Then
+        ElseIf Double.TryParse(ANS1, ConditionTable(9)) = True Then
+            If ConditionTable(9) < 0 Then
                 Msg = MsgBox("衝撃係数は+で入力です", , "衝撃係数の入力ミス")
                 FileClose(filenum)
                 Exit Sub
-            ElseIf DepthTable(9) > 1 Then
+            ElseIf ConditionTable(9) > 1 Then
                 Msg = MsgBox("衝撃係数が１.０以上ですが修正しますか？", vbYesNo, _
                     "衝撃係数の確認")
                 If Msg = vbYes Then
@@ -678,8 +678,8 @@ Public Class Form3
             FileClose(filenum)
             Exit Sub
         End If
-        '   ** DepthTable(9) save file **
-        FilePut(filenum, DepthTable(9), 12)
+        '   ** ConditionTable(9) save file **
+        FilePut(filenum, ConditionTable(9), 12)
 
         '   ** 敷鉄板の厚さ必須入力敷鉄板の厚さ **
         ANS1 = TextBox406.Text
@@ -687,12 +687,12 @@ Public Class Form3
             Msg = MsgBox("敷鉄板の厚さが未入力です", , "敷鉄板の厚さ入力ミス")
             FileClose(filenum)
             Exit Sub
-        ElseIf Double.TryParse(ANS1, DepthTable(11)) = True Then
-            If DepthTable(11) < 0 Then
+        ElseIf Double.TryParse(ANS1, ConditionTable(11)) = True Then
+            If ConditionTable(11) < 0 Then
                 Msg = MsgBox("敷鉄板の厚さは+で入力です", , "敷鉄板の厚さの入力ミス")
                 FileClose(filenum)
                 Exit Sub
-            ElseIf DepthTable(11) <> 22 And DepthTable(11) <> 25 Then
+            ElseIf ConditionTable(11) <> 22 And ConditionTable(11) <> 25 Then
                 Msg = MsgBox("敷鉄板の厚さが ２２mm or ２５mm 以外ですが修正しますか？", vbYesNo, _
                     "敷鉄板の厚さの確認")
                 If Msg = vbYes Then
@@ -705,8 +705,8 @@ Public Class Form3
             FileClose(filenum)
             Exit Sub
         End If
-        '   ** DepthTable(11) save file **
-        FilePut(filenum, DepthTable(11), 14)
+        '   ** ConditionTable(11) save file **
+        FilePut(filenum, ConditionTable(11), 14)
 
         '   ** 敷鉄板の短辺長必須入力敷鉄板の短辺長 **
         ANS1 = TextBox407.Text
@@ -714,12 +714,12 @@ Public Class Form3
             Msg = MsgBox("敷鉄板の短辺長が未入力です", , "敷鉄板の短辺長入力ミス")
             FileClose(filenum)
             Exit Sub
-        ElseIf Double.TryParse(ANS1, DepthTable(12)) = True Then
-            If DepthTable(12) < 0 Then
+        ElseIf Double.TryParse(ANS1, ConditionTable(12)) = True Then
+            If ConditionTable(12) < 0 Then
                 Msg = MsgBox("敷鉄板の短辺長は+で入力です", , "敷鉄板の短辺長の入力ミス")
                 FileClose(filenum)
                 Exit Sub
-            ElseIf DepthTable(12) > 3.048 Then
+            ElseIf ConditionTable(12) > 3.048 Then
                 Msg = MsgBox("敷鉄板の短辺長が3.048ｍ以上ですが修正しますか？", vbYesNo, _
                     "敷鉄板の短辺長の確認")
                 If Msg = vbYes Then
@@ -732,8 +732,8 @@ Public Class Form3
             FileClose(filenum)
             Exit Sub
         End If
-        '   ** DepthTable(12) save file **
-        FilePut(filenum, DepthTable(12), 15)
+        '   ** ConditionTable(12) save file **
+        FilePut(filenum, ConditionTable(12), 15)
 
         '   ** 敷鉄板の長辺長必須入力敷鉄板の長辺長 **
         ANS1 = TextBox408.Text
@@ -741,12 +741,12 @@ Public Class Form3
             Msg = MsgBox("敷鉄板の長辺長が未入力です", , "敷鉄板の長辺長入力ミス")
             FileClose(filenum)
             Exit Sub
-        ElseIf Double.TryParse(ANS1, DepthTable(13)) = True Then
-            If DepthTable(13) < 0 Then
+        ElseIf Double.TryParse(ANS1, ConditionTable(13)) = True Then
+            If ConditionTable(13) < 0 Then
                 Msg = MsgBox("敷鉄板の長辺長は+で入力です", , "敷鉄板の長辺長の入力ミス")
                 FileClose(filenum)
                 Exit Sub
-            ElseIf DepthTable(13) > 6.096 Then
+            ElseIf ConditionTable(13) > 6.096 Then
                 Msg = MsgBox("敷鉄板の長辺長が6.096ｍ以上ですが修正しますか？", vbYesNo, _
                     "敷鉄板の長辺長の確認")
                 If Msg = vbYes Then
@@ -759,8 +759,8 @@ Public Class Form3
             FileClose(filenum)
             Exit Sub
         End If
-        '   ** DepthTable(13) save file **
-        FilePut(filenum, DepthTable(13), 16)
+        '   ** ConditionTable(13) save file **
+        FilePut(filenum, ConditionTable(13), 16)
 
         '   ** 敷鉄板の変形係数必須入力敷鉄板の変形係数 **
         ANS1 = TextBox409.Text
@@ -768,12 +768,12 @@ Public Class Form3
             Msg = MsgBox("敷鉄板の変形係数が未入力です", , "敷鉄板の変形係数入力ミス")
             FileClose(filenum)
             Exit Sub
-        ElseIf Double.TryParse(ANS1, DepthTable(14)) = True Then
-            If DepthTable(14) < 0 Then
+        ElseIf Double.TryParse(ANS1, ConditionTable(14)) = True Then
+            If ConditionTable(14) < 0 Then
                 Msg = MsgBox("敷鉄板の変形係数は+で入力です", , "敷鉄板の変形係数の入力ミス")
                 FileClose(filenum)
                 Exit Sub
-            ElseIf DepthTable(14) <> 2 * 10 ^ 8 Then
+            ElseIf ConditionTable(14) <> 2 * 10 ^ 8 Then
                 Msg = MsgBox("敷鉄板の変形係数が２×10^8 と異なりますが修正しますか？", vbYesNo, _
                     "敷鉄板の変形係数の確認")
                 If Msg = vbYes Then
@@ -786,46 +786,46 @@ Public Class Form3
             FileClose(filenum)
             Exit Sub
         End If
-        '   ** DepthTable(14) save file **
-        FilePut(filenum, DepthTable(14), 17)
+        '   ** ConditionTable(14) save file **
+        FilePut(filenum, ConditionTable(14), 17)
 
         '   ** 敷鉄板の有効面積率必須入力敷鉄板の有効面積率 **
         ' ***  敷鉄版の条件で自動を選択した場合 ***
-        If DepthTable(3) = 1 Then
+        If ConditionTable(3) = 1 Then
             ' ***  クレーン車を選択した場合 ***
-            If DepthTable(0) = 2 Then
-                ' Automatic rate: type 2 uses 42 % when DepthTable(2) is 1 and 50 % otherwise; the
+            If ConditionTable(0) = 2 Then
+                ' Automatic rate: type 2 uses 42 % when ConditionTable(2) is 1 and 50 % otherwise; the
                 ' other types use 44 % and 66 %, matching the note on the form. For 22 mm plates
                 ' the rate is scaled by 0.94 or 0.98 and rounded to a whole percent, e.g. 50 ×
                 ' 0.94 = 47 and 66 × 0.98 = 64.68 → 65.
-                If DepthTable(2) = 1 Then
+                If ConditionTable(2) = 1 Then
                     DAT1 = 42
                 Else
                     DAT1 = 50
                 End If
                 ' Any thickness other than 22 takes the unscaled value.
-                If DepthTable(11) = 22 Then
-                    DepthTable(15) = Math.Round(CDbl(DAT1) * 0.94, 0)
+                If ConditionTable(11) = 22 Then
+                    ConditionTable(15) = Math.Round(CDbl(DAT1) * 0.94, 0)
                 Else
-                    DepthTable(15) = CDbl(DAT1)
+                    ConditionTable(15) = CDbl(DAT1)
                 End If
             Else
-                If DepthTable(2) = 1 Then
+                If ConditionTable(2) = 1 Then
                     DAT1 = 44
                 Else
                     DAT1 = 66
                 End If
-                If DepthTable(11) = 22 Then
-                    DepthTable(15) = Math.Round(CDbl(DAT1) * 0.98, 0)
+                If ConditionTable(11) = 22 Then
+                    ConditionTable(15) = Math.Round(CDbl(DAT1) * 0.98, 0)
                 Else
-                    DepthTable(15) = CDbl(DAT1)
+                    ConditionTable(15) = CDbl(DAT1)
                 End If
             End If
             ' Plate aspect ratio PL / PB, e.g. 3.048 / 1.524 = 2.000. It is computed only in
             ' automatic mode.
-            DepthTable(44) = Math.Round(DepthTable(13) / DepthTable(12), 3)
+            ConditionTable(44) = Math.Round(ConditionTable(13) / ConditionTable(12), 3)
 
-            TextBox410.Text = Format(DepthTable(15), "###,##0.000")
+            TextBox410.Text = Format(ConditionTable(15), "###,##0.000")
             TextBox410.BackColor = Color.DarkGray
             TextBox410.ReadOnly = True
             '  ***  手動を選択した場合 ***
@@ -835,10 +835,10 @@ Public Class Form3
                 Msg = MsgBox("敷鉄板の有効面積率が未入力です", , "敷鉄板の有効面積率入力ミス")
                 FileClose(filenum)
                 Exit Sub
-            ElseIf Double.TryParse(ANS1, DepthTable(15)) = True Then
+            ElseIf Double.TryParse(ANS1, ConditionTable(15)) = True Then
                 ' A rate of 0 is accepted and makes the code below read B' and L' from the boxes.
                 ' Yes returns to edit them, and No continues.
-                If DepthTable(15) = 0 Then
+                If ConditionTable(15) = 0 Then
                     Msg = MsgBox("敷鉄板の有効面積率が0です。有効幅・有効長を確認して下さい。", , "敷鉄板の有効幅・有効長の入力確認")
                     Msg = MsgBox("有効幅・有効長の確認をして変更する", vbYesNo, "有効幅・有効長変更の確認")
                     If Msg = vbYes Then
@@ -846,11 +846,11 @@ Public Class Form3
                         Exit Sub
                     End If
                 Else
-                    If DepthTable(15) < 0 Then
+                    If ConditionTable(15) < 0 Then
                         Msg = MsgBox("敷鉄板の有効面積率は+で入力です", , "敷鉄板の有効面積率の入力ミス")
                         FileClose(filenum)
                         Exit Sub
-                    ElseIf DepthTable(15) > 66 Then
+                    ElseIf ConditionTable(15) > 66 Then
                         Msg = MsgBox("敷鉄板の有効面積率が６６％以上ですが修正しますか？", vbYesNo, _
                             "敷鉄板の有効面積率の確認")
                         If Msg = vbYes Then
@@ -866,31 +866,31 @@ Public Class Form3
                 FileClose(filenum)
                 Exit Sub
             End If
-            '   ** DepthTable(15) save file **
-            FilePut(filenum, DepthTable(15), 18)
+            '   ** ConditionTable(15) save file **
+            FilePut(filenum, ConditionTable(15), 18)
         End If
 
-        '   ** DepthTable(15) save file **
-        FilePut(filenum, DepthTable(15), 18)
+        '   ** ConditionTable(15) save file **
+        FilePut(filenum, ConditionTable(15), 18)
 
 
         ' A positive rate always derives B' and L'. Only a typed rate of 0 in manual mode reads
         ' them from their boxes, as the note beside the form says.
-        If DepthTable(3) = 1 Or DepthTable(15) > 0 Then
+        If ConditionTable(3) = 1 Or ConditionTable(15) > 0 Then
             ' Scaling both sides by √(f/100) keeps the loaded area at f % of the plate area.
             ' Example: PB = 1.524, PL = 3.048, f = 50 gives B' = 1.078 and L' = 2.155, whose
             ' product is about half of 4.645.
-            DepthTable(16) = Math.Round(DepthTable(12) * Math.Sqrt(DepthTable(15) / 100), 3)
-            DepthTable(17) = Math.Round(DepthTable(13) * Math.Sqrt(DepthTable(15) / 100), 3)
-            TextBox21.Text = Format(DepthTable(16), "###,##0.000")
-            TextBox401.Text = Format(DepthTable(17), "###,##0.000")
+            ConditionTable(16) = Math.Round(ConditionTable(12) * Math.Sqrt(ConditionTable(15) / 100), 3)
+            ConditionTable(17) = Math.Round(ConditionTable(13) * Math.Sqrt(ConditionTable(15) / 100), 3)
+            TextBox21.Text = Format(ConditionTable(16), "###,##0.000")
+            TextBox401.Text = Format(ConditionTable(17), "###,##0.000")
             TextBox21.BackColor = Color.DarkGray
             TextBox21.ReadOnly = True
             TextBox401.BackColor = Color.DarkGray
             TextBox401.ReadOnly = True
-            ' ***  DepthTable(16), DepthTable(17) save file  ***
-            FilePut(filenum, DepthTable(16), 19)
-            FilePut(filenum, DepthTable(17), 20)
+            ' ***  ConditionTable(16), ConditionTable(17) save file  ***
+            FilePut(filenum, ConditionTable(16), 19)
+            FilePut(filenum, ConditionTable(17), 20)
         Else
             '   ** 敷鉄板の載荷有効幅必須入力敷鉄板の載荷有効幅 **
             ANS1 = TextBox21.Text
@@ -898,12 +898,12 @@ Public Class Form3
                 Msg = MsgBox("敷鉄板の載荷有効幅が未入力です", , "敷鉄板の載荷有効幅入力ミス")
                 FileClose(filenum)
                 Exit Sub
-            ElseIf Double.TryParse(ANS1, DepthTable(16)) = True Then
-                If DepthTable(16) < 0 Then
+            ElseIf Double.TryParse(ANS1, ConditionTable(16)) = True Then
+                If ConditionTable(16) < 0 Then
                     Msg = MsgBox("敷鉄板の載荷有効幅は+で入力です", , "敷鉄板の載荷有効幅の入力ミス")
                     FileClose(filenum)
                     Exit Sub
-                ElseIf DepthTable(16) > DepthTable(12) Then
+                ElseIf ConditionTable(16) > ConditionTable(12) Then
                     Msg = MsgBox("敷鉄板の載荷有効幅が敷鉄板の短辺長以上ですが修正しますか？", vbYesNo, _
                         "敷鉄板の載荷有効幅の確認")
                     If Msg = vbYes Then
@@ -918,7 +918,7 @@ Public Class Form3
                 FileClose(filenum)
                 Exit Sub
             End If
-            FilePut(filenum, DepthTable(16), 19)
+            FilePut(filenum, ConditionTable(16), 19)
 
             '   ** 敷鉄板の載荷有効長必須入力敷鉄板の載荷有効長 **
             ANS1 = TextBox401.Text
@@ -926,12 +926,12 @@ Public Class Form3
                 Msg = MsgBox("敷鉄板の載荷有効長が未入力です", , "敷鉄板の載荷有効長入力ミス")
                 FileClose(filenum)
                 Exit Sub
-            ElseIf Double.TryParse(ANS1, DepthTable(17)) = True Then
-                If DepthTable(17) < 0 Then
+            ElseIf Double.TryParse(ANS1, ConditionTable(17)) = True Then
+                If ConditionTable(17) < 0 Then
                     Msg = MsgBox("敷鉄板の載荷有効長は+で入力です", , "敷鉄板の載荷有効長の入力ミス")
                     FileClose(filenum)
                     Exit Sub
-                ElseIf DepthTable(17) > DepthTable(13) Then
+                ElseIf ConditionTable(17) > ConditionTable(13) Then
                     Msg = MsgBox("敷鉄板の載荷有効長が敷鉄板の長辺長以上ですが修正しますか？", vbYesNo, _
                         "敷鉄板の載荷有効長の確認")
                     If Msg = vbYes Then
@@ -946,7 +946,7 @@ Public Class Form3
                 FileClose(filenum)
                 Exit Sub
             End If
-            FilePut(filenum, DepthTable(17), 20)
+            FilePut(filenum, ConditionTable(17), 20)
         End If
 
         '   ** メッセージボックス位置の設定 **
@@ -973,7 +973,7 @@ Public Class Form3
         For I = 0 To 60
             J = I + 3
             '  ** save file **
-            FilePut(filenum, DepthTable(I), J)
+            FilePut(filenum, ConditionTable(I), J)
         Next
 
         ' The whole table has been written by this point, so answering No still keeps the saved

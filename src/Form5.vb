@@ -1,14 +1,14 @@
 ''' <summary>
-''' 地盤・安定の条件. Enters the layers (LayerInputTable, SoilTypeTable, DepthTable(26)), the water level,
+''' 地盤・安定の条件. Enters the layers (LayerInputTable, SoilTypeTable, ConditionTable(26)), the water level,
 ''' the improvement, the embedment lengths and the safety factors, and derives what the
-''' calculation reads: LayerTable, LayerBottomTable, DepthTable(53) and, for 置き換え and
-''' 地盤改良, the improved-ground profile ImprovedLayerTable, ImprovedLayerBottomTable, LayerInImprovementTable, DepthTable(55) and (59).
+''' calculation reads: LayerTable, LayerBottomTable, ConditionTable(53) and, for 置き換え and
+''' 地盤改良, the improved-ground profile ImprovedLayerTable, ImprovedLayerBottomTable, LayerInImprovementTable, ConditionTable(55) and (59).
 ''' </summary>
 Public Class Form5
 
     Inherits System.Windows.Forms.Form
 
-    ' The scalar boxes in screen order, the DepthTable slot each fills, its name in the messages,
+    ' The scalar boxes in screen order, the ConditionTable slot each fills, its name in the messages,
     ' whether it must be above zero and the value it must stay under (0: none).
     Private Boxes() As TextBox
     Private ReadOnly Slots() As Integer = {18, 19, 20, 21, 47, 27, 22, 28, 29, 30, 23, 24, 25}
@@ -44,9 +44,9 @@ Public Class Form5
         TextBoxCls()
         PictureBoxCls()
 
-        ' OK rewrites the whole DepthTable block, so all of it is read first.
+        ' OK rewrites the whole ConditionTable block, so all of it is read first.
         For I = 0 To 60
-            FileGet(filenum, DepthTable(I), I + 3)
+            FileGet(filenum, ConditionTable(I), I + 3)
         Next I
         J = 70
         For I = 0 To 9
@@ -61,10 +61,10 @@ Public Class Form5
         PictureBox501.Image = Image.FromFile((Application.StartupPath & "\Fig-7.bmp").Replace("\", IO.Path.DirectorySeparatorChar))
 
         ' ***  前回入力したデータを表示　***
-        If DepthTable(26) > 0 Then
-            TextBox501.Text = Format(DepthTable(26), "0")
+        If ConditionTable(26) > 0 Then
+            TextBox501.Text = Format(ConditionTable(26), "0")
         End If
-        For I = 0 To DepthTable(26) - 1
+        For I = 0 To ConditionTable(26) - 1
             Layer(I, 0).Text = Format(LayerInputTable(I, 0), "###,##0.000")
             Layer(I, 1).Text = Format(SoilTypeTable(I), "0")
             For I1 = 1 To 5
@@ -73,12 +73,12 @@ Public Class Form5
             Layer(I, 7).Text = Format(LayerInputTable(I, 6), "###,###,###,##0")
         Next
         For I = 0 To 12
-            Boxes(I).Text = Format(DepthTable(Slots(I)), "###,##0.000")
+            Boxes(I).Text = Format(ConditionTable(Slots(I)), "###,##0.000")
         Next
 
         ' The improvement boxes serve 置き換え (1) and 地盤改良 (2), Fsp 地盤改良 alone.
         For I = 1 To 12
-            If (I <= 6 Or I = 8 Or I = 9) And DepthTable(1) = 3 Or I = 12 And DepthTable(1) <> 2 Then
+            If (I <= 6 Or I = 8 Or I = 9) And ConditionTable(1) = 3 Or I = 12 And ConditionTable(1) <> 2 Then
                 Boxes(I).Text = ""
                 Boxes(I).Enabled = False
                 Boxes(I).BackColor = Color.DarkGray
@@ -128,9 +128,9 @@ Public Class Form5
             FileClose(filenum)
             Exit Sub
         End If
-        DepthTable(26) = V
-        FilePut(filenum, DepthTable(26), 29)
-        For I = 0 To DepthTable(26) - 1
+        ConditionTable(26) = V
+        FilePut(filenum, ConditionTable(26), 29)
+        For I = 0 To ConditionTable(26) - 1
             For I1 = 0 To 7
                 If Not NUMBERCHECK(Layer(I, I1), (I + 1) & "層目の" & LayerNames(I1), LayerPositive(I1), LayerLimits(I1), V) Then
                     FileClose(filenum)
@@ -151,61 +151,61 @@ Public Class Form5
                     FileClose(filenum)
                     Exit Sub
                 End If
-                DepthTable(Slots(I)) = V
-                FilePut(filenum, DepthTable(Slots(I)), Slots(I) + 3)
+                ConditionTable(Slots(I)) = V
+                FilePut(filenum, ConditionTable(Slots(I)), Slots(I) + 3)
             End If
         Next
 
         ' ** 計算用の地層 **  LayerTable (T, γ, φ, C, ν, E) and the depth to each layer's bottom.
         For I = 0 To 10
             For I1 = 0 To 6
-                If I >= DepthTable(26) Then
+                If I >= ConditionTable(26) Then
                     If I < 10 Then LayerInputTable(I, I1) = 0
                     LayerTable(I, I1) = 0
                 ElseIf I1 < 6 Then
                     LayerTable(I, I1) = LayerInputTable(I, I1 + Math.Sign(I1 \ 2))
                 End If
             Next
-            If I >= DepthTable(26) And I < 10 Then SoilTypeTable(I) = 0
+            If I >= ConditionTable(26) And I < 10 Then SoilTypeTable(I) = 0
             LayerBottomTable(I) = 0
-            If I < DepthTable(26) Then LayerBottomTable(I) = LayerTable(I, 0) + If(I > 0, LayerBottomTable(I - 1), 0)
+            If I < ConditionTable(26) Then LayerBottomTable(I) = LayerTable(I, 0) + If(I > 0, LayerBottomTable(I - 1), 0)
         Next
-        DepthTable(53) = DepthTable(26) - 1
+        ConditionTable(53) = ConditionTable(26) - 1
 
         ' ** 改良地盤の地層 **  Row 0 of ImprovedLayerTable is the improved layer of thickness H; the original
         ' layers below H follow. LayerInImprovementTable holds the part of each layer inside H.
         Array.Clear(ImprovedLayerTable, 0, ImprovedLayerTable.Length)
         Array.Clear(ImprovedLayerBottomTable, 0, ImprovedLayerBottomTable.Length)
         Array.Clear(LayerInImprovementTable, 0, LayerInImprovementTable.Length)
-        DepthTable(55) = 0
-        DepthTable(59) = 0
-        If DepthTable(1) = 1 Or DepthTable(1) = 2 Then
-            If DepthTable(19) >= LayerBottomTable(DepthTable(53)) Then
+        ConditionTable(55) = 0
+        ConditionTable(59) = 0
+        If ConditionTable(1) = 1 Or ConditionTable(1) = 2 Then
+            If ConditionTable(19) >= LayerBottomTable(ConditionTable(53)) Then
                 Msg = MsgBox("改良地盤改良厚さは地層の深さ未満で入力です", , "改良地盤改良厚さ入力ミス")
                 FileClose(filenum)
                 Exit Sub
             End If
-            ImprovedLayerTable(0, 0) = DepthTable(19)
+            ImprovedLayerTable(0, 0) = ConditionTable(19)
             ImprovedLayerTable(0, 1) = LayerTable(0, 1)
-            ImprovedLayerTable(0, 2) = DepthTable(21)
-            ImprovedLayerTable(0, 3) = DepthTable(20) / 2
-            ImprovedLayerTable(0, 4) = DepthTable(47)
-            ImprovedLayerTable(0, 5) = DepthTable(27)
-            ImprovedLayerBottomTable(0) = DepthTable(19)
+            ImprovedLayerTable(0, 2) = ConditionTable(21)
+            ImprovedLayerTable(0, 3) = ConditionTable(20) / 2
+            ImprovedLayerTable(0, 4) = ConditionTable(47)
+            ImprovedLayerTable(0, 5) = ConditionTable(27)
+            ImprovedLayerBottomTable(0) = ConditionTable(19)
             J = 1
             J1 = 0
-            For I = 0 To DepthTable(53)
+            For I = 0 To ConditionTable(53)
                 D1 = If(I > 0, LayerBottomTable(I - 1), 0)
-                If D1 < DepthTable(19) Then
+                If D1 < ConditionTable(19) Then
                     LayerInImprovementTable(J1, 0) = LayerTable(I, 0)
                     LayerInImprovementTable(J1, 1) = LayerBottomTable(I)
-                    LayerInImprovementTable(J1, 2) = Math.Min(LayerBottomTable(I), DepthTable(19)) - D1
+                    LayerInImprovementTable(J1, 2) = Math.Min(LayerBottomTable(I), ConditionTable(19)) - D1
                     LayerInImprovementTable(J1, 3) = LayerTable(I, 1)
                     LayerInImprovementTable(J1, 4) = Math.Round(LayerInImprovementTable(J1, 3) * LayerInImprovementTable(J1, 2), 3)
                     J1 = J1 + 1
                 End If
-                If LayerBottomTable(I) > DepthTable(19) Then
-                    ImprovedLayerTable(J, 0) = LayerBottomTable(I) - Math.Max(DepthTable(19), D1)
+                If LayerBottomTable(I) > ConditionTable(19) Then
+                    ImprovedLayerTable(J, 0) = LayerBottomTable(I) - Math.Max(ConditionTable(19), D1)
                     For I1 = 1 To 5
                         ImprovedLayerTable(J, I1) = LayerTable(I, I1)
                     Next
@@ -213,15 +213,15 @@ Public Class Form5
                     J = J + 1
                 End If
             Next
-            DepthTable(55) = J1 - 1
-            DepthTable(59) = J
+            ConditionTable(55) = J1 - 1
+            ConditionTable(59) = J
         End If
 
         Msg = MsgBox("入力終了ＯＫ", MsgBoxStyle.YesNo)
 
         '   ** 計算項目の保存 **
         For I = 0 To 60
-            FilePut(filenum, DepthTable(I), I + 3)
+            FilePut(filenum, ConditionTable(I), I + 3)
         Next
         J = 70
         For I = 0 To 9

@@ -6,7 +6,7 @@ Partial Public Class Form9
     ''' improved layer (ImprovedGroundTable), its immediate settlement (ImprovedSettlementTable), the spread pressure
     ''' qdn on the lower ground and that ground's bearing capacity (LowerGroundTable 1..37), and for
     ''' 地盤改良 the punching check (LowerGroundTable 40..51). Runs after GENZIBAN, whose values
-    ''' (DepthTable(41..43) and the tables it read) it uses.
+    ''' (ConditionTable(41..43) and the tables it read) it uses.
     ''' </summary>
     Private Sub KAIRYOUZIBAN()
 
@@ -34,7 +34,7 @@ Partial Public Class Form9
         ImprovedGroundTable(10) = ImprovedLayerTable(0, 1)
         ImprovedGroundTable(11) = ImprovedLayerTable(0, 2)
         ImprovedGroundTable(12) = ImprovedLayerTable(0, 3)
-        ImprovedGroundTable(13) = DepthTable(29)
+        ImprovedGroundTable(13) = ConditionTable(29)
         Call SIZIRYOKU(ImprovedGroundTable, 26, 27)
         If ImprovedGroundTable(1) > ImprovedGroundTable(4) Then
             ImprovedGroundTable(21) = 1
@@ -42,10 +42,10 @@ Partial Public Class Form9
             ImprovedGroundTable(21) = 0
         End If
 
-        ' 改良地盤の即時沈下量: row 0 of ImprovedLayerTable is the improved layer, DepthTable(59) the row count.
-        ImprovedGroundTable(30) = DepthTable(13) / DepthTable(12)
-        ImprovedGroundTable(23) = SOKUJI(ImprovedSettlementTable, ImprovedLayerTable, ImprovedLayerBottomTable, DepthTable(59) - 1, ImprovedGroundTable(30), ImprovedGroundTable(1))
-        If ImprovedGroundTable(23) > DepthTable(24) Then
+        ' 改良地盤の即時沈下量: row 0 of ImprovedLayerTable is the improved layer, ConditionTable(59) the row count.
+        ImprovedGroundTable(30) = ConditionTable(13) / ConditionTable(12)
+        ImprovedGroundTable(23) = SOKUJI(ImprovedSettlementTable, ImprovedLayerTable, ImprovedLayerBottomTable, ConditionTable(59) - 1, ImprovedGroundTable(30), ImprovedGroundTable(1))
+        If ImprovedGroundTable(23) > ConditionTable(24) Then
             ImprovedGroundTable(22) = 1
         Else
             ImprovedGroundTable(22) = 0
@@ -55,16 +55,16 @@ Partial Public Class Form9
         LowerGroundTable(0) = ImprovedGroundTable(0)
         LowerGroundTable(1) = ImprovedGroundTable(1)
         LowerGroundTable(2) = 0
-        LowerGroundTable(30) = DepthTable(19)
+        LowerGroundTable(30) = ConditionTable(19)
         LowerGroundTable(31) = ImprovedGroundTable(5)
         LowerGroundTable(32) = ImprovedGroundTable(6)
-        LowerGroundTable(33) = DepthTable(22)
+        LowerGroundTable(33) = ConditionTable(22)
         D1 = Math.Tan(LowerGroundTable(33) * Math.PI / 180)
         LowerGroundTable(5) = Math.Round(LowerGroundTable(31) + 2 * LowerGroundTable(30) * D1, 3)
         LowerGroundTable(6) = Math.Round(LowerGroundTable(32) + 2 * LowerGroundTable(30) * D1, 3)
         LowerGroundTable(26) = Math.Round(LowerGroundTable(1) * LowerGroundTable(31) * LowerGroundTable(32) / (LowerGroundTable(5) * LowerGroundTable(6)), 3)
         D2 = 0
-        For I = 0 To DepthTable(55)
+        For I = 0 To ConditionTable(55)
             D2 = D2 + LayerInImprovementTable(I, 4)
         Next
         LowerGroundTable(34) = Math.Round(D2, 3)
@@ -74,7 +74,7 @@ Partial Public Class Form9
         ' The lower ground is the first layer below the improvement: ImprovedLayerTable row 1, which is the
         ' original layer K whose bottom lies below H.
         Dim K As Integer = 0
-        Do While K < DepthTable(53) And LayerBottomTable(K) <= DepthTable(19)
+        Do While K < ConditionTable(53) And LayerBottomTable(K) <= ConditionTable(19)
             K = K + 1
         Loop
         If SoilTypeTable(K) = 1 Then
@@ -85,7 +85,7 @@ Partial Public Class Form9
         LowerGroundTable(10) = ImprovedLayerTable(1, 1)
         LowerGroundTable(11) = ImprovedLayerTable(1, 2)
         LowerGroundTable(12) = ImprovedLayerTable(1, 3)
-        LowerGroundTable(13) = DepthTable(30)
+        LowerGroundTable(13) = ConditionTable(30)
         Call SIZIRYOKU(LowerGroundTable, 28, 35)
         If LowerGroundTable(29) > LowerGroundTable(4) Then
             LowerGroundTable(21) = 1
@@ -94,14 +94,14 @@ Partial Public Class Form9
         End If
 
         ' パンチング破壊 (地盤改良 only): Qap = 2·C·H·(B'+L')/(B'·L')/Fsp + qa
-        If DepthTable(1) = 2 Then
+        If ConditionTable(1) = 2 Then
             LowerGroundTable(40) = ImprovedGroundTable(1)
-            LowerGroundTable(41) = DepthTable(25)
+            LowerGroundTable(41) = ConditionTable(25)
             LowerGroundTable(42) = ImprovedGroundTable(5)
             LowerGroundTable(43) = ImprovedGroundTable(6)
-            LowerGroundTable(44) = DepthTable(20)
+            LowerGroundTable(44) = ConditionTable(20)
             LowerGroundTable(45) = Math.Round(LowerGroundTable(44) / 2, 3)
-            LowerGroundTable(46) = DepthTable(19)
+            LowerGroundTable(46) = ConditionTable(19)
             LowerGroundTable(47) = Math.Round(2 * LowerGroundTable(45) * LowerGroundTable(46) * (LowerGroundTable(42) + LowerGroundTable(43)) / (LowerGroundTable(42) * LowerGroundTable(43)), 3)
             LowerGroundTable(51) = Math.Round(LowerGroundTable(47) / LowerGroundTable(41), 3)
             LowerGroundTable(48) = LowerGroundTable(4)
@@ -114,7 +114,7 @@ Partial Public Class Form9
         End If
 
         KAIRYOUZIBANVIEW()
-        If DepthTable(1) = 2 Then
+        If ConditionTable(1) = 2 Then
             PUNCHINGVIEW()
         End If
 
@@ -173,9 +173,9 @@ Partial Public Class Form9
         T(T1 + 1) = Math.Round(T(20) * T(9) * T(18) * T(15), 3)
         T(T1 + 2) = Math.Round(0.5 * T(10) * T(8) * T(5) * T(19) * T(16), 3)
         ' The cohesion, overburden and self-weight terms are added together. The sum is then
-        ' divided by DepthTable(23) to get the allowable pressure.
+        ' divided by ConditionTable(23) to get the allowable pressure.
         T(3) = T(T1) + T(T1 + 1) + T(T1 + 2)
-        T(4) = Math.Round(T(3) / DepthTable(23), 3)
+        T(4) = Math.Round(T(3) / ConditionTable(23), 3)
     End Sub
 
     ''' <summary>
@@ -187,7 +187,7 @@ Partial Public Class Form9
         SOKUJI = 0
         For I = 0 To last
 
-            S(I, 3) = H(I) / DepthTable(12)
+            S(I, 3) = H(I) / ConditionTable(12)
 
             D1 = Math.Sqrt((l ^ 2) + (S(I, 3) ^ 2) + 1)
 
@@ -224,7 +224,7 @@ Partial Public Class Form9
 
             ' The layer's share of the influence is divided by its own modulus in column 5, so
             ' layers with different stiffness add correctly.
-            S(I, 2) = Math.Round((S(I, 0) - S(I, 1)) / T(I, 5) * q * DepthTable(12), 5)
+            S(I, 2) = Math.Round((S(I, 0) - S(I, 1)) / T(I, 5) * q * ConditionTable(12), 5)
             SOKUJI = SOKUJI + S(I, 2)
 
         Next
@@ -260,7 +260,7 @@ Partial Public Class Form9
         Call TextBoxCls()
         Call PictureBoxCls()
         Call GENZIBAN()
-        If DepthTable(1) = 1 Or DepthTable(1) = 2 Then
+        If ConditionTable(1) = 1 Or ConditionTable(1) = 2 Then
             Call KAIRYOUZIBAN()
         End If
     End Sub

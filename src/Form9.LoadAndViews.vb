@@ -24,9 +24,9 @@ Partial Public Class Form9
 
         'データ　１
         For I = 0 To 60
-            ' DepthTable(0..60) is in records 3 to 63. Records 64 to 66 are not read.
+            ' ConditionTable(0..60) is in records 3 to 63. Records 64 to 66 are not read.
             j = I + 3
-            FileGet(filenum, DepthTable(I), j)
+            FileGet(filenum, ConditionTable(I), j)
         Next
         FileGet(filenum, GroundWater, 67)
         FileGet(filenum, Improvement, 68)
@@ -136,22 +136,22 @@ Partial Public Class Form9
         Call TextBoxCls()
         Call PictureBoxCls()
 
-        ' DepthTable(1) decides which tabs stay usable. A value of 1 disables TabPage1, and 3
+        ' ConditionTable(1) decides which tabs stay usable. A value of 1 disables TabPage1, and 3
         ' disables both TabPage1 and TabPage902. Any other value leaves all tabs enabled. Both
         ' disabling cases switch to TabPage901.
-        If DepthTable(1) = 1 Then
+        If ConditionTable(1) = 1 Then
             TabPage1.Enabled = False
             TabControl901.SelectedTab = TabPage901
         End If
-        If DepthTable(1) = 3 Then
+        If ConditionTable(1) = 3 Then
             TabPage902.Enabled = False
             TabPage1.Enabled = False
             TabControl901.SelectedTab = TabPage901
         End If
-        ' GENZIBAN runs for every value of DepthTable(1). KAIRYOUZIBAN runs only for 1 and 2, so
+        ' GENZIBAN runs for every value of ConditionTable(1). KAIRYOUZIBAN runs only for 1 and 2, so
         ' with 3 or any other value the improved ground is not processed here.
         Call GENZIBAN()
-        If DepthTable(1) = 1 Or DepthTable(1) = 2 Then
+        If ConditionTable(1) = 1 Or ConditionTable(1) = 2 Then
             Call KAIRYOUZIBAN()
         End If
     End Sub
@@ -162,7 +162,7 @@ Partial Public Class Form9
 
         ' "###,##0.000" gives thousands grouping and three decimals, so 1234.5 shows as
         ' "1,234.500" and 0.5 as "0.500".
-        TextBox76.Text = Format(DepthTable(8), "###,##0.000")
+        TextBox76.Text = Format(ConditionTable(8), "###,##0.000")
 
         TextBox75.Text = Format(OriginalGroundTable(0), "###,##0.000")
         ' BSE2 keeps the formatted string, so the box and the message show the same text.
@@ -209,11 +209,11 @@ Partial Public Class Form9
         End If
 
         TextBox51.Text = Format(OriginalGroundTable(1), "###,##0.000")
-        TextBox50.Text = Format(DepthTable(12), "###,##0.000")
-        TextBox53.Text = Format(DepthTable(13), "###,##0.000")
+        TextBox50.Text = Format(ConditionTable(12), "###,##0.000")
+        TextBox53.Text = Format(ConditionTable(13), "###,##0.000")
         ' This gives six decimals without grouping, so 0.0123 shows as "0.012300".
         BSE4 = Format(OriginalGroundTable(23), "#0.000000")
-        BSE5 = Format(DepthTable(24), "#0.000")
+        BSE5 = Format(ConditionTable(24), "#0.000")
         TextBox54.Text = BSE4
         TextBox52.Text = BSE5
         ' OriginalGroundTable(22) is the settlement flag and is read the same way: zero is OK.
@@ -235,7 +235,7 @@ Partial Public Class Form9
         TextBox80.Text = ANS4
     End Sub
     Private Sub KAIRYOUZIBANVIEW()
-        TextBox901.Text = Format(DepthTable(8), "###,##0.000")
+        TextBox901.Text = Format(ConditionTable(8), "###,##0.000")
 
         TextBox902.Text = Format(ImprovedGroundTable(0), "###,##0.000")
         BSE6 = Format(ImprovedGroundTable(1), "###,##0.000")
@@ -283,11 +283,11 @@ Partial Public Class Form9
 
         TextBox46.Text = Format(ImprovedGroundTable(1), "###,##0.000")
 
-        TextBox5.Text = Format(DepthTable(12), "###,##0.000")
-        TextBox49.Text = Format(DepthTable(13), "###,##0.000")
+        TextBox5.Text = Format(ConditionTable(12), "###,##0.000")
+        TextBox49.Text = Format(ConditionTable(13), "###,##0.000")
         ' This gives five decimals, so 0.0123 shows as "0.01230".
         BSE9 = Format(ImprovedGroundTable(23), "#0.00000")
-        BSE10 = Format(DepthTable(24), "#0.000")
+        BSE10 = Format(ConditionTable(24), "#0.000")
         TextBox82.Text = BSE9
         TextBox48.Text = BSE10
 

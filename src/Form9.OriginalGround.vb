@@ -20,8 +20,8 @@ Partial Public Class Form9
         FileGet(filenum, Module1.PONP, 2)
         For I = 0 To 60
             J = I + 3
-            ' DepthTable(I) is stored at record I + 3, so slots 0–60 occupy records 3–63.
-            FileGet(filenum, Module1.DepthTable(I), J)
+            ' ConditionTable(I) is stored at record I + 3, so slots 0–60 occupy records 3–63.
+            FileGet(filenum, Module1.ConditionTable(I), J)
         Next
 
         FileGet(filenum, Module1.GroundWater, 67)
@@ -115,16 +115,16 @@ Partial Public Class Form9
 
         FileClose(filenum)
 
-        DepthTable(40) = DepthTable(8)
+        ConditionTable(40) = ConditionTable(8)
         ' For example, 100 with a factor of 0.2 gives 120.
-        DepthTable(41) = Math.Round(DepthTable(8) * (1 + DepthTable(9)), 3)
-        DepthTable(42) = DepthTable(16)
-        DepthTable(43) = DepthTable(17)
+        ConditionTable(41) = Math.Round(ConditionTable(8) * (1 + ConditionTable(9)), 3)
+        ConditionTable(42) = ConditionTable(16)
+        ConditionTable(43) = ConditionTable(17)
 
 
-        OriginalGroundTable(0) = DepthTable(41)
-        OriginalGroundTable(5) = DepthTable(42)
-        OriginalGroundTable(6) = DepthTable(43)
+        OriginalGroundTable(0) = ConditionTable(41)
+        OriginalGroundTable(5) = ConditionTable(42)
+        OriginalGroundTable(6) = ConditionTable(43)
 
         OriginalGroundTable(2) = 0
 
@@ -134,7 +134,7 @@ Partial Public Class Form9
             OriginalGroundTable(26) = 0.55
         End If
 
-        OriginalGroundTable(1) = Math.Round(OriginalGroundTable(0) * DepthTable(6) * DepthTable(7) / (OriginalGroundTable(5) * OriginalGroundTable(6)), 3)
+        OriginalGroundTable(1) = Math.Round(OriginalGroundTable(0) * ConditionTable(6) * ConditionTable(7) / (OriginalGroundTable(5) * OriginalGroundTable(6)), 3)
 
         OriginalGroundTable(10) = LayerTable(0, 1)
 
@@ -142,7 +142,7 @@ Partial Public Class Form9
 
         OriginalGroundTable(12) = LayerTable(0, 3)
 
-        OriginalGroundTable(13) = DepthTable(28)
+        OriginalGroundTable(13) = ConditionTable(28)
 
         ' qu and qa of the original ground (OriginalGroundTable(3) and (4)).
         Call SIZIRYOKU(OriginalGroundTable, 26, 27)
@@ -157,13 +157,13 @@ Partial Public Class Form9
 
         End If
 
-        OriginalGroundTable(30) = DepthTable(13) / DepthTable(12)
+        OriginalGroundTable(30) = ConditionTable(13) / ConditionTable(12)
 
-        ' Immediate settlement of the original layers 0 to DepthTable(53), an inclusive bound that
+        ' Immediate settlement of the original layers 0 to ConditionTable(53), an inclusive bound that
         ' must stay at 10 or below, because the tables hold 11 rows.
-        OriginalGroundTable(23) = SOKUJI(SettlementTable, LayerTable, LayerBottomTable, DepthTable(53), OriginalGroundTable(30), OriginalGroundTable(1))
+        OriginalGroundTable(23) = SOKUJI(SettlementTable, LayerTable, LayerBottomTable, ConditionTable(53), OriginalGroundTable(30), OriginalGroundTable(1))
 
-        If (OriginalGroundTable(23) > DepthTable(24)) Then
+        If (OriginalGroundTable(23) > ConditionTable(24)) Then
             OriginalGroundTable(22) = 1
         Else
             OriginalGroundTable(22) = 0
@@ -178,9 +178,9 @@ Partial Public Class Form9
 
 
         ' Slots 41–43 go back to records 44–46, following the I + 3 layout.
-        FilePut(filenum, DepthTable(41), 44)
-        FilePut(filenum, DepthTable(42), 45)
-        FilePut(filenum, DepthTable(43), 46)
+        FilePut(filenum, ConditionTable(41), 44)
+        FilePut(filenum, ConditionTable(42), 45)
+        FilePut(filenum, ConditionTable(43), 46)
 
 
         ' The 50 OriginalGroundTable values fill records 350–399 and end just before ImprovedGroundTable at 400.

@@ -62,7 +62,7 @@ Partial Public Class GOPRI
             .DrawString("施工機械の形式", FONTAP, Brushes.Black, LINEX(1), J4)
             ' A code outside 1 to 5 leaves the value column of this row blank. The same applies to
             ' the other Select Case rows below.
-            Select Case DepthTable(0)
+            Select Case ConditionTable(0)
                 Case 1
                     .DrawString("：　クローラクレーン" & PONP, FONTAP, Brushes.Black, LINEX(2), J4)
                 Case 2
@@ -77,7 +77,7 @@ Partial Public Class GOPRI
 
             J4 = J1 + J3 * 2
             .DrawString("荷重状態", FONTAP, Brushes.Black, LINEX(1), J4)
-            Select Case DepthTable(5)
+            Select Case ConditionTable(5)
                 Case 1
                     .DrawString("：　走行時", FONTAP, Brushes.Black, LINEX(2), J4)
                 Case 2
@@ -86,7 +86,7 @@ Partial Public Class GOPRI
 
             J4 = J1 + J3 * 3
             .DrawString("荷重計算方法", FONTAP, Brushes.Black, LINEX(1), J4)
-            Select Case DepthTable(4)
+            Select Case ConditionTable(4)
                 Case 1
                     .DrawString("：　道路土工指針「仮設構造物工指針」によりクレーン反力を求める", FONTAP, Brushes.Black, LINEX(2), J4)
                 Case 2
@@ -95,7 +95,7 @@ Partial Public Class GOPRI
 
             J4 = J1 + J3 * 4
             .DrawString("敷鉄板枚数の形式", FONTAP, Brushes.Black, LINEX(1), J4)
-            Select Case DepthTable(2)
+            Select Case ConditionTable(2)
                 Case 1
                     .DrawString("：　１枚", FONTAP, Brushes.Black, LINEX(2), J4)
                 Case 2
@@ -104,11 +104,11 @@ Partial Public Class GOPRI
 
             J4 = J1 + J3 * 5
             .DrawString("敷鉄板有効面積", FONTAP, Brushes.Black, LINEX(1), J4)
-            Select Case DepthTable(3)
+            Select Case ConditionTable(3)
                 Case 1
                     .DrawString("：　支持地盤養生マニュアルによる率", FONTAP, Brushes.Black, LINEX(2), J4)
                 Case 2
-                    If DepthTable(15) = 0 Then
+                    If ConditionTable(15) = 0 Then
                         .DrawString("：　敷鉄板の有効幅は直接入力値による", FONTAP, Brushes.Black, LINEX(2), J4)
                     Else
                         .DrawString("：　入力値による", FONTAP, Brushes.Black, LINEX(2), J4)
@@ -118,8 +118,8 @@ Partial Public Class GOPRI
 
             J4 = J1 + J3 * 6
             ' This row has no label of its own and continues the effective area row above it. A
-            ' zero in DepthTable(15) prints a dash in place of the percentage from PrintLines(18).
-            If DepthTable(15) = 0 Then
+            ' zero in ConditionTable(15) prints a dash in place of the percentage from PrintLines(18).
+            If ConditionTable(15) = 0 Then
                 .DrawString("：　敷鉄板の有効面積率  f = ―", FONTAP, Brushes.Black, LINEX(2), J4)
             Else
                 .DrawString("：　敷鉄板の有効面積率  f = " & PrintLines(18) & " ％", FONTAP, Brushes.Black, LINEX(2), J4)
@@ -127,7 +127,7 @@ Partial Public Class GOPRI
 
             J4 = J1 + J3 * 7
             .DrawString("支持地盤改良方法", FONTAP, Brushes.Black, LINEX(1), J4)
-            Select Case DepthTable(1)
+            Select Case ConditionTable(1)
                 Case 1
                     .DrawString("：　置き換え", FONTAP, Brushes.Black, LINEX(2), J4)
                 Case 2
@@ -154,7 +154,7 @@ Partial Public Class GOPRI
             ' VIEW1 is passed only the Graphics, so position, scale and drawing path go through
             ' PLANX, PLANY, VIEWSCALE and GRAPPATH. Each call needs them set first, and every
             ' branch overwrites them between its two calls.
-            If DepthTable(0) = 1 Then
+            If ConditionTable(0) = 1 Then
                 .DrawString("図－1.1　模　式　図", FONTAP, Brushes.Black, 380, J4 + 630, stringFormat01)
                 PLANX = 220
                 PLANY = J4 + 50
@@ -164,9 +164,9 @@ Partial Public Class GOPRI
                 VIEWSCALE = 0.2
                 PLANX = 265
                 PLANY = J4 + 300
-                ' DepthTable(2) chooses the plan drawing for one plate (1) or two plates (any
+                ' ConditionTable(2) chooses the plan drawing for one plate (1) or two plates (any
                 ' other value). This matches the plate count row printed above.
-                If DepthTable(2) = 1 Then
+                If ConditionTable(2) = 1 Then
                     GRAPPATH = GRAPPATH17
                 Else
                     GRAPPATH = GRAPPATH18
@@ -175,7 +175,7 @@ Partial Public Class GOPRI
                 Call VIEW1(e.Graphics)
 
 
-            ElseIf DepthTable(0) = 2 Then
+            ElseIf ConditionTable(0) = 2 Then
                 .DrawString("図－1.1　模　式　図", FONTAP, Brushes.Black, 380, J4 + 630, stringFormat01)
                 PLANX = 220
                 PLANY = J4 + 50
@@ -186,14 +186,14 @@ Partial Public Class GOPRI
                 VIEWSCALE = 0.6
                 PLANX = 215
                 PLANY = J4 + 300
-                If DepthTable(2) = 1 Then
+                If ConditionTable(2) = 1 Then
                     GRAPPATH = GRAPPATH15
                 Else
                     GRAPPATH = GRAPPATH16
                 End If
                 Call VIEW1(e.Graphics)
 
-            ElseIf DepthTable(0) = 3 Then
+            ElseIf ConditionTable(0) = 3 Then
                 .DrawString("図－1.1　模　式　図", FONTAP, Brushes.Black, 380, J4 + 630, stringFormat01)
                 PLANX = 220
                 PLANY = J4 + 50
@@ -204,14 +204,14 @@ Partial Public Class GOPRI
                 VIEWSCALE = 0.6
                 PLANX = 235
                 PLANY = J4 + 300
-                If DepthTable(2) = 1 Then
+                If ConditionTable(2) = 1 Then
                     GRAPPATH = GRAPPATH22
                 Else
                     GRAPPATH = GRAPPATH23
                 End If
                 Call VIEW1(e.Graphics)
 
-            ElseIf DepthTable(0) = 4 Then
+            ElseIf ConditionTable(0) = 4 Then
                 ' The cast-in-place pile driver uses a shorter layout. Its views start at J4 + 20
                 ' and J4 + 200, so its caption sits at J4 + 430 instead of J4 + 630.
                 .DrawString("図－1.1　模　式　図", FONTAP, Brushes.Black, 380, J4 + 430, stringFormat01)
@@ -223,7 +223,7 @@ Partial Public Class GOPRI
                 PLANX = 225
                 PLANY = J4 + 200
                 VIEWSCALE = 0.8
-                If DepthTable(2) = 1 Then
+                If ConditionTable(2) = 1 Then
                     GRAPPATH = GRAPPATH12
                 Else
                     GRAPPATH = GRAPPATH21
@@ -244,7 +244,7 @@ Partial Public Class GOPRI
                 GRAPPATHR = GRAPPATH30
                 Call VIEW3(e.Graphics)
                 VIEWSCALE = 0.25
-                If DepthTable(2) = 1 Then
+                If ConditionTable(2) = 1 Then
                     GRAPPATH = GRAPPATH17
                 Else
                     GRAPPATH = GRAPPATH18

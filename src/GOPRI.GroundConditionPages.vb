@@ -82,7 +82,7 @@ Partial Public Class GOPRI
 
             J5 = 236
             J6 = 70
-            For I = 1 To DepthTable(26)
+            For I = 1 To ConditionTable(26)
 
                 .DrawString(CStr(I), FONTAP, Brushes.Black, BreakPoints(1), J5, stringFormat01)
 
@@ -114,7 +114,7 @@ Partial Public Class GOPRI
 
             ' Data rows start at y 232 and are J3 = 24 high. With 3 layers, J2 = 304 and the row
             ' rules fall at 232, 256, 280 and 304. J2 also ends the vertical rules.
-            J2 = 232 + J3 * (DepthTable(26) + 0)
+            J2 = 232 + J3 * (ConditionTable(26) + 0)
             .DrawLine(Pens.Black, LINEX(1), 136, LINEX(10), 136)
             For I = 232 To J2 Step J3
                 .DrawLine(Pens.Black, LINEX(1), I, LINEX(10), I)
@@ -134,8 +134,8 @@ Partial Public Class GOPRI
 
             ' The figure block starts two rows below the table, with its caption 330 further down.
             J4 = J2 + J3 * 2
-            ' The caption number depends on DepthTable(0): 1 or 2 print 1.4, anything else 1.3.
-            If DepthTable(0) = 1 Or DepthTable(0) = 2 Then
+            ' The caption number depends on ConditionTable(0): 1 or 2 print 1.4, anything else 1.3.
+            If ConditionTable(0) = 1 Or ConditionTable(0) = 2 Then
                 .DrawString("図－1.4　模　式　図", FONTAP, Brushes.Black, 430, J4 + 330, stringFormat01)
             Else
                 .DrawString("図－1.3　模　式　図", FONTAP, Brushes.Black, 430, J4 + 330, stringFormat01)
@@ -192,10 +192,10 @@ Partial Public Class GOPRI
 
             J4 = J1 + J3 * 2
             .DrawString("＊　地盤改良　＊", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
-            ' DepthTable(1) = 3 prints a single dashed row and starts the next block at row 4.
+            ' ConditionTable(1) = 3 prints a single dashed row and starts the next block at row 4.
             ' Otherwise six property rows are printed and the next block starts at row 9. J7
             ' always carries the y of the next block heading.
-            If DepthTable(1) = 3 Then
+            If ConditionTable(1) = 3 Then
                 J4 = J1 + J3 * 3
                 .DrawString("地盤改良しない", FONTAP, Brushes.Black, LINEX(1) + 0, J4)
                 .DrawString("―", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
@@ -250,7 +250,7 @@ Partial Public Class GOPRI
 
             ' Without improvement only Df is listed, so the safety block starts two rows down. Df1
             ' and Df2 push it to four.
-            If DepthTable(1) = 3 Then
+            If ConditionTable(1) = 3 Then
                 J7 = J2 + J3 * 2
             Else
                 J4 = J2 + J3 * 2
@@ -283,9 +283,9 @@ Partial Public Class GOPRI
             .DrawString(PrintLines(27), FONTAP, Brushes.Black, LINEX(5) - 8, J4, stringFormat02)
             .DrawString("ｍ", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
 
-            ' The third safety row is added only when DepthTable(1) = 2, and J7 is advanced to
+            ' The third safety row is added only when ConditionTable(1) = 2, and J7 is advanced to
             ' match so the grid covers it.
-            If DepthTable(1) = 2 Then
+            If ConditionTable(1) = 2 Then
                 J4 = J2 + J3 * 3
                 .DrawString("パンチング破壊安全率", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
                 .DrawString("Fsp", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
@@ -301,7 +301,7 @@ Partial Public Class GOPRI
 
             ' The grid starts 3 above the column header row (116 + 24 - 3 = 137) and steps 24 to
             ' J7 - 3, so each text row sits just below a rule. Without improvement and with
-            ' DepthTable(1) other than 2, J7 goes 212, 260, 332 and the rules run from 137 to 329.
+            ' ConditionTable(1) other than 2, J7 goes 212, 260, 332 and the rules run from 137 to 329.
             J2 = J1 + J3 * 1 - 3
             J7 = J7 - 3
             For I = J2 To J7 Step J3
@@ -311,22 +311,22 @@ Partial Public Class GOPRI
                 .DrawLine(Pens.Black, LINEX(I), J2, LINEX(I), J7)
             Next I
 
-            ' This caption number follows DepthTable(4), not the improvement type used for the
+            ' This caption number follows ConditionTable(4), not the improvement type used for the
             ' figure.
-            If DepthTable(4) = 1 Then
+            If ConditionTable(4) = 1 Then
                 .DrawString("図－1.5　模　式　図", FONTAP, Brushes.Black, 420, J4 + 470, stringFormat01)
             Else
                 .DrawString("図－1.4　模　式　図", FONTAP, Brushes.Black, 420, J4 + 470, stringFormat01)
             End If
-            ' The figure is placed 70 below the last row written. DepthTable(1) chooses the path:
+            ' The figure is placed 70 below the last row written. ConditionTable(1) chooses the path:
             ' 1 uses GRAPPATH41, 2 uses GRAPPATH28, any other value uses GRAPPATH36.
-            If DepthTable(1) = 1 Then
+            If ConditionTable(1) = 1 Then
                 PLANX = 150
                 PLANY = J4 + 70
                 VIEWSCALE = 0.6
                 GRAPPATH = GRAPPATH41
                 Call VIEW1(e.Graphics)
-            ElseIf DepthTable(1) = 2 Then
+            ElseIf ConditionTable(1) = 2 Then
                 PLANX = 150
                 PLANY = J4 + 70
                 VIEWSCALE = 0.6

@@ -34,7 +34,7 @@ Partial Public Class GOPRI
             Y5 = J1 + J3 * 1
             ' Only the value 2 selects the outrigger label. Any other value, including 0, falls
             ' through to crawler.
-            If DepthTable(0) = 2 Then
+            If ConditionTable(0) = 2 Then
                 ANS1 = "アウトリガ"
             Else
                 ANS1 = "クローラ"
@@ -249,8 +249,8 @@ Partial Public Class GOPRI
 
             .DrawString("　① 改良地盤下の下部地盤の支持力について照査する", FONTAP, Brushes.Black, LINEX(2), Y5 + 64)
             .DrawString("　② 即時沈下について照査する", FONTAP, Brushes.Black, LINEX(2), Y5 + 96)
-            ' The punching check is listed only when DepthTable(1) is 2.
-            If DepthTable(1) = 2 Then
+            ' The punching check is listed only when ConditionTable(1) is 2.
+            If ConditionTable(1) = 2 Then
                 .DrawString("　③ パンチング破壊について照査する", FONTAP, Brushes.Black, LINEX(2), Y5 + 128)
             End If
             Y5 = Y5 + 40

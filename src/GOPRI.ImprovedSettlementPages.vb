@@ -114,7 +114,7 @@ Partial Public Class GOPRI
             .DrawString("：敷鉄板下面の接地圧　q ＝ Pmax' ＝" & PrintLines(401) & " kN/㎡", FONTAP, Brushes.Black, LINEX(4), J4)
             Y5 = J4 + 20
 
-            If DepthTable(57) > 6 Then
+            If ConditionTable(57) > 6 Then
                 .DrawString("図－3.4　模　式　図", FONTAP, Brushes.Black, 380, PLANY + 560, stringFormat01)
             Else
                 .DrawString("図－3.5　模　式　図", FONTAP, Brushes.Black, 380, PLANY + 560, stringFormat01)
@@ -219,9 +219,9 @@ Partial Public Class GOPRI
             J7 = 335                                ' H/B
             J8 = 723                                ' F1,F2,νｋ,Ｅκ
             J9 = 254                                ' IS
-            ' DepthTable(59) is the number of layers. If it is 0, no rows print and the grid
+            ' ConditionTable(59) is the number of layers. If it is 0, no rows print and the grid
             ' collapses to its header rules.
-            For I = 1 To DepthTable(59)                        ' データ１行分の印刷
+            For I = 1 To ConditionTable(59)                        ' データ１行分の印刷
                 .DrawString(I, FONTAP, Brushes.Black, BreakPoints(1), J5, stringFormat01)
                 .DrawString(PrintLines(J6), FONTAP, Brushes.Black, LINEX(3) - 4, J5, stringFormat02)
                 .DrawString(PrintLines(J7), FONTAP, Brushes.Black, LINEX(4) - 4, J5, stringFormat02)
@@ -237,7 +237,7 @@ Partial Public Class GOPRI
             ' I2 is the bottom of the header band, 4 above the first data line. With 3 layers and
             ' J4 = 212, the rules fall at 272, 296, 320 and 344, one more than the number of rows.
             I2 = J4 + 60
-            J2 = I2 + J3 * DepthTable(59)
+            J2 = I2 + J3 * ConditionTable(59)
 
             .DrawLine(Pens.Black, LINEX(1), J4 + 12, LINEX(10), J4 + 12)
             For I = I2 To J2 Step 24
@@ -258,7 +258,7 @@ Partial Public Class GOPRI
             .DrawString("Se(ｍ)", FONTAP, Brushes.Black, BreakPoints(12), J4 + 40, stringFormat01)               ' 属性数を印字
             J5 = J4 + 64                            ' データ出力の初期位置
             J10 = 720                                ' Is(Hi-1,νi),Se
-            For I = 1 To DepthTable(59)                        ' データ１行分の印刷
+            For I = 1 To ConditionTable(59)                        ' データ１行分の印刷
                 .DrawString(I, FONTAP, Brushes.Black, BreakPoints(1), J5, stringFormat01)
                 .DrawString(PrintLines(J10), FONTAP, Brushes.Black, LINEX(11) - 4, J5, stringFormat02)
                 .DrawString(PrintLines(J10 + 1), FONTAP, Brushes.Black, LINEX(12) - 4, J5, stringFormat02)
@@ -274,7 +274,7 @@ Partial Public Class GOPRI
 
             ' The second table is 48 of header plus one row per layer plus the total row. That
             ' gives J4 + 48 + 24 × (n + 1).
-            J2 = J4 + 72 + J3 * DepthTable(59) - 0
+            J2 = J4 + 72 + J3 * ConditionTable(59) - 0
             ' From here on, J3 holds a y position instead of the 24 row pitch. Each page handler
             ' resets it to 24 before use.
             J3 = J4 + 48

@@ -75,10 +75,10 @@ Partial Public Class GOPRI
 
         Me.Text = "印刷(" & FilenameDir & ")"
 
-        ' DepthTable(I) is stored in record I + 3, so it covers records 3 to 63.
+        ' ConditionTable(I) is stored in record I + 3, so it covers records 3 to 63.
         For I = 0 To 60
             J = I + 3
-            FileGet(filenum, DepthTable(I), J)
+            FileGet(filenum, ConditionTable(I), J)
         Next I
 
         FileGet(filenum, GroundWater, 67)
@@ -201,16 +201,16 @@ Partial Public Class GOPRI
             PrintLines(I) = Format(A, "###,##0.000")
         Next I
 
-        ' Record 5 holds DepthTable(2), because the record number is the index plus 3.
-        PrintLines(5) = Format(DepthTable(2), "0")
+        ' Record 5 holds ConditionTable(2), because the record number is the index plus 3.
+        PrintLines(5) = Format(ConditionTable(2), "0")
 
-        ' Likewise, record 17 holds DepthTable(14).
-        PrintLines(17) = Format(DepthTable(14), "0.000e+00")
-        PrintLines(18) = Format(DepthTable(15), "##0.0")
+        ' Likewise, record 17 holds ConditionTable(14).
+        PrintLines(17) = Format(ConditionTable(14), "0.000e+00")
+        PrintLines(18) = Format(ConditionTable(15), "##0.0")
 
-        PrintLines(18) = Format(DepthTable(15), "##0.0")
+        PrintLines(18) = Format(ConditionTable(15), "##0.0")
 
-        PrintLines(50) = Format(DepthTable(47), "##0.0000")
+        PrintLines(50) = Format(ConditionTable(47), "##0.0000")
 
         J = 0
         ' Steps of 7 from 70 to 133 give 10 rows, matching J from 0 to 9. The last row writes
@@ -307,9 +307,9 @@ Partial Public Class GOPRI
 
         PLANXMIN = 0
         PLANYMIN = 0
-        ' The minimum starts at 0, so the result is never positive. When DepthTable(5) is 0, the
+        ' The minimum starts at 0, so the result is never positive. When ConditionTable(5) is 0, the
         ' loop does not run and both values stay 0.
-        For I = 0 To DepthTable(5) - 1
+        For I = 0 To ConditionTable(5) - 1
             PLANXMIN = Math.Min(PLANXMIN, XCoords(0, I))
             PLANYMIN = Math.Min(PLANYMIN, YCoords(0, I))
         Next I
@@ -317,60 +317,60 @@ Partial Public Class GOPRI
         DWPXMIN = 0
         DWPYMIN = 0
         ' The same rule applies to the second coordinate row, with the point count taken from
-        ' DepthTable(13).
-        For I = 0 To DepthTable(13) - 1
+        ' ConditionTable(13).
+        For I = 0 To ConditionTable(13) - 1
             DWPXMIN = Math.Min(DWPXMIN, XCoords(1, I))
             DWPYMIN = Math.Min(DWPYMIN, YCoords(1, I))
         Next I
 
         '仮設構台図　JRP = 1〜15
 
-        If DepthTable(0) = 1 Or DepthTable(0) = 2 Then
-            ' Within the groups 1-2 and 3-4, JRP = base + 3 × (DepthTable(4) - 1) + DepthTable(1),
-            ' with a base of 0 or 6. For example, group 3, DepthTable(4) = 2 and DepthTable(1) = 2
+        If ConditionTable(0) = 1 Or ConditionTable(0) = 2 Then
+            ' Within the groups 1-2 and 3-4, JRP = base + 3 × (ConditionTable(4) - 1) + ConditionTable(1),
+            ' with a base of 0 or 6. For example, group 3, ConditionTable(4) = 2 and ConditionTable(1) = 2
             ' give 11. Any value outside these cases leaves JRP as it was.
-            If DepthTable(4) = 1 Then
-                If DepthTable(1) = 1 Then
+            If ConditionTable(4) = 1 Then
+                If ConditionTable(1) = 1 Then
                     JRP = 1
-                ElseIf DepthTable(1) = 2 Then
+                ElseIf ConditionTable(1) = 2 Then
                     JRP = 2
-                ElseIf DepthTable(1) = 3 Then
+                ElseIf ConditionTable(1) = 3 Then
                     JRP = 3
                 End If
-            ElseIf DepthTable(4) = 2 Then
-                If DepthTable(1) = 1 Then
+            ElseIf ConditionTable(4) = 2 Then
+                If ConditionTable(1) = 1 Then
                     JRP = 4
-                ElseIf DepthTable(1) = 2 Then
+                ElseIf ConditionTable(1) = 2 Then
                     JRP = 5
-                ElseIf DepthTable(1) = 3 Then
+                ElseIf ConditionTable(1) = 3 Then
                     JRP = 6
                 End If
             End If
-        ElseIf DepthTable(0) = 3 Or DepthTable(0) = 4 Then
-            If DepthTable(4) = 1 Then
-                If DepthTable(1) = 1 Then
+        ElseIf ConditionTable(0) = 3 Or ConditionTable(0) = 4 Then
+            If ConditionTable(4) = 1 Then
+                If ConditionTable(1) = 1 Then
                     JRP = 7
-                ElseIf DepthTable(1) = 2 Then
+                ElseIf ConditionTable(1) = 2 Then
                     JRP = 8
-                ElseIf DepthTable(1) = 3 Then
+                ElseIf ConditionTable(1) = 3 Then
                     JRP = 9
                 End If
-            ElseIf DepthTable(4) = 2 Then
-                If DepthTable(1) = 1 Then
+            ElseIf ConditionTable(4) = 2 Then
+                If ConditionTable(1) = 1 Then
                     JRP = 10
-                ElseIf DepthTable(1) = 2 Then
+                ElseIf ConditionTable(1) = 2 Then
                     JRP = 11
-                ElseIf DepthTable(1) = 3 Then
+                ElseIf ConditionTable(1) = 3 Then
                     JRP = 12
                 End If
             End If
-        ElseIf DepthTable(0) = 5 Then
-            ' Group 5 ignores DepthTable(4).
-            If DepthTable(1) = 1 Then
+        ElseIf ConditionTable(0) = 5 Then
+            ' Group 5 ignores ConditionTable(4).
+            If ConditionTable(1) = 1 Then
                 JRP = 13
-            ElseIf DepthTable(1) = 2 Then
+            ElseIf ConditionTable(1) = 2 Then
                 JRP = 14
-            ElseIf DepthTable(1) = 3 Then
+            ElseIf ConditionTable(1) = 3 Then
                 JRP = 15
             End If
         End If
@@ -399,7 +399,7 @@ Partial Public Class GOPRI
 
         BatchPrintNumberM = 24
 
-        ' The page numbers are fixed text. When DepthTable(4) is 1, every page from §1 item 3
+        ' The page numbers are fixed text. When ConditionTable(4) is 1, every page from §1 item 3
         ' onward moves one page later. A change to the report's page layout must be made in both
         ' branches.
         ListBox1.Items.Add("")
@@ -409,7 +409,7 @@ Partial Public Class GOPRI
         ListBox1.Items.Add("  1:　1.基本データ")
         ListBox1.Items.Add("  2:　2.施工機械・敷鉄板")
 
-        If DepthTable(4) = 1 Then
+        If ConditionTable(4) = 1 Then
             ListBox1.Items.Add("  4:　3.地盤条件")
             ListBox1.Items.Add("  5:　4.地盤改良・根入れ長・安全率")
             ListBox1.Items.Add("  6:§2.原地盤の照査")
@@ -423,9 +423,9 @@ Partial Public Class GOPRI
             ListBox1.Items.Add(" 10:　　2）原地盤の即時沈下量の計算")
             ListBox1.Items.Add(" 10:　　3）原地盤即時沈下の照査について")
 
-            ' When DepthTable(1) is 3, the improved-ground section is left out. When it is 2, the
+            ' When ConditionTable(1) is 3, the improved-ground section is left out. When it is 2, the
             ' punching check is added, which moves the results list one page later.
-            If DepthTable(1) = 3 Then
+            If ConditionTable(1) = 3 Then
                 ListBox1.Items.Add(" 11:§3.照査結果一覧")
             Else
                 ListBox1.Items.Add(" 11:§3.改良地盤の照査")
@@ -442,7 +442,7 @@ Partial Public Class GOPRI
                 ListBox1.Items.Add(" 17:　　1）即時沈下の計算式")
                 ListBox1.Items.Add(" 18:　　2）改良地盤の即時沈下量の計算")
                 ListBox1.Items.Add(" 18:　　3）改良地盤即時沈下の照査について")
-                If DepthTable(1) = 2 Then
+                If ConditionTable(1) = 2 Then
                     ListBox1.Items.Add(" 19:　7.パンチング破壊の照査")
                     ListBox1.Items.Add(" 20:§4.照査結果一覧")
                 Else
@@ -465,7 +465,7 @@ Partial Public Class GOPRI
             ListBox1.Items.Add("  9:　　2）原地盤の即時沈下量の計算")
             ListBox1.Items.Add("  9:　　3）原地盤即時沈下の照査について")
 
-            If DepthTable(1) = 3 Then
+            If ConditionTable(1) = 3 Then
                 ListBox1.Items.Add(" 10:§3.照査結果一覧")
             Else
                 ListBox1.Items.Add(" 10:§3.改良地盤の照査")
@@ -481,7 +481,7 @@ Partial Public Class GOPRI
                 ListBox1.Items.Add(" 16:　　1）即時沈下の計算式")
                 ListBox1.Items.Add(" 17:　　2）改良地盤の即時沈下量の計算")
                 ListBox1.Items.Add(" 17:　　3）改良地盤即時沈下の照査について")
-                If DepthTable(1) = 2 Then
+                If ConditionTable(1) = 2 Then
                     ListBox1.Items.Add(" 18:　7.パンチング破壊の照査")
                     ListBox1.Items.Add(" 19:§4.照査結果一覧")
                 Else

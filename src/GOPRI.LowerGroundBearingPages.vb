@@ -37,8 +37,8 @@ Partial Public Class GOPRI
         '１行進む
         Y5 = J1 + J3 * 1
 
-        ' A DepthTable(0) of 2 gives アウトリガ; any other value gives クローラ.
-        If DepthTable(0) = 2 Then       '0ﾀｲﾌﾟ-----------
+        ' A ConditionTable(0) of 2 gives アウトリガ; any other value gives クローラ.
+        If ConditionTable(0) = 2 Then       '0ﾀｲﾌﾟ-----------
             ANS1 = "アウトリガ"
         Else                   '1ﾀｲﾌﾟ-----------
             ANS1 = "クローラ"
@@ -236,9 +236,9 @@ Partial Public Class GOPRI
 
         PLANX = 150
         PLANY = Y5 + 30
-        ' A DepthTable(57) greater than 6 captions the diagram as figure 3.3; otherwise it is
+        ' A ConditionTable(57) greater than 6 captions the diagram as figure 3.3; otherwise it is
         ' captioned as 3.4. The caption sits 260 below PLANY.
-        If DepthTable(57) > 6 Then
+        If ConditionTable(57) > 6 Then
             g.DrawString("図－3.3　模　式　図", FONTAP, Brushes.Black, 340, PLANY + 260, stringFormat01)
         Else
             g.DrawString("図－3.4　模　式　図", FONTAP, Brushes.Black, 340, PLANY + 260, stringFormat01)

@@ -137,9 +137,9 @@ Partial Public Class GOPRI
             .DrawString("(kN/m3)", FONTAP, Brushes.Black, BreakPoints(6), J4 + 64, stringFormat01)
             J5 = J4 + 100
             J6 = 520
-            ' One table row per improved layer; the row count is DepthTable(55) + 1, so a value of
+            ' One table row per improved layer; the row count is ConditionTable(55) + 1, so a value of
             ' 0 still prints one row.
-            J7 = DepthTable(55) + 1
+            J7 = ConditionTable(55) + 1
             '**** 改良地盤の数だけ ループする
             For I = 1 To J7
                 ' Row text starts at J4 + 100, four units below each 24-unit rule, so the text
@@ -168,12 +168,12 @@ Partial Public Class GOPRI
             .DrawString(PrintLines(484), FONTAP, Brushes.Black, LINEX(7) - 4, J5, stringFormat02)
 
             '**** グラフ作成 ****
-            J2 = J4 + 96 + J3 * (DepthTable(55) + 2)
+            J2 = J4 + 96 + J3 * (ConditionTable(55) + 2)
             '**** GRAPH SQARE DRAW
             J5 = J4 + 96
             .DrawLine(Pens.Black, LINEX(1), J4, LINEX(7), J4)
             ' The horizontal rules run from the header bottom (J4 + 96) to J2 in 24-unit steps.
-            ' For DepthTable(55) = 2 there are three layer rows plus the total row, so rules fall
+            ' For ConditionTable(55) = 2 there are three layer rows plus the total row, so rules fall
             ' at J4 + 96, +120, +144, +168 and +192.
             For I = J5 To J2 Step J3
                 .DrawLine(Pens.Black, LINEX(1), I, LINEX(7), I)
@@ -182,13 +182,13 @@ Partial Public Class GOPRI
                 .DrawLine(Pens.Black, LINEX(I), J4, LINEX(I), J2)
             Next I
             J4 = J2 + 24
-            ' The schematic is drawn only when DepthTable(57) is 6 or less.
-            If DepthTable(57) <= 6# Then
+            ' The schematic is drawn only when ConditionTable(57) is 6 or less.
+            If ConditionTable(57) <= 6# Then
                 .DrawString("図－3.3　模　式　図", FONTAP, Brushes.Black, 380, J2 + 240, stringFormat01)
                 PLANX = 260 : PLANY = J2 + 30
-                ' DepthTable(1) = 2 selects the GRAPPATH28 drawing; any other value selects
+                ' ConditionTable(1) = 2 selects the GRAPPATH28 drawing; any other value selects
                 ' GRAPPATH41. Both use the same 0.3 scale.
-                If DepthTable(1) = 2 Then
+                If ConditionTable(1) = 2 Then
                     VIEWSCALE = 0.3 : GRAPPATH = GRAPPATH28
                 Else
                     VIEWSCALE = 0.3 : GRAPPATH = GRAPPATH41

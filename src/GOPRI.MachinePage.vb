@@ -49,9 +49,9 @@ Partial Public Class GOPRI
             .DrawString("＊　施工機械寸法・荷重　＊", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
 
             J4 = J1 + J3 * 3
-            ' DepthTable(0) selects machine type 1 to 5. Any other value leaves the item label
+            ' ConditionTable(0) selects machine type 1 to 5. Any other value leaves the item label
             ' blank, but the symbol, value and unit still print.
-            Select Case DepthTable(0)
+            Select Case ConditionTable(0)
                 Case 1 : .DrawString("クローラ短辺長", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
                 Case 2 : .DrawString("アウトリガフロート短辺長", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
                 Case 3 : .DrawString("三点支持機クローラ短辺長", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
@@ -63,7 +63,7 @@ Partial Public Class GOPRI
             .DrawString("ｍ", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
 
             J4 = J1 + J3 * 4
-            Select Case DepthTable(0)
+            Select Case ConditionTable(0)
                 Case 1 : .DrawString("クローラ長辺長", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
                 Case 2 : .DrawString("アウトリガフロート長辺長", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
                 Case 3 : .DrawString("三点支持機クローラ長辺長", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
@@ -75,7 +75,7 @@ Partial Public Class GOPRI
             .DrawString("ｍ", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
 
             J4 = J1 + J3 * 5
-            Select Case DepthTable(0)
+            Select Case ConditionTable(0)
                 Case 1, 2 : .DrawString("クレーン自重", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
                 Case 3 : .DrawString("三点支持機重量", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
                 Case 4 : .DrawString("杭打機重量", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
@@ -86,7 +86,7 @@ Partial Public Class GOPRI
             .DrawString("kN", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
 
             J4 = J1 + J3 * 6
-            Select Case DepthTable(0)
+            Select Case ConditionTable(0)
                 Case 1, 2, 5 : .DrawString("吊り荷重", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
                 Case 3 : .DrawString("リーダ等", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
                 Case 4 : .DrawString("押込み・引抜き力", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
@@ -96,7 +96,7 @@ Partial Public Class GOPRI
             .DrawString("kN", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
 
             J4 = J1 + J3 * 7
-            Select Case DepthTable(0)
+            Select Case ConditionTable(0)
                 Case 1, 2, 5 : .DrawString("吊り金具他", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
                 Case 3 : .DrawString("オーガ他", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
                 Case 4 : .DrawString("定規鉄板等", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
@@ -117,13 +117,13 @@ Partial Public Class GOPRI
             .DrawString(PrintLines(38), FONTAP, Brushes.Black, LINEX(5) - 8, J4, stringFormat02)
             .DrawString("kN", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
 
-            ' J5 is the index of the next free row. Travel (DepthTable(5) = 1) adds one pressure
-            ' row, side lifting (DepthTable(4) = 1) adds three, and otherwise none is added. The
+            ' J5 is the index of the next free row. Travel (ConditionTable(5) = 1) adds one pressure
+            ' row, side lifting (ConditionTable(4) = 1) adds three, and otherwise none is added. The
             ' rows below therefore start at row 10, 11 or 13. Travel takes precedence when both
             ' flags are 1.
             J5 = 10
             J4 = J1 + J3 * J5
-            If DepthTable(5) = 1 Then
+            If ConditionTable(5) = 1 Then
                 .DrawString("走行時接地圧:P1=0.5ΣW/(B*L)", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
                 .DrawString("P1", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
                 ' The travel P1 comes from PrintLines(39), while the working-time P1 uses
@@ -132,7 +132,7 @@ Partial Public Class GOPRI
                 .DrawString("kN/㎡", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
                 J5 = J5 + 1
 
-            ElseIf DepthTable(4) = 1 Then '作業時側方吊り
+            ElseIf ConditionTable(4) = 1 Then '作業時側方吊り
                 .DrawString("作業時側方吊り接地圧:P1=0.75ΣW/(B*L)", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
                 .DrawString("P1", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
                 .DrawString(PrintLines(40), FONTAP, Brushes.Black, LINEX(5) - 8, J4, stringFormat02)
@@ -203,9 +203,9 @@ Partial Public Class GOPRI
             J4 = J1 + J3 * (J5 + 8)
             .DrawString("敷鉄板の有効面積率", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
             .DrawString("ｆ", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
-            ' With DepthTable(15) = 0 no ratio is shown. A dash is centred in the value column,
+            ' With ConditionTable(15) = 0 no ratio is shown. A dash is centred in the value column,
             ' but the % unit still prints.
-            If DepthTable(15) = 0 Then
+            If ConditionTable(15) = 0 Then
                 .DrawString("―", FONTAP, Brushes.Black, BreakPoints(4), J4, stringFormat01)
             Else
                 .DrawString(PrintLines(18), FONTAP, Brushes.Black, LINEX(5) - 8, J4, stringFormat02)
@@ -244,7 +244,7 @@ Partial Public Class GOPRI
             ' All diagram anchors are relative to J4, so the plan and side views move down with
             ' the extra pressure rows. Between machine types only PLANY1 and the GRAPPATH pair
             ' change. Type 5 and any unmatched value use GRAPPATH29 and GRAPPATH30.
-            If DepthTable(0) = 1 Then 'クローラ
+            If ConditionTable(0) = 1 Then 'クローラ
                 PLANX = 265 : PLANY = J4 + 300
                 PLANX1 = 120
                 PLANY1 = J4 + 120
@@ -259,7 +259,7 @@ Partial Public Class GOPRI
                 GRAPPATHR = GRAPPATH2
                 Call VIEW3(e.Graphics)
 
-            ElseIf DepthTable(0) = 2 Then 'アウトリガ
+            ElseIf ConditionTable(0) = 2 Then 'アウトリガ
                 PLANX = 265 : PLANY = J4 + 300
                 PLANX1 = 120
                 PLANY1 = J4 + 90
@@ -272,7 +272,7 @@ Partial Public Class GOPRI
                 GRAPPATHR = GRAPPATH11
                 Call VIEW3(e.Graphics)
 
-            ElseIf DepthTable(0) = 3 Then  '三点支持機クローラ
+            ElseIf ConditionTable(0) = 3 Then  '三点支持機クローラ
                 PLANX = 265 : PLANY = J4 + 300
                 PLANX1 = 120
                 PLANY1 = J4 + 40
@@ -285,7 +285,7 @@ Partial Public Class GOPRI
                 GRAPPATHR = GRAPPATH20
                 Call VIEW3(e.Graphics)
 
-            ElseIf DepthTable(0) = 4 Then  '杭打機
+            ElseIf ConditionTable(0) = 4 Then  '杭打機
                 PLANX = 265 : PLANY = J4 + 300
                 PLANX1 = 120
                 PLANY1 = J4 + 40

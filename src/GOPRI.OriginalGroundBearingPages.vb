@@ -40,7 +40,7 @@ Partial Public Class GOPRI
             Y5 = J1 + J3 * 2
             ' Only a value of 2 selects the outrigger float wording, and every other value,
             ' including 1 and 3, is labelled as crawler.
-            If DepthTable(0) = 2 Then
+            If ConditionTable(0) = 2 Then
                 ANS1 = "アウトリガフロート"
             Else
                 ANS1 = "クローラ"
@@ -124,13 +124,13 @@ Partial Public Class GOPRI
             .DrawString("図－2.1　模　式　図", FONTAP, Brushes.Black, 400, PLANY + 320, stringFormat01)
             ' Types 1 and 3 share GRAPPATH4, type 2 uses GRAPPATH13 and any other value uses
             ' GRAPPATH36. The scale is 0.6 in every case.
-            If DepthTable(0) = 1 Then
+            If ConditionTable(0) = 1 Then
                 VIEWSCALE = 0.6
                 GRAPPATH = GRAPPATH4
-            ElseIf DepthTable(0) = 2 Then
+            ElseIf ConditionTable(0) = 2 Then
                 VIEWSCALE = 0.6
                 GRAPPATH = GRAPPATH13
-            ElseIf DepthTable(0) = 3 Then
+            ElseIf ConditionTable(0) = 3 Then
                 VIEWSCALE = 0.6
                 GRAPPATH = GRAPPATH4
             Else
@@ -163,7 +163,7 @@ Partial Public Class GOPRI
             J4 = J1 + J3 * 0
             .DrawString("2.　原地盤の支持力度の計算", FONTAP, Brushes.Black, LINEX(1), J1)
             Y5 = J1 + J3 * 1
-            If DepthTable(0) = 2 Then
+            If ConditionTable(0) = 2 Then
                 ANS1 = "アウトリガフロート"
             Else
                 ANS1 = "クローラ"

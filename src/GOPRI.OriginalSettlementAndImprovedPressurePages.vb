@@ -89,9 +89,9 @@ Partial Public Class GOPRI
         J8 = 643
         J9 = 164
         ' Each layer's values sit 7 slots apart in PrintLines, which is why J6, J8, J9 and J10 all
-        ' step by 7. Depths (J7) are packed one per slot. The row count is DepthTable(53) + 1, so
+        ' step by 7. Depths (J7) are packed one per slot. The row count is ConditionTable(53) + 1, so
         ' a value of -1 prints no rows.
-        For I = 1 To DepthTable(53) + 1
+        For I = 1 To ConditionTable(53) + 1
             g.DrawString(I, FONTAP, Brushes.Black, BreakPoints(1), J5, stringFormat01)
             g.DrawString(PrintLines(J6), FONTAP, Brushes.Black, LINEX(3) - 4, J5, stringFormat02)
             g.DrawString(PrintLines(J7), FONTAP, Brushes.Black, LINEX(4) - 4, J5, stringFormat02)
@@ -113,7 +113,7 @@ Partial Public Class GOPRI
         ' Row rules start at J4 + 60, which is 4 px above each text row at J4 + 64. Their step of
         ' 24 only matches J3 while J3 stays 24.
         I2 = J4 + 60 - 0
-        J2 = I2 + J3 * (DepthTable(53) + 1)
+        J2 = I2 + J3 * (ConditionTable(53) + 1)
 
         ' The header band runs from J4 + 12 to J4 + 60. Its labels are placed at +16, +28 and +40
         ' inside it.
@@ -136,7 +136,7 @@ Partial Public Class GOPRI
 
         J5 = J4 + 64 - 0
         J10 = 640
-        For I = 1 To DepthTable(53) + 1
+        For I = 1 To ConditionTable(53) + 1
             g.DrawString(I, FONTAP, Brushes.Black, BreakPoints(1), J5, stringFormat01)
             ' The layer number here must line up with the first table, so J10 keeps the same
             ' stride of 7 as J8.
@@ -151,7 +151,7 @@ Partial Public Class GOPRI
 
         ' After J4 is moved down by 12, the bottom is 48 px of header, then one 24 px line per
         ' layer, then one extra 24 px line for the total. For 3 layers that is J4 + 72 + 72.
-        J4 = J4 + 12 - 0 : J2 = J4 + 72 + J3 * (DepthTable(53) + 1) - 0
+        J4 = J4 + 12 - 0 : J2 = J4 + 72 + J3 * (ConditionTable(53) + 1) - 0
         ' From here J3 holds the y of the first row rule instead of the row height. Any later code
         ' that uses J3 as spacing would get this position instead.
         J3 = J4 + 48 - 0
@@ -220,7 +220,7 @@ Partial Public Class GOPRI
         Y5 = J1 + J3 * 2
         ' A value of 2 selects the outrigger wording. Every other value falls back to the crawler
         ' wording.
-        If DepthTable(0) = 2 Then
+        If ConditionTable(0) = 2 Then
             ANS1 = "アウトリガ"
         Else
             ANS1 = "クローラ"
@@ -309,20 +309,20 @@ Partial Public Class GOPRI
         g.DrawString("図－3.1　模　式　図", FONTAP, Brushes.Black, 360, Y5 + 410, stringFormat01)
         PLANX = 150 : PLANY = Y5 + 10
 
-        ' The picture is chosen by DepthTable(1) (2 or other) crossed with DepthTable(0) (2, 1 or
+        ' The picture is chosen by ConditionTable(1) (2 or other) crossed with ConditionTable(0) (2, 1 or
         ' 3, or other). The scale is 0.5 in every branch.
-        If DepthTable(1) = 2 Then
-            If DepthTable(0) = 2 Then
+        If ConditionTable(1) = 2 Then
+            If ConditionTable(0) = 2 Then
                 VIEWSCALE = 0.5 : GRAPPATH = GRAPPATH14
-            ElseIf DepthTable(0) = 1 Or DepthTable(0) = 3 Then
+            ElseIf ConditionTable(0) = 1 Or ConditionTable(0) = 3 Then
                 VIEWSCALE = 0.5 : GRAPPATH = GRAPPATH5
             Else
                 VIEWSCALE = 0.5 : GRAPPATH = GRAPPATH28
             End If
         Else
-            If DepthTable(0) = 2 Then
+            If ConditionTable(0) = 2 Then
                 VIEWSCALE = 0.5 : GRAPPATH = GRAPPATH42
-            ElseIf DepthTable(0) = 1 Or DepthTable(0) = 3 Then
+            ElseIf ConditionTable(0) = 1 Or ConditionTable(0) = 3 Then
                 VIEWSCALE = 0.5 : GRAPPATH = GRAPPATH43
             Else
                 VIEWSCALE = 0.5 : GRAPPATH = GRAPPATH41

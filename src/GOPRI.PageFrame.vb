@@ -9,12 +9,12 @@ Partial Public Class GOPRI
         ' as they are.
         FilePut(filenum, ComName, 800)
         FileClose(filenum)
-        ' When DepthTable(4) is 1, PrintDocument19 also gets the page settings; otherwise the two
+        ' When ConditionTable(4) is 1, PrintDocument19 also gets the page settings; otherwise the two
         ' branches below are the same.
-        If DepthTable(4) = 1 Then
-            ' DepthTable(1) = 3 uses the short set of pages 1 to 9 and 18; every other value uses
+        If ConditionTable(4) = 1 Then
+            ' ConditionTable(1) = 3 uses the short set of pages 1 to 9 and 18; every other value uses
             ' the long set.
-            If DepthTable(1) = 3 Then
+            If ConditionTable(1) = 3 Then
                 ' If any assignment throws, PageSet and Show are skipped and only the message is
                 ' shown.
                 Try
@@ -54,9 +54,9 @@ Partial Public Class GOPRI
                     PrintDocument20.DefaultPageSettings = PPrintSetting
                     PrintDocument15.DefaultPageSettings = PPrintSetting
                     PrintDocument16.DefaultPageSettings = PPrintSetting
-                    ' PrintDocument17 gets settings only when DepthTable(1) is 2; PrintDocument18
+                    ' PrintDocument17 gets settings only when ConditionTable(1) is 2; PrintDocument18
                     ' gets them in both cases.
-                    If DepthTable(1) = 2 Then
+                    If ConditionTable(1) = 2 Then
                         PrintDocument17.DefaultPageSettings = PPrintSetting
                         PrintDocument18.DefaultPageSettings = PPrintSetting
                     Else
@@ -69,7 +69,7 @@ Partial Public Class GOPRI
                 End Try
             End If
         Else
-            If DepthTable(1) = 3 Then
+            If ConditionTable(1) = 3 Then
                 Try
                     PrintDocument1.DefaultPageSettings = PPrintSetting
                     PrintDocument2.DefaultPageSettings = PPrintSetting
@@ -105,7 +105,7 @@ Partial Public Class GOPRI
                     PrintDocument20.DefaultPageSettings = PPrintSetting
                     PrintDocument15.DefaultPageSettings = PPrintSetting
                     PrintDocument16.DefaultPageSettings = PPrintSetting
-                    If DepthTable(1) = 2 Then
+                    If ConditionTable(1) = 2 Then
                         PrintDocument17.DefaultPageSettings = PPrintSetting
                         PrintDocument18.DefaultPageSettings = PPrintSetting
                     Else

@@ -5,22 +5,22 @@ Partial Public Class GOPRI
 
     ''' <summary>
     ''' Shows the page chosen in NumericUpDown1 in the preview control. Two selectors decide which
-    ''' document backs each page number: DepthTable(4) and DepthTable(1). Together they give six
-    ''' page-to-document tables of different lengths. With DepthTable(4) = 1, DepthTable(1) values
+    ''' document backs each page number: ConditionTable(4) and ConditionTable(1). Together they give six
+    ''' page-to-document tables of different lengths. With ConditionTable(4) = 1, ConditionTable(1) values
     ''' 3, 2 and 1 offer 11, 20 and 19 pages. Otherwise they offer 10, 19 and 18 pages. A page
     ''' number past the end of the active table is ignored, and no message is shown.
     ''' </summary>
     Private Sub PageSet()
-        ' DepthTable(4) = 1 selects the tables in which PrintDocument19 is inserted as page 3,
+        ' ConditionTable(4) = 1 selects the tables in which PrintDocument19 is inserted as page 3,
         ' which pushes PrintDocument3 and the documents after it one page later. Every other value
-        ' of DepthTable(4), including 0, uses the Else tables, where pages 1 to 9 map straight to
+        ' of ConditionTable(4), including 0, uses the Else tables, where pages 1 to 9 map straight to
         ' PrintDocument1 to PrintDocument9. The same page number can therefore show different
         ' documents: page 5 is PrintDocument4 here and PrintDocument5 in the Else tables.
-        If DepthTable(4) = 1 Then
-            ' DepthTable(1) fixes how many pages the table offers. A value other than 1, 2 or 3
+        If ConditionTable(4) = 1 Then
+            ' ConditionTable(1) fixes how many pages the table offers. A value other than 1, 2 or 3
             ' matches no branch, so the method ends without touching BPNON, the Document or the
             ' preview.
-            If DepthTable(1) = 3 Then
+            If ConditionTable(1) = 3 Then
                 ' The spinner is one-based and the cases are zero-based, so Value - 1 picks the
                 ' case, and every case stores Value itself back into BPNON. For example, Value 3
                 ' runs Case 2 and sets BPNON = 3. Value is a Decimal, so some values match no
@@ -181,7 +181,7 @@ Partial Public Class GOPRI
                             BPNON = 11
                             ' Page 11 is the last page of this table and shows PrintDocument18.
                             ' PrintDocument10 to PrintDocument17 cannot be reached when
-                            ' DepthTable(1) = 3 and DepthTable(4) = 1.
+                            ' ConditionTable(1) = 3 and ConditionTable(4) = 1.
                             PrintPreviewControl1.Document = PrintDocument18
                             Me.Show()
                         Catch ex As Exception
@@ -191,7 +191,7 @@ Partial Public Class GOPRI
                         PrintPreviewControl1.Visible() = True
                         PrintPreviewControl1.Columns = 1
                 End Select
-            ElseIf DepthTable(1) = 2 Then
+            ElseIf ConditionTable(1) = 2 Then
                 ' Twenty pages. Pages 1 to 15 follow the shifted order with PrintDocument19 as
                 ' page 3, so page 11 is PrintDocument10 and page 15 is PrintDocument14. A Value
                 ' above 20 matches no case.
@@ -221,7 +221,7 @@ Partial Public Class GOPRI
                     Case 2
                         Try
                             BPNON = 3
-                            ' Same inserted third page as in the DepthTable(1) = 3 table.
+                            ' Same inserted third page as in the ConditionTable(1) = 3 table.
                             PrintPreviewControl1.Document = PrintDocument19
                             Me.Show()
                         Catch ex As Exception
@@ -422,8 +422,8 @@ Partial Public Class GOPRI
                         PrintPreviewControl1.Visible() = True
                         PrintPreviewControl1.Columns = 1
                 End Select
-            ElseIf DepthTable(1) = 1 Then
-                ' Nineteen pages. This table is identical to the DepthTable(1) = 2 table up to
+            ElseIf ConditionTable(1) = 1 Then
+                ' Nineteen pages. This table is identical to the ConditionTable(1) = 2 table up to
                 ' page 18, which is PrintDocument16. A Value above 19 matches no case.
                 Select Case NumericUpDown1.Value - 1
                     Case 0
@@ -641,9 +641,9 @@ Partial Public Class GOPRI
             End If
         Else
             ' These tables have no PrintDocument19, and pages 1 to 9 map directly to
-            ' PrintDocument1 to PrintDocument9. With DepthTable(1) = 3 there are ten pages. As
-            ' above, a DepthTable(1) value other than 1, 2 or 3 leaves everything unchanged.
-            If DepthTable(1) = 3 Then
+            ' PrintDocument1 to PrintDocument9. With ConditionTable(1) = 3 there are ten pages. As
+            ' above, a ConditionTable(1) value other than 1, 2 or 3 leaves everything unchanged.
+            If ConditionTable(1) = 3 Then
                 Select Case NumericUpDown1.Value - 1
                     Case 0
                         Try
@@ -671,7 +671,7 @@ Partial Public Class GOPRI
                         Try
                             BPNON = 3
                             ' Page 3 is PrintDocument3 here, not PrintDocument19 as in the
-                            ' DepthTable(4) = 1 tables.
+                            ' ConditionTable(4) = 1 tables.
                             PrintPreviewControl1.Document = PrintDocument3
                             Me.Show()
                         Catch ex As Exception
@@ -760,9 +760,9 @@ Partial Public Class GOPRI
                         PrintPreviewControl1.Visible() = True
                         PrintPreviewControl1.Columns = 1
                 End Select
-            ElseIf DepthTable(1) = 2 Then
+            ElseIf ConditionTable(1) = 2 Then
                 ' Nineteen pages. Pages 1 to 14 map directly to PrintDocument1 to PrintDocument14.
-                ' This table is one page shorter than the DepthTable(4) = 1 table of the same type
+                ' This table is one page shorter than the ConditionTable(4) = 1 table of the same type
                 ' because it has no inserted third page.
                 Select Case NumericUpDown1.Value - 1
                     Case 0
@@ -924,7 +924,7 @@ Partial Public Class GOPRI
                             BPNON = 15
                             ' Page 15 takes PrintDocument20, and pages 16 to 18 then take
                             ' PrintDocument15 to PrintDocument17. This is the same run as pages 16
-                            ' to 19 of the DepthTable(4) = 1 table, one page earlier.
+                            ' to 19 of the ConditionTable(4) = 1 table, one page earlier.
                             PrintPreviewControl1.Document = PrintDocument20
                             Me.Show()
                         Catch ex As Exception
@@ -979,8 +979,8 @@ Partial Public Class GOPRI
                         PrintPreviewControl1.Visible() = True
                         PrintPreviewControl1.Columns = 1
                 End Select
-            ElseIf DepthTable(1) = 1 Then
-                ' Eighteen pages. This table matches the DepthTable(1) = 2 table of this group up
+            ElseIf ConditionTable(1) = 1 Then
+                ' Eighteen pages. This table matches the ConditionTable(1) = 2 table of this group up
                 ' to page 17, which is PrintDocument16. A Value above 18 matches no case.
                 Select Case NumericUpDown1.Value - 1
                     Case 0

@@ -34,10 +34,10 @@ Partial Public Class GOPRI
     Private Sub GOPRI_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Click, PrintPreviewControl1.Click
         ' Form data changes only one thing: PrintDocument19 is added to each list. Apart from
         ' that, the two outer branches assign the same documents.
-        If DepthTable(4) = 1 Then 'ONLY IF THERE IS DATA CONTAINED IN THE FORM DESIGN
+        If ConditionTable(4) = 1 Then 'ONLY IF THERE IS DATA CONTAINED IN THE FORM DESIGN
             ' Value 3 uses the short list: PrintDocument1 to 9 and 18, plus 19 here, which makes
             ' 11 documents. Documents 10 to 17 and 20 are not touched on this path.
-            If DepthTable(1) = 3 Then
+            If ConditionTable(1) = 3 Then
                 Try
 
                     ' Each assignment stands alone, so their order matters only in one way. An
@@ -92,7 +92,7 @@ Partial Public Class GOPRI
                     PrintDocument16.DefaultPageSettings = Me.PPrintSetting
                     ' Only PrintDocument17 depends on value 2. PrintDocument18 is assigned on both
                     ' sides.
-                    If DepthTable(1) = 2 Then
+                    If ConditionTable(1) = 2 Then
                         PrintDocument17.DefaultPageSettings = Me.PPrintSetting
                         PrintDocument18.DefaultPageSettings = Me.PPrintSetting
                     Else
@@ -107,7 +107,7 @@ Partial Public Class GOPRI
             End If
         Else
             ' Without form data, value 3 assigns 10 documents: PrintDocument1 to 9 and 18.
-            If DepthTable(1) = 3 Then
+            If ConditionTable(1) = 3 Then
                 Try
 
                     PrintDocument1.DefaultPageSettings = Me.PPrintSetting
@@ -148,7 +148,7 @@ Partial Public Class GOPRI
                     PrintDocument20.DefaultPageSettings = Me.PPrintSetting
                     PrintDocument15.DefaultPageSettings = Me.PPrintSetting
                     PrintDocument16.DefaultPageSettings = Me.PPrintSetting
-                    If DepthTable(1) = 2 Then
+                    If ConditionTable(1) = 2 Then
                         PrintDocument17.DefaultPageSettings = Me.PPrintSetting
                         PrintDocument18.DefaultPageSettings = Me.PPrintSetting
                     Else
@@ -195,8 +195,8 @@ Partial Public Class GOPRI
 
 
         ' Same lists and counts as in GOPRI_Click. Keep the two in step.
-        If DepthTable(4) = 1 Then 'ONLY IF THERE IS DATA CONTAINED IN THE FORM DESIGN
-            If DepthTable(1) = 3 Then
+        If ConditionTable(4) = 1 Then 'ONLY IF THERE IS DATA CONTAINED IN THE FORM DESIGN
+            If ConditionTable(1) = 3 Then
                 Try
 
                     PrintDocument1.DefaultPageSettings = Me.PPrintSetting
@@ -239,7 +239,7 @@ Partial Public Class GOPRI
                     PrintDocument20.DefaultPageSettings = Me.PPrintSetting
                     PrintDocument15.DefaultPageSettings = Me.PPrintSetting
                     PrintDocument16.DefaultPageSettings = Me.PPrintSetting
-                    If DepthTable(1) = 2 Then
+                    If ConditionTable(1) = 2 Then
                         PrintDocument17.DefaultPageSettings = Me.PPrintSetting
                         PrintDocument18.DefaultPageSettings = Me.PPrintSetting
                     Else
@@ -252,7 +252,7 @@ Partial Public Class GOPRI
                 End Try
             End If
         Else
-            If DepthTable(1) = 3 Then
+            If ConditionTable(1) = 3 Then
                 Try
 
                     PrintDocument1.DefaultPageSettings = Me.PPrintSetting
@@ -289,7 +289,7 @@ Partial Public Class GOPRI
                     PrintDocument20.DefaultPageSettings = Me.PPrintSetting
                     PrintDocument15.DefaultPageSettings = Me.PPrintSetting
                     PrintDocument16.DefaultPageSettings = Me.PPrintSetting
-                    If DepthTable(1) = 2 Then
+                    If ConditionTable(1) = 2 Then
                         PrintDocument17.DefaultPageSettings = Me.PPrintSetting
                         PrintDocument18.DefaultPageSettings = Me.PPrintSetting
                     Else
@@ -311,8 +311,8 @@ Partial Public Class GOPRI
     ''' three handlers.
     ''' </summary>
     Private Sub ButtonA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonA.Click
-        If DepthTable(4) = 1 Then 'ONLY IF THERE IS DATA CONTAINED IN THE FORM DESIGN
-            If DepthTable(1) = 3 Then
+        If ConditionTable(4) = 1 Then 'ONLY IF THERE IS DATA CONTAINED IN THE FORM DESIGN
+            If ConditionTable(1) = 3 Then
                 Try
 
                     PrintDocument1.DefaultPageSettings = Me.PPrintSetting
@@ -355,7 +355,7 @@ Partial Public Class GOPRI
                     PrintDocument20.DefaultPageSettings = Me.PPrintSetting
                     PrintDocument15.DefaultPageSettings = Me.PPrintSetting
                     PrintDocument16.DefaultPageSettings = Me.PPrintSetting
-                    If DepthTable(1) = 2 Then
+                    If ConditionTable(1) = 2 Then
                         PrintDocument17.DefaultPageSettings = Me.PPrintSetting
                         PrintDocument18.DefaultPageSettings = Me.PPrintSetting
                     Else
@@ -369,7 +369,7 @@ Partial Public Class GOPRI
                 End Try
             End If
         Else
-            If DepthTable(1) = 3 Then
+            If ConditionTable(1) = 3 Then
                 Try
 
                     PrintDocument1.DefaultPageSettings = Me.PPrintSetting
@@ -408,7 +408,7 @@ Partial Public Class GOPRI
                     PrintDocument20.DefaultPageSettings = Me.PPrintSetting
                     PrintDocument15.DefaultPageSettings = Me.PPrintSetting
                     PrintDocument16.DefaultPageSettings = Me.PPrintSetting
-                    If DepthTable(1) = 2 Then
+                    If ConditionTable(1) = 2 Then
                         PrintDocument17.DefaultPageSettings = Me.PPrintSetting
                         PrintDocument18.DefaultPageSettings = Me.PPrintSetting
                     Else
@@ -430,8 +430,8 @@ Partial Public Class GOPRI
     ''' three handlers.
     ''' </summary>
     Private Sub ButtonB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonB.Click
-        If DepthTable(4) = 1 Then 'ONLY IF THERE IS DATA CONTAINED IN THE FORM DESIGN
-            If DepthTable(1) = 3 Then
+        If ConditionTable(4) = 1 Then 'ONLY IF THERE IS DATA CONTAINED IN THE FORM DESIGN
+            If ConditionTable(1) = 3 Then
                 Try
 
                     PrintDocument1.DefaultPageSettings = Me.PPrintSetting
@@ -474,7 +474,7 @@ Partial Public Class GOPRI
                     PrintDocument20.DefaultPageSettings = Me.PPrintSetting
                     PrintDocument15.DefaultPageSettings = Me.PPrintSetting
                     PrintDocument16.DefaultPageSettings = Me.PPrintSetting
-                    If DepthTable(1) = 2 Then
+                    If ConditionTable(1) = 2 Then
                         PrintDocument17.DefaultPageSettings = Me.PPrintSetting
                         PrintDocument18.DefaultPageSettings = Me.PPrintSetting
                     Else
@@ -489,7 +489,7 @@ Partial Public Class GOPRI
                 End Try
             End If
         Else
-            If DepthTable(1) = 3 Then
+            If ConditionTable(1) = 3 Then
                 Try
 
                     PrintDocument1.DefaultPageSettings = Me.PPrintSetting
@@ -528,7 +528,7 @@ Partial Public Class GOPRI
                     PrintDocument20.DefaultPageSettings = Me.PPrintSetting
                     PrintDocument15.DefaultPageSettings = Me.PPrintSetting
                     PrintDocument16.DefaultPageSettings = Me.PPrintSetting
-                    If DepthTable(1) = 2 Then
+                    If ConditionTable(1) = 2 Then
                         PrintDocument17.DefaultPageSettings = Me.PPrintSetting
                         PrintDocument18.DefaultPageSettings = Me.PPrintSetting
                     Else

@@ -5,8 +5,8 @@ Partial Public Class GOPRI
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Prints the report one document at a time. The page list depends on DepthTable(4), which
-    ''' decides whether a contents page is added, and on DepthTable(1), which picks the set of
+    ''' Prints the report one document at a time. The page list depends on ConditionTable(4), which
+    ''' decides whether a contents page is added, and on ConditionTable(1), which picks the set of
     ''' pages.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -22,12 +22,12 @@ Partial Public Class GOPRI
             Exit Sub
         End Try
 
-        ' When DepthTable(4) = 1, the CONTENTS page (PrintDocument19) is added third. Every later
+        ' When ConditionTable(4) = 1, the CONTENTS page (PrintDocument19) is added third. Every later
         ' BPNON is therefore one higher than in the Else branch.
-        If DepthTable(4) = 1 Then
-            ' DepthTable(1) must be 1, 2 or 3. Any other value prints nothing beyond the first
+        If ConditionTable(4) = 1 Then
+            ' ConditionTable(1) must be 1, 2 or 3. Any other value prints nothing beyond the first
             ' page.
-            If DepthTable(1) = 3 Then
+            If ConditionTable(1) = 3 Then
                 '目次
                 BPNON = 2
                 Call PrintDocument2.Print()
@@ -59,7 +59,7 @@ Partial Public Class GOPRI
                 BPNON = 11
                 ' Set 3 skips PrintDocument10 to 17 and 20 and goes straight to PrintDocument18.
                 Call PrintDocument18.Print()
-            ElseIf DepthTable(1) = 2 Then
+            ElseIf ConditionTable(1) = 2 Then
                 '目次
                 BPNON = 2
                 Call PrintDocument2.Print()
@@ -113,7 +113,7 @@ Partial Public Class GOPRI
                 '8.三次元構造解析による変位量（SUII7-8）
                 BPNON = 20
                 Call PrintDocument18.Print()
-            ElseIf DepthTable(1) = 1 Then
+            ElseIf ConditionTable(1) = 1 Then
                 '目次
                 BPNON = 2
                 Call PrintDocument2.Print()
@@ -162,7 +162,7 @@ Partial Public Class GOPRI
                 Call PrintDocument18.Print()
             End If
         Else
-            If DepthTable(1) = 3 Then
+            If ConditionTable(1) = 3 Then
                 '目次
                 BPNON = 2
                 Call PrintDocument2.Print()
@@ -185,7 +185,7 @@ Partial Public Class GOPRI
                 Call PrintDocument9.Print()
                 BPNON = 10
                 Call PrintDocument18.Print()
-            ElseIf DepthTable(1) = 2 Then
+            ElseIf ConditionTable(1) = 2 Then
                 '目次
                 BPNON = 2
                 Call PrintDocument2.Print()
@@ -229,7 +229,7 @@ Partial Public Class GOPRI
                 '８．三次元構造解析
                 BPNON = 19
                 Call PrintDocument18.Print()
-            ElseIf DepthTable(1) = 1 Then
+            ElseIf ConditionTable(1) = 1 Then
                 '目次
                 BPNON = 2
                 Call PrintDocument2.Print()
@@ -291,13 +291,13 @@ Partial Public Class GOPRI
         PL.DrawString("Y", FONTAP, Brushes.Black, PLANX - 12, PLANY - PLANY1 + 8)
 
         'GRAPHJUNBINO
-        For I = 0 To DepthTable(5) - 1
+        For I = 0 To ConditionTable(5) - 1
             X1 = PLANX + XCoords(0, I) * SSCALE
             ' Y is subtracted so that positive plan Y goes up on the page.
             Y1 = PLANY - YCoords(0, I) * SSCALE
             ' The last point joins back to point 0, which closes the outline. With a single point,
             ' the line runs from the point to itself.
-            If I = DepthTable(5) - 1 Then
+            If I = ConditionTable(5) - 1 Then
                 X2 = PLANX + XCoords(0, 0) * SSCALE
                 Y2 = PLANY - YCoords(0, 0) * SSCALE
             Else
@@ -336,9 +336,9 @@ Partial Public Class GOPRI
         Dim g As Graphics
         g = PT
 
-        ' Centre points come from row 2, and DepthTable(16) is their count. Each is drawn as a
+        ' Centre points come from row 2, and ConditionTable(16) is their count. Each is drawn as a
         ' circle of radius 6.
-        For I = 0 To DepthTable(16) - 1
+        For I = 0 To ConditionTable(16) - 1
             X1 = PLANX + XCoords(2, I) * SSCALE
             Y1 = PLANY - YCoords(2, I) * SSCALE
             g.DrawEllipse(Pens.Black, X1 - 6, Y1 - 6, 12, 12)

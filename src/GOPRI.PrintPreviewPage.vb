@@ -18,8 +18,8 @@ Partial Public Class GOPRI
     End Sub
 
     ''' <summary>
-    ''' Prints one page of the report per click. The page is NumericUpDown1.Value, and DepthTable(4)
-    ''' and DepthTable(1) pick which of six page-to-document tables applies. BPNON always gets the
+    ''' Prints one page of the report per click. The page is NumericUpDown1.Value, and ConditionTable(4)
+    ''' and ConditionTable(1) pick which of six page-to-document tables applies. BPNON always gets the
     ''' page number, never the number in the PrintDocument name, so the two differ wherever a table
     ''' skips or reorders documents. Every branch works the same way: assign BPNON, call Print on
     ''' one document, and turn any exception into the same warning. A click that matches no table or
@@ -27,13 +27,13 @@ Partial Public Class GOPRI
     ''' </summary>
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         Call PRINTERSET()
-        ' DepthTable(4) = 1 selects the tables that put PrintDocument19 on page 3 and push
+        ' ConditionTable(4) = 1 selects the tables that put PrintDocument19 on page 3 and push
         ' PrintDocument3 onward back by one page. Any other value selects the tables where low
         ' page numbers equal the document numbers.
-        If DepthTable(4) = 1 Then
-            ' Page counts in this half: DepthTable(1) = 3 gives 11 pages, 2 gives 20, and every
+        If ConditionTable(4) = 1 Then
+            ' Page counts in this half: ConditionTable(1) = 3 gives 11 pages, 2 gives 20, and every
             ' other value, including 0 and 1, gives 19.
-            If DepthTable(1) = 3 Then
+            If ConditionTable(1) = 3 Then
                 ' Value - 1 makes the cases zero-based, so page 1 is Case 0 and page 11 is Case
                 ' 10. Value is Decimal, so a fractional value, or any page past 11 in this table,
                 ' matches no case and the click prints nothing with no warning.
@@ -168,8 +168,8 @@ Partial Public Class GOPRI
                         End Try
                 End Select
 
-            ElseIf DepthTable(1) = 2 Then
-                ' Twenty pages, Cases 0 to 19. Pages 1 to 10 match the DepthTable(1) = 3 table.
+            ElseIf ConditionTable(1) = 2 Then
+                ' Twenty pages, Cases 0 to 19. Pages 1 to 10 match the ConditionTable(1) = 3 table.
                 ' From page 11 on, this table continues with PrintDocument10 instead of ending on
                 ' PrintDocument18.
                 Select Case NumericUpDown1.Value - 1
@@ -384,8 +384,8 @@ Partial Public Class GOPRI
                 End Select
 
             Else
-                ' Reached for any DepthTable(1) other than 3 or 2. This table matches the
-                ' DepthTable(1) = 2 table up to page 18, then stops at 19 pages. PrintDocument17
+                ' Reached for any ConditionTable(1) other than 3 or 2. This table matches the
+                ' ConditionTable(1) = 2 table up to page 18, then stops at 19 pages. PrintDocument17
                 ' is left out, and page 19 prints PrintDocument18.
                 Select Case NumericUpDown1.Value - 1
                     Case 0
@@ -576,7 +576,7 @@ Partial Public Class GOPRI
                     Case 18
                         Try
                             BPNON = 19
-                            ' Page 19 here is PrintDocument18. In the DepthTable(1) = 2 table,
+                            ' Page 19 here is PrintDocument18. In the ConditionTable(1) = 2 table,
                             ' page 19 is PrintDocument17.
                             PrintDocument18.Print()
 
@@ -589,9 +589,9 @@ Partial Public Class GOPRI
 
             End If
         Else
-            ' With DepthTable(4) not 1 there is no PrintDocument19 page, and only DepthTable(1)
+            ' With ConditionTable(4) not 1 there is no PrintDocument19 page, and only ConditionTable(1)
             ' values 3, 2 and 1 have a table. Any other value makes the click do nothing.
-            If DepthTable(1) = 3 Then
+            If ConditionTable(1) = 3 Then
 
                 ' Ten pages, Cases 0 to 9. Pages 1 to 9 print PrintDocument1 to PrintDocument9, so
                 ' BPNON equals the document number there. Page 10 jumps to PrintDocument18.
@@ -618,7 +618,7 @@ Partial Public Class GOPRI
                                 MsgBox("ErrorNo=999" & vbCrLf & "プリンターの電源が入っていないか接続されていません", MsgBoxStyle.Exclamation)
                             End If
                         End Try
-                    ' Page 3 is PrintDocument3 here, but PrintDocument19 when DepthTable(4) = 1.
+                    ' Page 3 is PrintDocument3 here, but PrintDocument19 when ConditionTable(4) = 1.
                     ' Every later document sits one page earlier in this half.
                     Case 2
                         Try
@@ -708,7 +708,7 @@ Partial Public Class GOPRI
 
                 End Select
 
-            ElseIf DepthTable(1) = 2 Then
+            ElseIf ConditionTable(1) = 2 Then
                 ' Nineteen pages, Cases 0 to 18. Pages 1 to 14 print PrintDocument1 to
                 ' PrintDocument14. Page 15 is PrintDocument20, then PrintDocument15 to
                 ' PrintDocument18 fill pages 16 to 19.
@@ -829,7 +829,7 @@ Partial Public Class GOPRI
                             End If
                         End Try
                     ' PrintDocument20 lands on page 15 here, one page earlier than with
-                    ' DepthTable(4) = 1, because no PrintDocument19 page comes before it.
+                    ' ConditionTable(4) = 1, because no PrintDocument19 page comes before it.
                     Case 14
                         Try
                             BPNON = 15
@@ -867,8 +867,8 @@ Partial Public Class GOPRI
                         End Try
                 End Select
 
-            ElseIf DepthTable(1) = 1 Then
-                ' Eighteen pages, Cases 0 to 17. This table matches the DepthTable(1) = 2 table
+            ElseIf ConditionTable(1) = 1 Then
+                ' Eighteen pages, Cases 0 to 17. This table matches the ConditionTable(1) = 2 table
                 ' through page 17. PrintDocument17 is left out, and page 18 prints
                 ' PrintDocument18.
                 Select Case NumericUpDown1.Value - 1
@@ -1008,7 +1008,7 @@ Partial Public Class GOPRI
                         Catch ex As Exception
                             MsgBox("ErrorNo=999" & vbCrLf & "プリンターの電源が入っていないか接続されていません", MsgBoxStyle.Exclamation)
                         End Try
-                    ' Page 18 is PrintDocument18 here but PrintDocument17 when DepthTable(1) = 2.
+                    ' Page 18 is PrintDocument18 here but PrintDocument17 when ConditionTable(1) = 2.
                     ' A page 19 matches no case in this table.
                     Case 17
                         Try

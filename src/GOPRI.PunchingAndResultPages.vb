@@ -147,7 +147,7 @@ Partial Public Class GOPRI
                 ' line changes with the chosen font.
                 .DrawString("                               必要となる。", FONTAP, Brushes.Red, 184, Y5 + 20)
             End If
-            If DepthTable(57) > 6 Then
+            If ConditionTable(57) > 6 Then
                 .DrawString("図－3.5　模　式　図", FONTAP, Brushes.Black, 420, Y5 + 448, stringFormat01)
             Else
                 .DrawString("図－3.6　模　式　図", FONTAP, Brushes.Black, 420, Y5 + 448, stringFormat01)
@@ -161,7 +161,7 @@ Partial Public Class GOPRI
         End With
     End Sub
     ''' <summary>
-    ''' This draws the summary page. When DepthTable(1) is 1 or 2, improved-ground sections 3 to 5
+    ''' This draws the summary page. When ConditionTable(1) is 1 or 2, improved-ground sections 3 to 5
     ''' are added, and when it is 2 the punching section 6 is added as well. A value of 3 also
     ''' changes the chapter heading.
     ''' </summary>
@@ -172,7 +172,7 @@ Partial Public Class GOPRI
             LINEX(1) = 120 : LINEX(2) = 142 : LINEX(3) = 156 : LINEX(4) = 184 : LINEX(5) = 255 : LINEX(6) = 258 : LINEX(7) = 312
             J1 = 116 : J3 = 24 : J4 = J2 + J3 : X5 = 148 : X6 = 312
             .DrawString(Str(BPNON), FONTAP, Brushes.Black, 20, 1100)
-            If DepthTable(1) = 3 Then
+            If ConditionTable(1) = 3 Then
                 .DrawString("§3.　照査結果の一覧", FONTAP, Brushes.Black, 116, J1)
             Else
                 .DrawString("§4.　照査結果の一覧", FONTAP, Brushes.Black, 116, J1)
@@ -210,7 +210,7 @@ Partial Public Class GOPRI
                 .DrawString("・判定　　Sea ＜ Se で沈下に対しては不安定で地盤改良等が必要となる。", FONTAP, Brushes.Red, LINEX(4), Y5)
             End If
 
-            If DepthTable(1) = 1 Or DepthTable(1) = 2 Then
+            If ConditionTable(1) = 1 Or ConditionTable(1) = 2 Then
                 Y5 = J1 + J3 * 9
                 .DrawString("3. 改良地盤支持力の照査結果", FONTAP, Brushes.Black, LINEX(2), Y5)
                 Y5 = J1 + J3 * 10
@@ -260,7 +260,7 @@ Partial Public Class GOPRI
 
             End If
 
-            If DepthTable(1) = 2 Then
+            If ConditionTable(1) = 2 Then
 
                 Y5 = J1 + J3 * 21
                 .DrawString("6. パンチング破壊照査結果", FONTAP, Brushes.Black, 142, Y5)

@@ -30,10 +30,10 @@ Partial Public Class GOPRI
         g.DrawString("  作業時接地圧", FONTAP, Brushes.Black, 116, Y5)
         Y5 = Y5 + 24
         '
-        If DepthTable(0) = 1 Then
+        If ConditionTable(0) = 1 Then
             ' The printed values come from PrintLines(40), (41) and (42) for P1, P2 and P3; DAT1
             ' and LINE1 built here are not drawn.
-            DAT1 = Format(DepthTable(37), "Ｐ1 ＝ ###,##0.000 kN/㎡")
+            DAT1 = Format(ConditionTable(37), "Ｐ1 ＝ ###,##0.000 kN/㎡")
             LINE1 = g.MeasureString(DAT1, FONTAP).Width
             LINE2 = g.MeasureString("Ｐ1 ", FONTAP).Width
             LINE3 = g.MeasureString("Ｐ1 ＝  ", FONTAP).Width
@@ -65,7 +65,7 @@ Partial Public Class GOPRI
             '
             Y5 = Y5 + 96
             '
-            DAT1 = Format(DepthTable(38), "Ｐ2 ＝ ###,##0.000 kN/㎡")
+            DAT1 = Format(ConditionTable(38), "Ｐ2 ＝ ###,##0.000 kN/㎡")
             LINE1 = g.MeasureString(DAT1, FONTAP).Width
             LINE2 = g.MeasureString("Ｐ2 ", FONTAP).Width
             LINE3 = g.MeasureString("Ｐ2 ＝ ", FONTAP).Width
@@ -97,7 +97,7 @@ Partial Public Class GOPRI
             '
             Y5 = Y5 + 96
             '
-            DAT1 = Format(DepthTable(39), "Ｐ3 ＝ ###,##0.000 kN/㎡")
+            DAT1 = Format(ConditionTable(39), "Ｐ3 ＝ ###,##0.000 kN/㎡")
             LINE1 = g.MeasureString(DAT1, FONTAP).Width
             LINE2 = g.MeasureString("Ｐ3 ", FONTAP).Width
             LINE3 = g.MeasureString("Ｐ3 ＝ ", FONTAP).Width
@@ -123,10 +123,10 @@ Partial Public Class GOPRI
             '
             Y5 = Y5 + 96
             '
-        ElseIf DepthTable(0) = 2 Then
+        ElseIf ConditionTable(0) = 2 Then
             ' The truck crane uses the factor 0.375 for both P1 and P2; only the result line,
             ' PrintLines(40) or (41), differs.
-            DAT1 = Format(DepthTable(37), "Ｐ1 ＝ ###,##0.000 kN/㎡")
+            DAT1 = Format(ConditionTable(37), "Ｐ1 ＝ ###,##0.000 kN/㎡")
             LINE1 = g.MeasureString(DAT1, FONTAP).Width
             LINE2 = g.MeasureString("Ｐ1 ", FONTAP).Width
             LINE3 = g.MeasureString("Ｐ1 ＝  ", FONTAP).Width
@@ -154,7 +154,7 @@ Partial Public Class GOPRI
             g.DrawString(PTEXT(7), FONTAP, Brushes.Black, TABSET(5) + LINE3 + LINE5 / 2, Y5 + 64, stringFormat01)
             Y5 = Y5 + 96
             '
-            DAT1 = Format(DepthTable(38), "Ｐ2 ＝ ###,##0.000 kN/㎡")
+            DAT1 = Format(ConditionTable(38), "Ｐ2 ＝ ###,##0.000 kN/㎡")
             LINE1 = g.MeasureString(DAT1, FONTAP).Width
             LINE2 = g.MeasureString("Ｐ2 ", FONTAP).Width
             LINE3 = g.MeasureString("Ｐ2 ＝ ", FONTAP).Width
@@ -181,7 +181,7 @@ Partial Public Class GOPRI
             '
             Y5 = Y5 + 96
             '
-            DAT1 = Format(DepthTable(39), "Ｐ3 ＝ ###,##0.000 kN/㎡")
+            DAT1 = Format(ConditionTable(39), "Ｐ3 ＝ ###,##0.000 kN/㎡")
             LINE1 = g.MeasureString(DAT1, FONTAP).Width
             LINE2 = g.MeasureString("Ｐ3 ", FONTAP).Width
             LINE3 = g.MeasureString("Ｐ3 ＝ ", FONTAP).Width
@@ -207,7 +207,7 @@ Partial Public Class GOPRI
             Y5 = Y5 + 96
         Else
             ' Types other than 1 and 2 print a single P = ΣW / (B × L) block instead of P1 to P3.
-            DAT1 = Format(DepthTable(37), "Ｐ ＝ ###,##0.000 kN/㎡")
+            DAT1 = Format(ConditionTable(37), "Ｐ ＝ ###,##0.000 kN/㎡")
             LINE1 = g.MeasureString(DAT1, FONTAP).Width
             LINE2 = g.MeasureString("Ｐ ", FONTAP).Width
             LINE3 = g.MeasureString("Ｐ ＝  ", FONTAP).Width
@@ -234,11 +234,11 @@ Partial Public Class GOPRI
             Y5 = Y5 + 96
         End If
         '
-        Q = DepthTable(32) + DepthTable(33) + DepthTable(34)
+        Q = ConditionTable(32) + ConditionTable(33) + ConditionTable(34)
         DAT1 = Format(Q, "###,##0.000")
         g.DrawString("ここに、", FONTAP, Brushes.Black, 184, Y5)
         '
-        If DepthTable(0) = 1 Or DepthTable(0) = 2 Then
+        If ConditionTable(0) = 1 Or ConditionTable(0) = 2 Then
             ' Symbols are drawn at 255 and their meanings start at 258, so each colon follows its
             ' symbol.
             g.DrawString("Ｐ1", FONTAP, Brushes.Black, 255, Y5, stringFormat02)
@@ -255,7 +255,7 @@ Partial Public Class GOPRI
             g.DrawString("Ｗ", FONTAP, Brushes.Black, 255, Y5 + 40, stringFormat02)
             ' Only the wording of W, B and L changes by type; crawler machines use crawler
             ' lengths, the truck crane uses outrigger float lengths.
-            If DepthTable(0) = 1 Then
+            If ConditionTable(0) = 1 Then
                 g.DrawString("：クローラクレーン自重  Ｗ = " & PrintLines(34) & " kN", FONTAP, Brushes.Black, 258, Y5 + 40)
                 g.DrawString("Ｔ", FONTAP, Brushes.Black, 255, Y5 + 60, stringFormat02)
                 g.DrawString("：付加荷重（吊り荷重等） Ｔ = " & DAT1 & " kN", FONTAP, Brushes.Black, 258, Y5 + 60)
@@ -285,7 +285,7 @@ Partial Public Class GOPRI
             g.DrawString("ΣW", FONTAP, Brushes.Black, 255, Y5 + 20, stringFormat02)
             g.DrawString("：作業時荷重　ΣW = Ｗ+Ｔ = " & PrintLines(38) & " kN", FONTAP, Brushes.Black, 258, Y5 + 20)
             g.DrawString("Ｗ", FONTAP, Brushes.Black, 255, Y5 + 40, stringFormat02)
-            If DepthTable(0) = 3 Then
+            If ConditionTable(0) = 3 Then
                 g.DrawString("：三点支持機自重  Ｗ = " & PrintLines(34) & " kN", FONTAP, Brushes.Black, 258, Y5 + 40)
                 g.DrawString("Ｔ", FONTAP, Brushes.Black, 255, Y5 + 60, stringFormat02)
                 g.DrawString("：付加荷重（吊り荷重等） Ｔ = " & DAT1 & " kN", FONTAP, Brushes.Black, 258, Y5 + 60)
@@ -295,7 +295,7 @@ Partial Public Class GOPRI
 
                 g.DrawString("：クローラ長辺長  Ｌ = " & PrintLines(10) & " ｍ", FONTAP, Brushes.Black, 258, Y5 + 100)
 
-            ElseIf DepthTable(0) = 4 Then
+            ElseIf ConditionTable(0) = 4 Then
                 g.DrawString("：杭打機自重  Ｗ = " & PrintLines(34) & " kN", FONTAP, Brushes.Black, 258, Y5 + 40)
                 g.DrawString("Ｔ", FONTAP, Brushes.Black, 255, Y5 + 60, stringFormat02)
                 g.DrawString("：付加荷重（吊り荷重等） Ｔ = " & DAT1 & " kN", FONTAP, Brushes.Black, 258, Y5 + 60)
@@ -321,13 +321,13 @@ Partial Public Class GOPRI
         End If
         '
 
-        If DepthTable(0) = 1 Then
+        If ConditionTable(0) = 1 Then
             g.DrawString("図－1.3　建設用重機の載荷方法（クローラクレーン）", FONTAP, Brushes.Black, 420, Y5 + 460, stringFormat01)
-        ElseIf DepthTable(0) = 2 Then
+        ElseIf ConditionTable(0) = 2 Then
             g.DrawString("図－1.3　建設用重機の載荷方法（トラッククレーン）", FONTAP, Brushes.Black, 420, Y5 + 460, stringFormat01)
-        ElseIf DepthTable(0) = 3 Then
+        ElseIf ConditionTable(0) = 3 Then
             g.DrawString("図－1.3　建設用重機の載荷方法（三点支持機）", FONTAP, Brushes.Black, 420, Y5 + 350, stringFormat01)
-        ElseIf DepthTable(0) = 4 Then
+        ElseIf ConditionTable(0) = 4 Then
             g.DrawString("図－1.3　建設用重機の載荷方法（杭打機）", FONTAP, Brushes.Black, 420, Y5 + 350, stringFormat01)
         End If
         '
@@ -336,19 +336,19 @@ Partial Public Class GOPRI
         ' The figure starts 20 below the legend, above the caption.
         PLANY = Y5 + 20
         '
-        If DepthTable(0) = 1 Then
+        If ConditionTable(0) = 1 Then
             VIEWSCALE = 0.75
             GRAPPATH = GRAPPATH26
             Call VIEW1(e.Graphics)
-        ElseIf DepthTable(0) = 2 Then
+        ElseIf ConditionTable(0) = 2 Then
             VIEWSCALE = 0.75
             GRAPPATH = GRAPPATH27
             Call VIEW1(e.Graphics)
-        ElseIf DepthTable(0) = 3 Then
+        ElseIf ConditionTable(0) = 3 Then
             VIEWSCALE = 0.75
             GRAPPATH = GRAPPATH37
             Call VIEW1(e.Graphics)
-        ElseIf DepthTable(0) = 4 Then
+        ElseIf ConditionTable(0) = 4 Then
             VIEWSCALE = 0.75
             GRAPPATH = GRAPPATH38
             Call VIEW1(e.Graphics)

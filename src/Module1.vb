@@ -8,7 +8,7 @@ Module Module1
     ''' A VB array bound is the last index, not the count, so this holds 61 entries, indices 0 to
     ''' 60. The same rule applies to every array below.
     ''' </summary>
-    Public DepthTable(60) As Double
+    Public ConditionTable(60) As Double
     ''' <summary>
     ''' Both bounds are inclusive, so this is 12 by 7: rows 0 to 11, columns 0 to 6, 84 cells in
     ''' all.
@@ -28,9 +28,9 @@ Module Module1
     Public XCoords(3, 40) As Double
     Public YCoords(3, 40) As Double
     ''' <summary>
-    ''' RadiusTable and PTEXT both run from 0 to 1800, giving 1801 slots each.
+    ''' RecordTable and PTEXT both run from 0 to 1800, giving 1801 slots each.
     ''' </summary>
-    Public RadiusTable(1800) As Double
+    Public RecordTable(1800) As Double
     Public LengthTable(2, 40) As Double
     Public SectionXTable(2, 40) As Double
     Public WidthTable(1, 40) As Double

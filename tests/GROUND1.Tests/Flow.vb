@@ -29,7 +29,7 @@ Public Class Flow
         IO.File.WriteAllBytes(Working, New Byte(128 * 1100 - 1) {})
         NEWF = 0 : NEW1 = 0 : NEW2 = 0 : NEW3 = 0 : NEW5 = 0
         FilenameDir = ""
-        Array.Clear(DepthTable, 0, DepthTable.Length)
+        Array.Clear(ConditionTable, 0, ConditionTable.Length)
     End Sub
 
     ''' <summary>A trial started on the day given, as the login stores it.</summary>

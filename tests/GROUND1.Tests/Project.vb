@@ -7,7 +7,7 @@ Public Module Project
 
     Public Sub Prepare(method As Integer, Optional load As Double = 60)
         Flow.Fresh()
-        ' DepthTable(k) is record k + 3: machine 2 (truck crane), improvement method, B, L, P, i, PB, PL, B', L'
+        ' ConditionTable(k) is record k + 3: machine 2 (truck crane), improvement method, B, L, P, i, PB, PL, B', L'
         For Each pair In {({0, 2}), ({1, method}), ({6, 0.9}), ({7, 5}), ({8, load}), ({9, 0.2}), ({12, 1.5}), ({13, 6}), ({16, 1.5}), ({17, 6})}
             Put(pair(0) + 3, pair(1))
         Next
