@@ -37,8 +37,8 @@ Partial Public Class GOPRI
 
             Call PrintArea(e.Graphics)
             Call DateTime(e.Graphics)
-            Call PageNomber(e.Graphics)
-            Call PageFootor(e.Graphics)
+            Call PageNumber(e.Graphics)
+            Call PageFooter(e.Graphics)
             ' Str puts a leading space in front of a non-negative number.
             .DrawString(Str(BPNON), FONTAP, Brushes.Black, 20, 1100)
             TABSET(1) = 116

@@ -7,16 +7,16 @@ Partial Public Class GOPRI
 	Inherits System.Windows.Forms.Form
 
     Private Sub PrintDocument3_PrintPage(sender As Object, e As PrintPageEventArgs) Handles PrintDocument3.PrintPage
-        ' PNO is advanced before PageNomber runs, so the printed number counts this page.
+        ' PNO is advanced before PageNumber runs, so the printed number counts this page.
         PNO = PNO + 1
 
         PrintArea(e.Graphics)
 
         Call DateTime(e.Graphics)
 
-        Call PageNomber(e.Graphics)
+        Call PageNumber(e.Graphics)
 
-        Call PageFootor(e.Graphics)
+        Call PageFooter(e.Graphics)
 
         With e.Graphics
             ' Str puts a leading space before a non-negative number.
@@ -38,62 +38,62 @@ Partial Public Class GOPRI
                 ' Each break point is the midpoint of a column, e.g. (96 + 140) / 2 = 118 for the
                 ' No column. Headers and the layer number and soil type are drawn at these
                 ' midpoints, so changing a LINEX value moves both the rules and the text.
-                BreakPoints(I) = (LINEX(I) + LINEX(I + 1)) / 2
+                ColumnCentres(I) = (LINEX(I) + LINEX(I + 1)) / 2
             Next I
 
             .DrawString("  3.　地盤条件", FONTAP, Brushes.Black, 116, J1)
 
-            .DrawString("No", FONTAP, Brushes.Black, BreakPoints(1), 176, stringFormat01)
+            .DrawString("No", FONTAP, Brushes.Black, ColumnCentres(1), 176, stringFormat01)
 
-            .DrawString("層厚", FONTAP, Brushes.Black, BreakPoints(2), 152, stringFormat01)
-            .DrawString("Ｔ", FONTAP, Brushes.Black, BreakPoints(2), 176, stringFormat01)
-            .DrawString("(m)", FONTAP, Brushes.Black, BreakPoints(2), 200, stringFormat01)
+            .DrawString("層厚", FONTAP, Brushes.Black, ColumnCentres(2), 152, stringFormat01)
+            .DrawString("Ｔ", FONTAP, Brushes.Black, ColumnCentres(2), 176, stringFormat01)
+            .DrawString("(m)", FONTAP, Brushes.Black, ColumnCentres(2), 200, stringFormat01)
 
-            .DrawString("土質", FONTAP, Brushes.Black, BreakPoints(3), 164, stringFormat01)
-            .DrawString("種類", FONTAP, Brushes.Black, BreakPoints(3), 188, stringFormat01)
+            .DrawString("土質", FONTAP, Brushes.Black, ColumnCentres(3), 164, stringFormat01)
+            .DrawString("種類", FONTAP, Brushes.Black, ColumnCentres(3), 188, stringFormat01)
 
-            .DrawString("土の湿潤", FONTAP, Brushes.Black, BreakPoints(4), 140, stringFormat01)
-            .DrawString("単位重量", FONTAP, Brushes.Black, BreakPoints(4), 164, stringFormat01)
-            .DrawString("γ", FONTAP, Brushes.Black, BreakPoints(4), 188, stringFormat01)
-            .DrawString("(kN/m3)", FONTAP, Brushes.Black, BreakPoints(4), 212, stringFormat01)
+            .DrawString("土の湿潤", FONTAP, Brushes.Black, ColumnCentres(4), 140, stringFormat01)
+            .DrawString("単位重量", FONTAP, Brushes.Black, ColumnCentres(4), 164, stringFormat01)
+            .DrawString("γ", FONTAP, Brushes.Black, ColumnCentres(4), 188, stringFormat01)
+            .DrawString("(kN/m3)", FONTAP, Brushes.Black, ColumnCentres(4), 212, stringFormat01)
 
-            .DrawString("土の水中", FONTAP, Brushes.Black, BreakPoints(5), 140, stringFormat01)
-            .DrawString("単位重量", FONTAP, Brushes.Black, BreakPoints(5), 164, stringFormat01)
-            .DrawString("γ'", FONTAP, Brushes.Black, BreakPoints(5), 188, stringFormat01)
-            .DrawString("(kN/m3)", FONTAP, Brushes.Black, BreakPoints(5), 212, stringFormat01)
+            .DrawString("土の水中", FONTAP, Brushes.Black, ColumnCentres(5), 140, stringFormat01)
+            .DrawString("単位重量", FONTAP, Brushes.Black, ColumnCentres(5), 164, stringFormat01)
+            .DrawString("γ'", FONTAP, Brushes.Black, ColumnCentres(5), 188, stringFormat01)
+            .DrawString("(kN/m3)", FONTAP, Brushes.Black, ColumnCentres(5), 212, stringFormat01)
 
-            .DrawString("内　部", FONTAP, Brushes.Black, BreakPoints(6), 140, stringFormat01)
-            .DrawString("摩擦角", FONTAP, Brushes.Black, BreakPoints(6), 164, stringFormat01)
-            .DrawString("φ", FONTAP, Brushes.Black, BreakPoints(6), 188, stringFormat01)
-            .DrawString("(度)", FONTAP, Brushes.Black, BreakPoints(6), 212, stringFormat01)
+            .DrawString("内　部", FONTAP, Brushes.Black, ColumnCentres(6), 140, stringFormat01)
+            .DrawString("摩擦角", FONTAP, Brushes.Black, ColumnCentres(6), 164, stringFormat01)
+            .DrawString("φ", FONTAP, Brushes.Black, ColumnCentres(6), 188, stringFormat01)
+            .DrawString("(度)", FONTAP, Brushes.Black, ColumnCentres(6), 212, stringFormat01)
 
-            .DrawString("粘着力", FONTAP, Brushes.Black, BreakPoints(7), 152, stringFormat01)
-            .DrawString("Ｃ", FONTAP, Brushes.Black, BreakPoints(7), 176, stringFormat01)
-            .DrawString("(kN/㎡)", FONTAP, Brushes.Black, BreakPoints(7), 200, stringFormat01)
+            .DrawString("粘着力", FONTAP, Brushes.Black, ColumnCentres(7), 152, stringFormat01)
+            .DrawString("Ｃ", FONTAP, Brushes.Black, ColumnCentres(7), 176, stringFormat01)
+            .DrawString("(kN/㎡)", FONTAP, Brushes.Black, ColumnCentres(7), 200, stringFormat01)
 
-            .DrawString("ﾎﾟｱｿﾝ", FONTAP, Brushes.Black, BreakPoints(8), 152, stringFormat01)
-            .DrawString("比", FONTAP, Brushes.Black, BreakPoints(8), 176, stringFormat01)
-            .DrawString("ν", FONTAP, Brushes.Black, BreakPoints(8), 200, stringFormat01)
+            .DrawString("ﾎﾟｱｿﾝ", FONTAP, Brushes.Black, ColumnCentres(8), 152, stringFormat01)
+            .DrawString("比", FONTAP, Brushes.Black, ColumnCentres(8), 176, stringFormat01)
+            .DrawString("ν", FONTAP, Brushes.Black, ColumnCentres(8), 200, stringFormat01)
 
-            .DrawString("変　形", FONTAP, Brushes.Black, BreakPoints(9), 140, stringFormat01)
-            .DrawString("係　数", FONTAP, Brushes.Black, BreakPoints(9), 164, stringFormat01)
-            .DrawString("Ｅ'", FONTAP, Brushes.Black, BreakPoints(9), 188, stringFormat01)
-            .DrawString("(kN/㎡)", FONTAP, Brushes.Black, BreakPoints(9), 212, stringFormat01)
+            .DrawString("変　形", FONTAP, Brushes.Black, ColumnCentres(9), 140, stringFormat01)
+            .DrawString("係　数", FONTAP, Brushes.Black, ColumnCentres(9), 164, stringFormat01)
+            .DrawString("Ｅ'", FONTAP, Brushes.Black, ColumnCentres(9), 188, stringFormat01)
+            .DrawString("(kN/㎡)", FONTAP, Brushes.Black, ColumnCentres(9), 212, stringFormat01)
 
             J5 = 236
             J6 = 70
             For I = 1 To ConditionTable(26)
 
-                .DrawString(CStr(I), FONTAP, Brushes.Black, BreakPoints(1), J5, stringFormat01)
+                .DrawString(CStr(I), FONTAP, Brushes.Black, ColumnCentres(1), J5, stringFormat01)
 
                 ' Numeric cells are anchored 4 units left of the right rule of their column.
                 ' Thickness uses the rule at LINEX(3), the end of column 2.
                 .DrawString(PrintLines(J6), FONTAP, Brushes.Black, LINEX(3) - 4, J5, stringFormat02)
 
                 If SoilTypeTable(I - 1) = 1 Then
-                    .DrawString("砂質土", FONTAP, Brushes.Black, BreakPoints(3), J5, stringFormat01)
+                    .DrawString("砂質土", FONTAP, Brushes.Black, ColumnCentres(3), J5, stringFormat01)
                 Else
-                    .DrawString("粘性土", FONTAP, Brushes.Black, BreakPoints(3), J5, stringFormat01)
+                    .DrawString("粘性土", FONTAP, Brushes.Black, ColumnCentres(3), J5, stringFormat01)
                 End If
 
                 ' Wet unit weight ends at LINEX(5) and submerged unit weight at LINEX(6).
@@ -158,9 +158,9 @@ Partial Public Class GOPRI
 
         Call DateTime(e.Graphics)
 
-        Call PageNomber(e.Graphics)
+        Call PageNumber(e.Graphics)
 
-        Call PageFootor(e.Graphics)
+        Call PageFooter(e.Graphics)
 
         With e.Graphics
             .DrawString(Str(BPNON), FONTAP, Brushes.Black, 20, 1100)
@@ -173,7 +173,7 @@ Partial Public Class GOPRI
             LINEX(5) = 660
             LINEX(6) = 664
             For I = 1 To 4
-                BreakPoints(I) = (LINEX(I) + LINEX(I + 1)) / 2
+                ColumnCentres(I) = (LINEX(I) + LINEX(I + 1)) / 2
             Next I
 
             J1 = 116
@@ -185,10 +185,10 @@ Partial Public Class GOPRI
             .DrawString("  4.　地盤改良・根入れ長・安全率", FONTAP, Brushes.Black, 116, J4)
 
             J4 = J1 + J3 * 1
-            .DrawString("項　　　　　　　　 目", FONTAP, Brushes.Black, BreakPoints(1), J4, stringFormat01)
-            .DrawString("記号", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
-            .DrawString("単位", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
-            .DrawString("数　 　 値", FONTAP, Brushes.Black, BreakPoints(4), J4, stringFormat01)
+            .DrawString("項　　　　　　　　 目", FONTAP, Brushes.Black, ColumnCentres(1), J4, stringFormat01)
+            .DrawString("記号", FONTAP, Brushes.Black, ColumnCentres(2), J4, stringFormat01)
+            .DrawString("単位", FONTAP, Brushes.Black, ColumnCentres(3), J4, stringFormat01)
+            .DrawString("数　 　 値", FONTAP, Brushes.Black, ColumnCentres(4), J4, stringFormat01)
 
             J4 = J1 + J3 * 2
             .DrawString("＊　地盤改良　＊", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
@@ -198,44 +198,44 @@ Partial Public Class GOPRI
             If ConditionTable(1) = 3 Then
                 J4 = J1 + J3 * 3
                 .DrawString("地盤改良しない", FONTAP, Brushes.Black, LINEX(1) + 0, J4)
-                .DrawString("―", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
-                .DrawString("―", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
-                .DrawString("―", FONTAP, Brushes.Black, BreakPoints(4), J4, stringFormat01)
+                .DrawString("―", FONTAP, Brushes.Black, ColumnCentres(2), J4, stringFormat01)
+                .DrawString("―", FONTAP, Brushes.Black, ColumnCentres(3), J4, stringFormat01)
+                .DrawString("―", FONTAP, Brushes.Black, ColumnCentres(4), J4, stringFormat01)
                 J4 = J1 + J3 * 4
                 J7 = J1 + J3 * 4
             Else
                 J4 = J1 + J3 * 3
                 .DrawString("改良地盤改良厚さ", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
-                .DrawString("Ｈ", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
+                .DrawString("Ｈ", FONTAP, Brushes.Black, ColumnCentres(2), J4, stringFormat01)
                 ' Values on this page are anchored 8 units left of the value column's right rule
                 ' LINEX(5).
                 .DrawString(PrintLines(22), FONTAP, Brushes.Black, LINEX(5) - 8, J4, stringFormat02)
-                .DrawString("ｍ", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
+                .DrawString("ｍ", FONTAP, Brushes.Black, ColumnCentres(3), J4, stringFormat01)
                 J4 = J1 + J3 * 4
                 .DrawString("改良地盤一軸圧縮強度", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
-                .DrawString("qu", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
+                .DrawString("qu", FONTAP, Brushes.Black, ColumnCentres(2), J4, stringFormat01)
                 .DrawString(PrintLines(23), FONTAP, Brushes.Black, LINEX(5) - 8, J4, stringFormat02)
-                .DrawString("kN/㎡", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
+                .DrawString("kN/㎡", FONTAP, Brushes.Black, ColumnCentres(3), J4, stringFormat01)
                 J4 = J1 + J3 * 5
                 .DrawString("改良地盤内部摩擦角", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
-                .DrawString("φ", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
+                .DrawString("φ", FONTAP, Brushes.Black, ColumnCentres(2), J4, stringFormat01)
                 .DrawString(PrintLines(24), FONTAP, Brushes.Black, LINEX(5) - 8, J4, stringFormat02)
-                .DrawString("度", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
+                .DrawString("度", FONTAP, Brushes.Black, ColumnCentres(3), J4, stringFormat01)
                 J4 = J1 + J3 * 6
                 .DrawString("改良地盤ポアソン比", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
-                .DrawString("ν", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
+                .DrawString("ν", FONTAP, Brushes.Black, ColumnCentres(2), J4, stringFormat01)
                 .DrawString(PrintLines(50), FONTAP, Brushes.Black, LINEX(5) - 8, J4, stringFormat02)
-                .DrawString("―", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
+                .DrawString("―", FONTAP, Brushes.Black, ColumnCentres(3), J4, stringFormat01)
                 J4 = J1 + J3 * 7
                 .DrawString("改良地盤変形係数", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
-                .DrawString("Ｅ", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
+                .DrawString("Ｅ", FONTAP, Brushes.Black, ColumnCentres(2), J4, stringFormat01)
                 .DrawString(PrintLines(30), FONTAP, Brushes.Black, LINEX(5) - 8, J4, stringFormat02)
-                .DrawString("kN/㎡", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
+                .DrawString("kN/㎡", FONTAP, Brushes.Black, ColumnCentres(3), J4, stringFormat01)
                 J4 = J1 + J3 * 8
                 .DrawString("改良地盤荷重分散角度", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
-                .DrawString("θ", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
+                .DrawString("θ", FONTAP, Brushes.Black, ColumnCentres(2), J4, stringFormat01)
                 .DrawString(PrintLines(25), FONTAP, Brushes.Black, LINEX(5) - 8, J4, stringFormat02)
-                .DrawString("度", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
+                .DrawString("度", FONTAP, Brushes.Black, ColumnCentres(3), J4, stringFormat01)
                 J7 = J1 + J3 * 9
             End If
 
@@ -244,9 +244,9 @@ Partial Public Class GOPRI
             .DrawString("＊　有効根入れ長　＊", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
             J4 = J2 + J3 * 1
             .DrawString("原地盤の有効根入れ長", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
-            .DrawString("Df", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
+            .DrawString("Df", FONTAP, Brushes.Black, ColumnCentres(2), J4, stringFormat01)
             .DrawString(PrintLines(31), FONTAP, Brushes.Black, LINEX(5) - 8, J4, stringFormat02)
-            .DrawString("ｍ", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
+            .DrawString("ｍ", FONTAP, Brushes.Black, ColumnCentres(3), J4, stringFormat01)
 
             ' Without improvement only Df is listed, so the safety block starts two rows down. Df1
             ' and Df2 push it to four.
@@ -255,15 +255,15 @@ Partial Public Class GOPRI
             Else
                 J4 = J2 + J3 * 2
                 .DrawString("改良地盤の有効根入れ長", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
-                .DrawString("Df1", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
+                .DrawString("Df1", FONTAP, Brushes.Black, ColumnCentres(2), J4, stringFormat01)
                 .DrawString(PrintLines(32), FONTAP, Brushes.Black, LINEX(5) - 8, J4, stringFormat02)
-                .DrawString("ｍ", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
+                .DrawString("ｍ", FONTAP, Brushes.Black, ColumnCentres(3), J4, stringFormat01)
 
                 J4 = J2 + J3 * 3
                 .DrawString("改良地盤の支持地盤の有効根入れ長", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
-                .DrawString("Df2", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
+                .DrawString("Df2", FONTAP, Brushes.Black, ColumnCentres(2), J4, stringFormat01)
                 .DrawString(PrintLines(33), FONTAP, Brushes.Black, LINEX(5) - 8, J4, stringFormat02)
-                .DrawString("ｍ", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
+                .DrawString("ｍ", FONTAP, Brushes.Black, ColumnCentres(3), J4, stringFormat01)
                 J7 = J2 + J3 * 4
             End If
 
@@ -273,24 +273,24 @@ Partial Public Class GOPRI
             .DrawString("＊　安全率　＊", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
             J4 = J2 + J3 * 1
             .DrawString("支持地盤の安全率", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
-            .DrawString("Fs", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
+            .DrawString("Fs", FONTAP, Brushes.Black, ColumnCentres(2), J4, stringFormat01)
             .DrawString(PrintLines(26), FONTAP, Brushes.Black, LINEX(5) - 8, J4, stringFormat02)
-            .DrawString("―", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
+            .DrawString("―", FONTAP, Brushes.Black, ColumnCentres(3), J4, stringFormat01)
 
             J4 = J2 + J3 * 2
             .DrawString("許容即時沈下量", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
-            .DrawString("Sea", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
+            .DrawString("Sea", FONTAP, Brushes.Black, ColumnCentres(2), J4, stringFormat01)
             .DrawString(PrintLines(27), FONTAP, Brushes.Black, LINEX(5) - 8, J4, stringFormat02)
-            .DrawString("ｍ", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
+            .DrawString("ｍ", FONTAP, Brushes.Black, ColumnCentres(3), J4, stringFormat01)
 
             ' The third safety row is added only when ConditionTable(1) = 2, and J7 is advanced to
             ' match so the grid covers it.
             If ConditionTable(1) = 2 Then
                 J4 = J2 + J3 * 3
                 .DrawString("パンチング破壊安全率", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
-                .DrawString("Fsp", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
+                .DrawString("Fsp", FONTAP, Brushes.Black, ColumnCentres(2), J4, stringFormat01)
                 .DrawString(PrintLines(28), FONTAP, Brushes.Black, LINEX(5) - 8, J4, stringFormat02)
-                .DrawString("―", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
+                .DrawString("―", FONTAP, Brushes.Black, ColumnCentres(3), J4, stringFormat01)
                 J7 = J2 + J3 * 4
             Else
                 J7 = J2 + J3 * 3

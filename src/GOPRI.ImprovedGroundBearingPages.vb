@@ -18,8 +18,8 @@ Partial Public Class GOPRI
         PNO = PNO + 1
         Call PrintArea(e.Graphics)
         Call DateTime(e.Graphics)
-        Call PageNomber(e.Graphics)
-        Call PageFootor(e.Graphics)
+        Call PageNumber(e.Graphics)
+        Call PageFooter(e.Graphics)
         With e.Graphics
             LINEX(1) = 120 : LINEX(2) = 142 : LINEX(3) = 156 : LINEX(4) = 184 : LINEX(5) = 255 : LINEX(6) = 258 : LINEX(7) = 312
             J1 = 106 : J3 = 24 : J4 = J2 + J3
@@ -181,8 +181,8 @@ Partial Public Class GOPRI
         PNO = PNO + 1
         Call PrintArea(e.Graphics)
         Call DateTime(e.Graphics)
-        Call PageNomber(e.Graphics)
-        Call PageFootor(e.Graphics)
+        Call PageNumber(e.Graphics)
+        Call PageFooter(e.Graphics)
         With e.Graphics
             LINEX(1) = 120 : LINEX(2) = 142 : LINEX(3) = 156 : LINEX(4) = 184 : LINEX(5) = 255 : LINEX(6) = 258 : LINEX(7) = 312
             J1 = 116 : J3 = 24 : J4 = J1 + J3

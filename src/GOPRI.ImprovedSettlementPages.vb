@@ -10,8 +10,8 @@ Partial Public Class GOPRI
         PNO = PNO + 1
         Call PrintArea(e.Graphics)       'プリントエリアを作成
         Call DateTime(e.Graphics)         ' システムの日付を印字
-        Call PageNomber(e.Graphics)       ' ページナンバーを印字
-        Call PageFootor(e.Graphics)       ' フッターを印字
+        Call PageNumber(e.Graphics)       ' ページナンバーを印字
+        Call PageFooter(e.Graphics)       ' フッターを印字
 
         With e.Graphics
             REM ------------------------------------------- 基本枠組み
@@ -141,8 +141,8 @@ Partial Public Class GOPRI
         PNO = PNO + 1
         Call PrintArea(e.Graphics)       'プリントエリアを作成
         Call DateTime(e.Graphics)         ' システムの日付を印字
-        Call PageNomber(e.Graphics)       ' ページナンバーを印字
-        Call PageFootor(e.Graphics)       ' フッターを印字
+        Call PageNumber(e.Graphics)       ' ページナンバーを印字
+        Call PageFooter(e.Graphics)       ' フッターを印字
         With e.Graphics
             .DrawString(Str(BPNON), FONTAP, Brushes.Black, 20, 1100)                                 ' 改ページ印字
             J1 = 116 : J3 = 24
@@ -160,14 +160,14 @@ Partial Public Class GOPRI
             LINEX(13) = 420
 
             ' Each heading is centred at the midpoint between its two column edges. For example,
-            ' LINEX(1) = 96 and LINEX(2) = 140 give 118. BreakPoints 10 to 12 do the same for the
+            ' LINEX(1) = 96 and LINEX(2) = 140 give 118. ColumnCentres 10 to 12 do the same for the
             ' second table, whose columns are LINEX(2), 11, 12 and 13, giving 188, 284 and 376.
             For I = 1 To 9
-                BreakPoints(I) = CInt((LINEX(I) + LINEX(I + 1)) / 2)
+                ColumnCentres(I) = CInt((LINEX(I) + LINEX(I + 1)) / 2)
             Next
-            BreakPoints(10) = CInt((LINEX(2) + LINEX(11)) / 2)
-            BreakPoints(11) = CInt((LINEX(11) + LINEX(12)) / 2)
-            BreakPoints(12) = CInt((LINEX(12) + LINEX(13)) / 2)
+            ColumnCentres(10) = CInt((LINEX(2) + LINEX(11)) / 2)
+            ColumnCentres(11) = CInt((LINEX(11) + LINEX(12)) / 2)
+            ColumnCentres(12) = CInt((LINEX(12) + LINEX(13)) / 2)
 
             J1 = 116 : J3 = 24 : J4 = J1 + J3
             X5 = 148 : X6 = 312
@@ -192,23 +192,23 @@ Partial Public Class GOPRI
             .DrawString("：敷鉄板下面の接地圧  q ＝ Pmax' ＝ " & PrintLines(401) & " kN/㎡", FONTAP, Brushes.Black, LINEX(4), J4)
 
             J4 = J1 + J3 * 4
-            .DrawString("No", FONTAP, Brushes.Black, BreakPoints(1), J4 + 28, stringFormat01)               ' 属性数を印字
+            .DrawString("No", FONTAP, Brushes.Black, ColumnCentres(1), J4 + 28, stringFormat01)               ' 属性数を印字
 
-            .DrawString("層厚", FONTAP, Brushes.Black, BreakPoints(2), J4 + 16, stringFormat01)               ' 属性数を印字
-            .DrawString("T(m)", FONTAP, Brushes.Black, BreakPoints(2), J4 + 40, stringFormat01)               ' 属性数を印字
-            .DrawString("深度", FONTAP, Brushes.Black, BreakPoints(3), J4 + 16, stringFormat01)               ' 属性数を印字
-            .DrawString("H(m)", FONTAP, Brushes.Black, BreakPoints(3), J4 + 40, stringFormat01)               ' 属性数を印字
-            .DrawString("d", FONTAP, Brushes.Black, BreakPoints(4), J4 + 16, stringFormat01)               ' 属性数を印字
-            .DrawString("H/B", FONTAP, Brushes.Black, BreakPoints(4), J4 + 40, stringFormat01)               ' 属性数を印字
+            .DrawString("層厚", FONTAP, Brushes.Black, ColumnCentres(2), J4 + 16, stringFormat01)               ' 属性数を印字
+            .DrawString("T(m)", FONTAP, Brushes.Black, ColumnCentres(2), J4 + 40, stringFormat01)               ' 属性数を印字
+            .DrawString("深度", FONTAP, Brushes.Black, ColumnCentres(3), J4 + 16, stringFormat01)               ' 属性数を印字
+            .DrawString("H(m)", FONTAP, Brushes.Black, ColumnCentres(3), J4 + 40, stringFormat01)               ' 属性数を印字
+            .DrawString("d", FONTAP, Brushes.Black, ColumnCentres(4), J4 + 16, stringFormat01)               ' 属性数を印字
+            .DrawString("H/B", FONTAP, Brushes.Black, ColumnCentres(4), J4 + 40, stringFormat01)               ' 属性数を印字
 
-            .DrawString("F1", FONTAP, Brushes.Black, BreakPoints(5), J4 + 28, stringFormat01)               ' 属性数を印字
-            .DrawString("F2", FONTAP, Brushes.Black, BreakPoints(6), J4 + 28, stringFormat01)               ' 属性数を印字
-            .DrawString("ﾎﾟｱｿﾝ比", FONTAP, Brushes.Black, BreakPoints(7), J4 + 16, stringFormat01)               ' 属性数を印字
-            .DrawString("ν", FONTAP, Brushes.Black, BreakPoints(7), J4 + 40, stringFormat01)               ' 属性数を印字
+            .DrawString("F1", FONTAP, Brushes.Black, ColumnCentres(5), J4 + 28, stringFormat01)               ' 属性数を印字
+            .DrawString("F2", FONTAP, Brushes.Black, ColumnCentres(6), J4 + 28, stringFormat01)               ' 属性数を印字
+            .DrawString("ﾎﾟｱｿﾝ比", FONTAP, Brushes.Black, ColumnCentres(7), J4 + 16, stringFormat01)               ' 属性数を印字
+            .DrawString("ν", FONTAP, Brushes.Black, ColumnCentres(7), J4 + 40, stringFormat01)               ' 属性数を印字
 
-            .DrawString("変形係数", FONTAP, Brushes.Black, BreakPoints(8), J4 + 16, stringFormat01)               ' 属性数を印字
-            .DrawString("Ｅ(kN/㎡)", FONTAP, Brushes.Black, BreakPoints(8), J4 + 40, stringFormat01)               ' 属性数を印字
-            .DrawString("Is", FONTAP, Brushes.Black, BreakPoints(9), J4 + 28, stringFormat01)               ' 属性数を印字
+            .DrawString("変形係数", FONTAP, Brushes.Black, ColumnCentres(8), J4 + 16, stringFormat01)               ' 属性数を印字
+            .DrawString("Ｅ(kN/㎡)", FONTAP, Brushes.Black, ColumnCentres(8), J4 + 40, stringFormat01)               ' 属性数を印字
+            .DrawString("Is", FONTAP, Brushes.Black, ColumnCentres(9), J4 + 28, stringFormat01)               ' 属性数を印字
 
             ' Each layer uses one 7-slot block of PrintLines for J6 and J9 (offsets 0, 4 and 5
             ' from 250). It uses another 7-slot block shared by J10 and J8 (offsets 0 to 2 and 3
@@ -222,7 +222,7 @@ Partial Public Class GOPRI
             ' ConditionTable(59) is the number of layers. If it is 0, no rows print and the grid
             ' collapses to its header rules.
             For I = 1 To ConditionTable(59)                        ' データ１行分の印刷
-                .DrawString(I, FONTAP, Brushes.Black, BreakPoints(1), J5, stringFormat01)
+                .DrawString(I, FONTAP, Brushes.Black, ColumnCentres(1), J5, stringFormat01)
                 .DrawString(PrintLines(J6), FONTAP, Brushes.Black, LINEX(3) - 4, J5, stringFormat02)
                 .DrawString(PrintLines(J7), FONTAP, Brushes.Black, LINEX(4) - 4, J5, stringFormat02)
                 .DrawString(PrintLines(J8), FONTAP, Brushes.Black, LINEX(5) - 4, J5, stringFormat02)
@@ -249,17 +249,17 @@ Partial Public Class GOPRI
             Next
 
             J4 = J2 + 24
-            .DrawString("No", FONTAP, Brushes.Black, BreakPoints(1), J4 + 28, stringFormat01)               ' 属性数を印字
+            .DrawString("No", FONTAP, Brushes.Black, ColumnCentres(1), J4 + 28, stringFormat01)               ' 属性数を印字
 
             .DrawString("即時沈下係数", FONTAP, Brushes.Black, LINEX(11), J4 + 16, stringFormat01)               ' 属性数を印字
-            .DrawString("Is(Hi,νi)", FONTAP, Brushes.Black, BreakPoints(10), J4 + 40, stringFormat01)               ' 属性数を印字
-            .DrawString("Is(Hi-1,νi)", FONTAP, Brushes.Black, BreakPoints(11), J4 + 40, stringFormat01)               ' 属性数を印字
-            .DrawString("沈下量", FONTAP, Brushes.Black, BreakPoints(12), J4 + 16, stringFormat01)               ' 属性数を印字
-            .DrawString("Se(ｍ)", FONTAP, Brushes.Black, BreakPoints(12), J4 + 40, stringFormat01)               ' 属性数を印字
+            .DrawString("Is(Hi,νi)", FONTAP, Brushes.Black, ColumnCentres(10), J4 + 40, stringFormat01)               ' 属性数を印字
+            .DrawString("Is(Hi-1,νi)", FONTAP, Brushes.Black, ColumnCentres(11), J4 + 40, stringFormat01)               ' 属性数を印字
+            .DrawString("沈下量", FONTAP, Brushes.Black, ColumnCentres(12), J4 + 16, stringFormat01)               ' 属性数を印字
+            .DrawString("Se(ｍ)", FONTAP, Brushes.Black, ColumnCentres(12), J4 + 40, stringFormat01)               ' 属性数を印字
             J5 = J4 + 64                            ' データ出力の初期位置
             J10 = 720                                ' Is(Hi-1,νi),Se
             For I = 1 To ConditionTable(59)                        ' データ１行分の印刷
-                .DrawString(I, FONTAP, Brushes.Black, BreakPoints(1), J5, stringFormat01)
+                .DrawString(I, FONTAP, Brushes.Black, ColumnCentres(1), J5, stringFormat01)
                 .DrawString(PrintLines(J10), FONTAP, Brushes.Black, LINEX(11) - 4, J5, stringFormat02)
                 .DrawString(PrintLines(J10 + 1), FONTAP, Brushes.Black, LINEX(12) - 4, J5, stringFormat02)
                 .DrawString(PrintLines(J10 + 2), FONTAP, Brushes.Black, LINEX(13) - 4, J5, stringFormat02)

@@ -6,13 +6,13 @@ Partial Public Class GOPRI
     '   *****************************
 
     Private Sub PrintDocument14_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument14.PrintPage
-        ' PNO is incremented before PageNomber runs, so the number printed is this page's own
+        ' PNO is incremented before PageNumber runs, so the number printed is this page's own
         ' number.
         PNO = PNO + 1
         PrintArea(e.Graphics)                                ' 　外枠描画
         DateTime(e.Graphics)                                 ' 　日付印字
-        PageNomber(e.Graphics)                               ' 　ページ数印字
-        PageFootor(e.Graphics)                               ' 　脚書き印字
+        PageNumber(e.Graphics)                               ' 　ページ数印字
+        PageFooter(e.Graphics)                               ' 　脚書き印字
 
         Dim g As Graphics = e.Graphics
 
@@ -170,8 +170,8 @@ Partial Public Class GOPRI
         PNO = PNO + 1
         PrintArea(e.Graphics)                                ' 　外枠描画
         DateTime(e.Graphics)                                 ' 　日付印字
-        PageNomber(e.Graphics)                               ' 　ページ数印字
-        PageFootor(e.Graphics)                               ' 　脚書き印字
+        PageNumber(e.Graphics)                               ' 　ページ数印字
+        PageFooter(e.Graphics)                               ' 　脚書き印字
 
         Dim g As Graphics = e.Graphics
 

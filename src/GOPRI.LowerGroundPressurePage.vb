@@ -10,8 +10,8 @@ Partial Public Class GOPRI
         PNO = PNO + 1
         PrintArea(e.Graphics)
         DateTime(e.Graphics)
-        PageNomber(e.Graphics)
-        PageFootor(e.Graphics)
+        PageNumber(e.Graphics)
+        PageFooter(e.Graphics)
 
         With e.Graphics
             LINEX(1) = 120
@@ -110,31 +110,31 @@ Partial Public Class GOPRI
                 ' Column centres are the midpoints between adjacent rules, e.g. (176 + 224) / 2 =
                 ' 200 for the No column. The loop reads up to LINEX(10), so LINEX(8)–LINEX(10)
                 ' must be set even though only rules 1–7 are drawn.
-                BreakPoints(I) = (LINEX(I) + LINEX(I + 1)) / 2
+                ColumnCentres(I) = (LINEX(I) + LINEX(I + 1)) / 2
             Next I
             '************************
             J4 = Y5 + 20
             ' Header text steps by 24 units. Three-line headers start at +16 and four-line headers
             ' at +4, which centres them in the 96-unit header band.
-            .DrawString("No", FONTAP, Brushes.Black, BreakPoints(1), J4 + 40, stringFormat01)
-            .DrawString("層厚", FONTAP, Brushes.Black, BreakPoints(2), J4 + 16, stringFormat01)
-            .DrawString("Ti", FONTAP, Brushes.Black, BreakPoints(2), J4 + 40, stringFormat01)
-            .DrawString("(m)", FONTAP, Brushes.Black, BreakPoints(2), J4 + 64, stringFormat01)
-            .DrawString("累加", FONTAP, Brushes.Black, BreakPoints(3), J4 + 4, stringFormat01)
-            .DrawString("層厚", FONTAP, Brushes.Black, BreakPoints(3), J4 + 28, stringFormat01)
-            .DrawString("ΣT", FONTAP, Brushes.Black, BreakPoints(3), J4 + 52, stringFormat01)
-            .DrawString("(m)", FONTAP, Brushes.Black, BreakPoints(3), J4 + 76, stringFormat01)
-            .DrawString("地盤", FONTAP, Brushes.Black, BreakPoints(4), J4 + 4, stringFormat01)
-            .DrawString("改良厚", FONTAP, Brushes.Black, BreakPoints(4), J4 + 28, stringFormat01)
-            .DrawString("Hi", FONTAP, Brushes.Black, BreakPoints(4), J4 + 52, stringFormat01)
-            .DrawString("(m)", FONTAP, Brushes.Black, BreakPoints(4), J4 + 76, stringFormat01)
-            .DrawString("土の", FONTAP, Brushes.Black, BreakPoints(5), J4 + 4, stringFormat01)
-            .DrawString("単位重量", FONTAP, Brushes.Black, BreakPoints(5), J4 + 28, stringFormat01)
-            .DrawString("γi", FONTAP, Brushes.Black, BreakPoints(5), J4 + 52, stringFormat01)
-            .DrawString("(kN/m3)", FONTAP, Brushes.Black, BreakPoints(5), J4 + 76, stringFormat01)
-            .DrawString("層の重量", FONTAP, Brushes.Black, BreakPoints(6), J4 + 16, stringFormat01)
-            .DrawString("γi・Hi", FONTAP, Brushes.Black, BreakPoints(6), J4 + 40, stringFormat01)
-            .DrawString("(kN/m3)", FONTAP, Brushes.Black, BreakPoints(6), J4 + 64, stringFormat01)
+            .DrawString("No", FONTAP, Brushes.Black, ColumnCentres(1), J4 + 40, stringFormat01)
+            .DrawString("層厚", FONTAP, Brushes.Black, ColumnCentres(2), J4 + 16, stringFormat01)
+            .DrawString("Ti", FONTAP, Brushes.Black, ColumnCentres(2), J4 + 40, stringFormat01)
+            .DrawString("(m)", FONTAP, Brushes.Black, ColumnCentres(2), J4 + 64, stringFormat01)
+            .DrawString("累加", FONTAP, Brushes.Black, ColumnCentres(3), J4 + 4, stringFormat01)
+            .DrawString("層厚", FONTAP, Brushes.Black, ColumnCentres(3), J4 + 28, stringFormat01)
+            .DrawString("ΣT", FONTAP, Brushes.Black, ColumnCentres(3), J4 + 52, stringFormat01)
+            .DrawString("(m)", FONTAP, Brushes.Black, ColumnCentres(3), J4 + 76, stringFormat01)
+            .DrawString("地盤", FONTAP, Brushes.Black, ColumnCentres(4), J4 + 4, stringFormat01)
+            .DrawString("改良厚", FONTAP, Brushes.Black, ColumnCentres(4), J4 + 28, stringFormat01)
+            .DrawString("Hi", FONTAP, Brushes.Black, ColumnCentres(4), J4 + 52, stringFormat01)
+            .DrawString("(m)", FONTAP, Brushes.Black, ColumnCentres(4), J4 + 76, stringFormat01)
+            .DrawString("土の", FONTAP, Brushes.Black, ColumnCentres(5), J4 + 4, stringFormat01)
+            .DrawString("単位重量", FONTAP, Brushes.Black, ColumnCentres(5), J4 + 28, stringFormat01)
+            .DrawString("γi", FONTAP, Brushes.Black, ColumnCentres(5), J4 + 52, stringFormat01)
+            .DrawString("(kN/m3)", FONTAP, Brushes.Black, ColumnCentres(5), J4 + 76, stringFormat01)
+            .DrawString("層の重量", FONTAP, Brushes.Black, ColumnCentres(6), J4 + 16, stringFormat01)
+            .DrawString("γi・Hi", FONTAP, Brushes.Black, ColumnCentres(6), J4 + 40, stringFormat01)
+            .DrawString("(kN/m3)", FONTAP, Brushes.Black, ColumnCentres(6), J4 + 64, stringFormat01)
             J5 = J4 + 100
             J6 = 520
             ' One table row per improved layer; the row count is ConditionTable(55) + 1, so a value of
@@ -144,7 +144,7 @@ Partial Public Class GOPRI
             For I = 1 To J7
                 ' Row text starts at J4 + 100, four units below each 24-unit rule, so the text
                 ' sits inside its cell.
-                .DrawString(I, FONTAP, Brushes.Black, BreakPoints(1), J5, stringFormat01)
+                .DrawString(I, FONTAP, Brushes.Black, ColumnCentres(1), J5, stringFormat01)
                 ' Values are anchored 4 units left of the rule that closes their column.
                 .DrawString(PrintLines(J6), FONTAP, Brushes.Black, LINEX(3) - 4, J5, stringFormat02)
                 .DrawString(PrintLines(J6 + 1), FONTAP, Brushes.Black, LINEX(4) - 4, J5, stringFormat02)
@@ -161,10 +161,10 @@ Partial Public Class GOPRI
             Next I
             '*** 合計 ***
             .DrawString("合計", FONTAP, Brushes.Black, (LINEX(1) + LINEX(3)) / 2, J5, stringFormat01)
-            .DrawString("―", FONTAP, Brushes.Black, BreakPoints(3), J5, stringFormat01)
+            .DrawString("―", FONTAP, Brushes.Black, ColumnCentres(3), J5, stringFormat01)
             ' Slot 22 holds the total improvement thickness printed under the Hi column.
             .DrawString(PrintLines(22), FONTAP, Brushes.Black, LINEX(5) - 4, J5, stringFormat02)
-            .DrawString("―", FONTAP, Brushes.Black, BreakPoints(5), J5, stringFormat01)
+            .DrawString("―", FONTAP, Brushes.Black, ColumnCentres(5), J5, stringFormat01)
             .DrawString(PrintLines(484), FONTAP, Brushes.Black, LINEX(7) - 4, J5, stringFormat02)
 
             '**** グラフ作成 ****

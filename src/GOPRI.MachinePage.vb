@@ -10,23 +10,23 @@ Partial Public Class GOPRI
     ''' </summary>
     Private Sub PrintDocument2_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles PrintDocument2.PrintPage
 
-        ' PNO is raised before PageNomber is called, so the count already includes this page.
+        ' PNO is raised before PageNumber is called, so the count already includes this page.
         PNO = PNO + 1
         Call PrintArea(e.Graphics)
         Call DateTime(e.Graphics)
-        Call PageNomber(e.Graphics)
-        Call PageFootor(e.Graphics)
+        Call PageNumber(e.Graphics)
+        Call PageFooter(e.Graphics)
         With e.Graphics
             ' LINEX(1) to LINEX(5) are the five vertical rules of the table. They bound the item,
             ' symbol, unit and value columns.
             LINEX(1) = 128 : LINEX(2) = 476 : LINEX(3) = 524
             LINEX(4) = 588 : LINEX(5) = 716 : LINEX(6) = 664
 
-            ' These are the column centres, e.g. BreakPoints(2) = (476 + 524) / 2 = 500. Headers,
+            ' These are the column centres, e.g. ColumnCentres(2) = (476 + 524) / 2 = 500. Headers,
             ' symbols and units are anchored here with stringFormat01. Values instead anchor at
             ' LINEX(5) - 8 = 708 with stringFormat02.
             For I = 1 To 4
-                BreakPoints(I) = CInt((LINEX(I) + LINEX(I + 1)) / 2)
+                ColumnCentres(I) = CInt((LINEX(I) + LINEX(I + 1)) / 2)
             Next
 
             J1 = 116
@@ -40,10 +40,10 @@ Partial Public Class GOPRI
             ' J7 puts the top rule 4 units above the header text, at 136. The section title row
             ' above it stays outside the ruled grid.
             J4 = J1 + J3 * 1 : J7 = J4 - 4
-            .DrawString("項　　　　　　　　 目", FONTAP, Brushes.Black, BreakPoints(1), J4, stringFormat01)
-            .DrawString("記号", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
-            .DrawString("単位", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
-            .DrawString("数　 　 値", FONTAP, Brushes.Black, BreakPoints(4), J4, stringFormat01)
+            .DrawString("項　　　　　　　　 目", FONTAP, Brushes.Black, ColumnCentres(1), J4, stringFormat01)
+            .DrawString("記号", FONTAP, Brushes.Black, ColumnCentres(2), J4, stringFormat01)
+            .DrawString("単位", FONTAP, Brushes.Black, ColumnCentres(3), J4, stringFormat01)
+            .DrawString("数　 　 値", FONTAP, Brushes.Black, ColumnCentres(4), J4, stringFormat01)
 
             J4 = J1 + J3 * 2
             .DrawString("＊　施工機械寸法・荷重　＊", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
@@ -58,9 +58,9 @@ Partial Public Class GOPRI
                 Case 4 : .DrawString("杭打機短辺長", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
                 Case 5 : .DrawString("履帯短辺長", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
             End Select
-            .DrawString("Ｂ", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
+            .DrawString("Ｂ", FONTAP, Brushes.Black, ColumnCentres(2), J4, stringFormat01)
             .DrawString(PrintLines(9), FONTAP, Brushes.Black, LINEX(5) - 8, J4, stringFormat02)
-            .DrawString("ｍ", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
+            .DrawString("ｍ", FONTAP, Brushes.Black, ColumnCentres(3), J4, stringFormat01)
 
             J4 = J1 + J3 * 4
             Select Case ConditionTable(0)
@@ -70,9 +70,9 @@ Partial Public Class GOPRI
                 Case 4 : .DrawString("杭打機長辺長", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
                 Case 5 : .DrawString("履帯長辺長", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
             End Select
-            .DrawString("Ｌ", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
+            .DrawString("Ｌ", FONTAP, Brushes.Black, ColumnCentres(2), J4, stringFormat01)
             .DrawString(PrintLines(10), FONTAP, Brushes.Black, LINEX(5) - 8, J4, stringFormat02)
-            .DrawString("ｍ", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
+            .DrawString("ｍ", FONTAP, Brushes.Black, ColumnCentres(3), J4, stringFormat01)
 
             J4 = J1 + J3 * 5
             Select Case ConditionTable(0)
@@ -81,9 +81,9 @@ Partial Public Class GOPRI
                 Case 4 : .DrawString("杭打機重量", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
                 Case 5 : .DrawString("機械自重", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
             End Select
-            .DrawString("Ｗ", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
+            .DrawString("Ｗ", FONTAP, Brushes.Black, ColumnCentres(2), J4, stringFormat01)
             .DrawString(PrintLines(34), FONTAP, Brushes.Black, LINEX(5) - 8, J4, stringFormat02)
-            .DrawString("kN", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
+            .DrawString("kN", FONTAP, Brushes.Black, ColumnCentres(3), J4, stringFormat01)
 
             J4 = J1 + J3 * 6
             Select Case ConditionTable(0)
@@ -91,9 +91,9 @@ Partial Public Class GOPRI
                 Case 3 : .DrawString("リーダ等", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
                 Case 4 : .DrawString("押込み・引抜き力", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
             End Select
-            .DrawString("T1", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
+            .DrawString("T1", FONTAP, Brushes.Black, ColumnCentres(2), J4, stringFormat01)
             .DrawString(PrintLines(35), FONTAP, Brushes.Black, LINEX(5) - 8, J4, stringFormat02)
-            .DrawString("kN", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
+            .DrawString("kN", FONTAP, Brushes.Black, ColumnCentres(3), J4, stringFormat01)
 
             J4 = J1 + J3 * 7
             Select Case ConditionTable(0)
@@ -101,21 +101,21 @@ Partial Public Class GOPRI
                 Case 3 : .DrawString("オーガ他", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
                 Case 4 : .DrawString("定規鉄板等", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
             End Select
-            .DrawString("T2", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
+            .DrawString("T2", FONTAP, Brushes.Black, ColumnCentres(2), J4, stringFormat01)
             .DrawString(PrintLines(36), FONTAP, Brushes.Black, LINEX(5) - 8, J4, stringFormat02)
-            .DrawString("kN", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
+            .DrawString("kN", FONTAP, Brushes.Black, ColumnCentres(3), J4, stringFormat01)
 
             J4 = J1 + J3 * 8
             .DrawString("その他荷重", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
-            .DrawString("T3", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
+            .DrawString("T3", FONTAP, Brushes.Black, ColumnCentres(2), J4, stringFormat01)
             .DrawString(PrintLines(37), FONTAP, Brushes.Black, LINEX(5) - 8, J4, stringFormat02)
-            .DrawString("kN", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
+            .DrawString("kN", FONTAP, Brushes.Black, ColumnCentres(3), J4, stringFormat01)
 
             J4 = J1 + J3 * 9
             .DrawString("全重量　ΣW＝Ｗ＋T1＋T2＋T3", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
-            .DrawString("ΣW", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
+            .DrawString("ΣW", FONTAP, Brushes.Black, ColumnCentres(2), J4, stringFormat01)
             .DrawString(PrintLines(38), FONTAP, Brushes.Black, LINEX(5) - 8, J4, stringFormat02)
-            .DrawString("kN", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
+            .DrawString("kN", FONTAP, Brushes.Black, ColumnCentres(3), J4, stringFormat01)
 
             ' J5 is the index of the next free row. Travel (ConditionTable(5) = 1) adds one pressure
             ' row, side lifting (ConditionTable(4) = 1) adds three, and otherwise none is added. The
@@ -125,30 +125,30 @@ Partial Public Class GOPRI
             J4 = J1 + J3 * J5
             If ConditionTable(5) = 1 Then
                 .DrawString("走行時接地圧:P1=0.5ΣW/(B*L)", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
-                .DrawString("P1", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
+                .DrawString("P1", FONTAP, Brushes.Black, ColumnCentres(2), J4, stringFormat01)
                 ' The travel P1 comes from PrintLines(39), while the working-time P1 uses
                 ' PrintLines(40).
                 .DrawString(PrintLines(39), FONTAP, Brushes.Black, LINEX(5) - 8, J4, stringFormat02)
-                .DrawString("kN/㎡", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
+                .DrawString("kN/㎡", FONTAP, Brushes.Black, ColumnCentres(3), J4, stringFormat01)
                 J5 = J5 + 1
 
             ElseIf ConditionTable(4) = 1 Then '作業時側方吊り
                 .DrawString("作業時側方吊り接地圧:P1=0.75ΣW/(B*L)", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
-                .DrawString("P1", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
+                .DrawString("P1", FONTAP, Brushes.Black, ColumnCentres(2), J4, stringFormat01)
                 .DrawString(PrintLines(40), FONTAP, Brushes.Black, LINEX(5) - 8, J4, stringFormat02)
-                .DrawString("kN/㎡", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
+                .DrawString("kN/㎡", FONTAP, Brushes.Black, ColumnCentres(3), J4, stringFormat01)
 
                 J4 = J1 + J3 * (J5 + 1)
                 .DrawString("作業時前方吊り接地圧:P2=0.5ΣW/(0.75B*L)*2", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
-                .DrawString("P2", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
+                .DrawString("P2", FONTAP, Brushes.Black, ColumnCentres(2), J4, stringFormat01)
                 .DrawString(PrintLines(41), FONTAP, Brushes.Black, LINEX(5) - 8, J4, stringFormat02)
-                .DrawString("kN/㎡", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
+                .DrawString("kN/㎡", FONTAP, Brushes.Black, ColumnCentres(3), J4, stringFormat01)
 
                 J4 = J1 + J3 * (J5 + 2)
                 .DrawString("作業時斜め前方吊り接地圧:P3=0.7ΣW/(0.9B*L)*2", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
-                .DrawString("P3", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
+                .DrawString("P3", FONTAP, Brushes.Black, ColumnCentres(2), J4, stringFormat01)
                 .DrawString(PrintLines(42), FONTAP, Brushes.Black, LINEX(5) - 8, J4, stringFormat02)
-                .DrawString("kN/㎡", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
+                .DrawString("kN/㎡", FONTAP, Brushes.Black, ColumnCentres(3), J4, stringFormat01)
                 J5 = J5 + 3
             Else
                 ' No pressure rows are added, so the maximum pressure takes row 10.
@@ -157,72 +157,72 @@ Partial Public Class GOPRI
 
             J4 = J1 + J3 * J5
             .DrawString("最大接地圧", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
-            .DrawString("Ｐ", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
+            .DrawString("Ｐ", FONTAP, Brushes.Black, ColumnCentres(2), J4, stringFormat01)
             .DrawString(PrintLines(11), FONTAP, Brushes.Black, LINEX(5) - 8, J4, stringFormat02)
-            .DrawString("kN/㎡", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
+            .DrawString("kN/㎡", FONTAP, Brushes.Black, ColumnCentres(3), J4, stringFormat01)
 
             J4 = J1 + J3 * (J5 + 1)
             .DrawString("衝撃係数", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
-            .DrawString("ｉ", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
+            .DrawString("ｉ", FONTAP, Brushes.Black, ColumnCentres(2), J4, stringFormat01)
             .DrawString(PrintLines(12), FONTAP, Brushes.Black, LINEX(5) - 8, J4, stringFormat02)
-            .DrawString("―", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
+            .DrawString("―", FONTAP, Brushes.Black, ColumnCentres(3), J4, stringFormat01)
 
             J4 = J1 + J3 * (J5 + 2)
             .DrawString("荷重分散角度", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
-            .DrawString("θ", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
+            .DrawString("θ", FONTAP, Brushes.Black, ColumnCentres(2), J4, stringFormat01)
             .DrawString(PrintLines(13), FONTAP, Brushes.Black, LINEX(5) - 8, J4, stringFormat02)
-            .DrawString("度", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
+            .DrawString("度", FONTAP, Brushes.Black, ColumnCentres(3), J4, stringFormat01)
 
             J4 = J1 + J3 * (J5 + 3)
             .DrawString("＊　敷鉄板　＊", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
 
             J4 = J1 + J3 * (J5 + 4)
             .DrawString("敷鉄板の厚さ", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
-            .DrawString("t", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
+            .DrawString("t", FONTAP, Brushes.Black, ColumnCentres(2), J4, stringFormat01)
             .DrawString(PrintLines(14), FONTAP, Brushes.Black, LINEX(5) - 8, J4, stringFormat02)
-            .DrawString("mm", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
+            .DrawString("mm", FONTAP, Brushes.Black, ColumnCentres(3), J4, stringFormat01)
 
             J4 = J1 + J3 * (J5 + 5)
             .DrawString("敷鉄板の短辺長", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
-            .DrawString("PB", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
+            .DrawString("PB", FONTAP, Brushes.Black, ColumnCentres(2), J4, stringFormat01)
             .DrawString(PrintLines(15), FONTAP, Brushes.Black, LINEX(5) - 8, J4, stringFormat02)
-            .DrawString("ｍ", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
+            .DrawString("ｍ", FONTAP, Brushes.Black, ColumnCentres(3), J4, stringFormat01)
 
             J4 = J1 + J3 * (J5 + 6)
             .DrawString("敷鉄板の長辺長", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
-            .DrawString("PL", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
+            .DrawString("PL", FONTAP, Brushes.Black, ColumnCentres(2), J4, stringFormat01)
             .DrawString(PrintLines(16), FONTAP, Brushes.Black, LINEX(5) - 8, J4, stringFormat02)
-            .DrawString("ｍ", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
+            .DrawString("ｍ", FONTAP, Brushes.Black, ColumnCentres(3), J4, stringFormat01)
 
             J4 = J1 + J3 * (J5 + 7)
             .DrawString("敷鉄板の変形係数", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
-            .DrawString("Ｅ", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
+            .DrawString("Ｅ", FONTAP, Brushes.Black, ColumnCentres(2), J4, stringFormat01)
             .DrawString(PrintLines(17), FONTAP, Brushes.Black, LINEX(5) - 8, J4, stringFormat02)
-            .DrawString("kN/㎡", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
+            .DrawString("kN/㎡", FONTAP, Brushes.Black, ColumnCentres(3), J4, stringFormat01)
 
             J4 = J1 + J3 * (J5 + 8)
             .DrawString("敷鉄板の有効面積率", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
-            .DrawString("ｆ", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
+            .DrawString("ｆ", FONTAP, Brushes.Black, ColumnCentres(2), J4, stringFormat01)
             ' With ConditionTable(15) = 0 no ratio is shown. A dash is centred in the value column,
             ' but the % unit still prints.
             If ConditionTable(15) = 0 Then
-                .DrawString("―", FONTAP, Brushes.Black, BreakPoints(4), J4, stringFormat01)
+                .DrawString("―", FONTAP, Brushes.Black, ColumnCentres(4), J4, stringFormat01)
             Else
                 .DrawString(PrintLines(18), FONTAP, Brushes.Black, LINEX(5) - 8, J4, stringFormat02)
             End If
-            .DrawString("％", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
+            .DrawString("％", FONTAP, Brushes.Black, ColumnCentres(3), J4, stringFormat01)
 
             J4 = J1 + J3 * (J5 + 9)
             .DrawString("敷鉄板の載荷有効幅：B'=PB・√f", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
-            .DrawString("B'", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
+            .DrawString("B'", FONTAP, Brushes.Black, ColumnCentres(2), J4, stringFormat01)
             .DrawString(PrintLines(19), FONTAP, Brushes.Black, LINEX(5) - 8, J4, stringFormat02)
-            .DrawString("ｍ", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
+            .DrawString("ｍ", FONTAP, Brushes.Black, ColumnCentres(3), J4, stringFormat01)
 
             J4 = J1 + J3 * (J5 + 10)
             .DrawString("敷鉄板の載荷有効長：L'=PL・√f", FONTAP, Brushes.Black, LINEX(1) + 8, J4)
-            .DrawString("L'", FONTAP, Brushes.Black, BreakPoints(2), J4, stringFormat01)
+            .DrawString("L'", FONTAP, Brushes.Black, ColumnCentres(2), J4, stringFormat01)
             .DrawString(PrintLines(20), FONTAP, Brushes.Black, LINEX(5) - 8, J4, stringFormat02)
-            .DrawString("ｍ", FONTAP, Brushes.Black, BreakPoints(3), J4, stringFormat01)
+            .DrawString("ｍ", FONTAP, Brushes.Black, ColumnCentres(3), J4, stringFormat01)
 
             J4 = J1 + J3 * (J5 + 11)
             ' The caption goes 290 below row J5 + 11. That places it under the grid and above the

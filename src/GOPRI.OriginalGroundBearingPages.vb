@@ -10,8 +10,8 @@ Partial Public Class GOPRI
         PNO = PNO + 1
         PrintArea((e.Graphics))
         DateTime((e.Graphics))
-        PageNomber((e.Graphics))
-        PageFootor((e.Graphics)) '上記印刷後、フットスタンプ作成
+        PageNumber((e.Graphics))
+        PageFooter((e.Graphics)) '上記印刷後、フットスタンプ作成
         With e.Graphics
             ' These column positions are shared by both pages. Symbols go at LINEX(5), their
             ' descriptions at LINEX(6) and sub-lines at LINEX(7).
@@ -144,8 +144,8 @@ Partial Public Class GOPRI
         PNO = PNO + 1
         PrintArea((e.Graphics))
         DateTime((e.Graphics))
-        PageNomber((e.Graphics))
-        PageFootor((e.Graphics))
+        PageNumber((e.Graphics))
+        PageFooter((e.Graphics))
         With e.Graphics
             LINEX(1) = 120
             LINEX(2) = 142

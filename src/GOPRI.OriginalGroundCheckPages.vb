@@ -10,9 +10,9 @@ Partial Public Class GOPRI
 
         DateTime(e.Graphics)
         '出力年月日
-        PageNomber(e.Graphics)
+        PageNumber(e.Graphics)
         '頁番号
-        PageFootor(e.Graphics)
+        PageFooter(e.Graphics)
 
         '頁フッター
         g = e.Graphics
@@ -106,9 +106,9 @@ Partial Public Class GOPRI
 
         DateTime(e.Graphics)
         '出力年月日
-        PageNomber(e.Graphics)
+        PageNumber(e.Graphics)
         '頁番号
-        PageFootor(e.Graphics)
+        PageFooter(e.Graphics)
 
         '頁フッター
         g = e.Graphics

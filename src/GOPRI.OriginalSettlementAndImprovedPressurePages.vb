@@ -8,8 +8,8 @@ Partial Public Class GOPRI
         PNO += 1
         PrintArea(e.Graphics)
         DateTime(e.Graphics)
-        PageNomber(e.Graphics)
-        PageFootor(e.Graphics)
+        PageNumber(e.Graphics)
+        PageFooter(e.Graphics)
         g = e.Graphics
         g.DrawString(Str(BPNON), FONTAP, Brushes.Black, 20, 1100)
         J1 = 116
@@ -33,14 +33,14 @@ Partial Public Class GOPRI
             ' Each header and cell is drawn at the midpoint of two adjacent column edges, so
             ' column 1 is centred at (96+140)/2 = 118. The loop stops at 9 because column 9 is
             ' closed by LINEX(10) = 736.
-            BreakPoints(I) = (LINEX(I) + LINEX(I + 1)) / 2
+            ColumnCentres(I) = (LINEX(I) + LINEX(I + 1)) / 2
             I = I + 1
         Loop While I <= 9
         ' The second table has its own edges: LINEX(2), LINEX(11), LINEX(12) and LINEX(13). This
         ' gives centres at 188, 284 and 376.
-        BreakPoints(10) = (LINEX(2) + LINEX(11)) / 2
-        BreakPoints(11) = (LINEX(11) + LINEX(12)) / 2
-        BreakPoints(12) = (LINEX(12) + LINEX(13)) / 2
+        ColumnCentres(10) = (LINEX(2) + LINEX(11)) / 2
+        ColumnCentres(11) = (LINEX(11) + LINEX(12)) / 2
+        ColumnCentres(12) = (LINEX(12) + LINEX(13)) / 2
 
         J1 = 116 : J3 = 24
         J4 = J1 + J3
@@ -68,20 +68,20 @@ Partial Public Class GOPRI
         g.DrawString("：敷鉄板下面の接地圧" & "  q ＝ Pmax'" & " ＝ " & PrintLines(351) & " kN/㎡", FONTAP, Brushes.Black, LINEX(4), J4)
 
         J4 = J1 + J3 * 4
-        g.DrawString("No", FONTAP, Brushes.Black, BreakPoints(1), J4 + 28, stringFormat01)
-        g.DrawString("層厚", FONTAP, Brushes.Black, BreakPoints(2), J4 + 16, stringFormat01)
-        g.DrawString("T(m)", FONTAP, Brushes.Black, BreakPoints(2), J4 + 40, stringFormat01)
-        g.DrawString("深度", FONTAP, Brushes.Black, BreakPoints(3), J4 + 16, stringFormat01)
-        g.DrawString("H(m)", FONTAP, Brushes.Black, BreakPoints(3), J4 + 40, stringFormat01)
-        g.DrawString("d", FONTAP, Brushes.Black, BreakPoints(4), J4 + 16, stringFormat01)
-        g.DrawString("H/B", FONTAP, Brushes.Black, BreakPoints(4), J4 + 40, stringFormat01)
-        g.DrawString("F1", FONTAP, Brushes.Black, BreakPoints(5), J4 + 28, stringFormat01)
-        g.DrawString("F2", FONTAP, Brushes.Black, BreakPoints(6), J4 + 28, stringFormat01)
-        g.DrawString("ﾎﾟｱｿﾝ比", FONTAP, Brushes.Black, BreakPoints(7), J4 + 16, stringFormat01)
-        g.DrawString("ν", FONTAP, Brushes.Black, BreakPoints(7), J4 + 40, stringFormat01)
-        g.DrawString("変形係数", FONTAP, Brushes.Black, BreakPoints(8), J4 + 16, stringFormat01)
-        g.DrawString("Ｅ(kN/㎡)", FONTAP, Brushes.Black, BreakPoints(8), J4 + 40, stringFormat01)
-        g.DrawString("Is", FONTAP, Brushes.Black, BreakPoints(9), J4 + 28, stringFormat01)
+        g.DrawString("No", FONTAP, Brushes.Black, ColumnCentres(1), J4 + 28, stringFormat01)
+        g.DrawString("層厚", FONTAP, Brushes.Black, ColumnCentres(2), J4 + 16, stringFormat01)
+        g.DrawString("T(m)", FONTAP, Brushes.Black, ColumnCentres(2), J4 + 40, stringFormat01)
+        g.DrawString("深度", FONTAP, Brushes.Black, ColumnCentres(3), J4 + 16, stringFormat01)
+        g.DrawString("H(m)", FONTAP, Brushes.Black, ColumnCentres(3), J4 + 40, stringFormat01)
+        g.DrawString("d", FONTAP, Brushes.Black, ColumnCentres(4), J4 + 16, stringFormat01)
+        g.DrawString("H/B", FONTAP, Brushes.Black, ColumnCentres(4), J4 + 40, stringFormat01)
+        g.DrawString("F1", FONTAP, Brushes.Black, ColumnCentres(5), J4 + 28, stringFormat01)
+        g.DrawString("F2", FONTAP, Brushes.Black, ColumnCentres(6), J4 + 28, stringFormat01)
+        g.DrawString("ﾎﾟｱｿﾝ比", FONTAP, Brushes.Black, ColumnCentres(7), J4 + 16, stringFormat01)
+        g.DrawString("ν", FONTAP, Brushes.Black, ColumnCentres(7), J4 + 40, stringFormat01)
+        g.DrawString("変形係数", FONTAP, Brushes.Black, ColumnCentres(8), J4 + 16, stringFormat01)
+        g.DrawString("Ｅ(kN/㎡)", FONTAP, Brushes.Black, ColumnCentres(8), J4 + 40, stringFormat01)
+        g.DrawString("Is", FONTAP, Brushes.Black, ColumnCentres(9), J4 + 28, stringFormat01)
 
         J5 = J4 + 64 - 0
         J6 = 160
@@ -92,7 +92,7 @@ Partial Public Class GOPRI
         ' step by 7. Depths (J7) are packed one per slot. The row count is ConditionTable(53) + 1, so
         ' a value of -1 prints no rows.
         For I = 1 To ConditionTable(53) + 1
-            g.DrawString(I, FONTAP, Brushes.Black, BreakPoints(1), J5, stringFormat01)
+            g.DrawString(I, FONTAP, Brushes.Black, ColumnCentres(1), J5, stringFormat01)
             g.DrawString(PrintLines(J6), FONTAP, Brushes.Black, LINEX(3) - 4, J5, stringFormat02)
             g.DrawString(PrintLines(J7), FONTAP, Brushes.Black, LINEX(4) - 4, J5, stringFormat02)
             ' The record starting at 640 is split across both tables. Slots 640 to 642 go to the
@@ -127,17 +127,17 @@ Partial Public Class GOPRI
         Next
 
         J4 = J2 + 24
-        g.DrawString("No", FONTAP, Brushes.Black, BreakPoints(1), J4 + 28, stringFormat01)
+        g.DrawString("No", FONTAP, Brushes.Black, ColumnCentres(1), J4 + 28, stringFormat01)
         g.DrawString("即時沈下係数", FONTAP, Brushes.Black, LINEX(11), J4 + 16, stringFormat01)
-        g.DrawString("Is(Hi,νi)", FONTAP, Brushes.Black, BreakPoints(10), J4 + 40, stringFormat01)
-        g.DrawString("Is(Hi-1,νi)", FONTAP, Brushes.Black, BreakPoints(11), J4 + 40, stringFormat01)
-        g.DrawString("沈下量", FONTAP, Brushes.Black, BreakPoints(12), J4 + 16, stringFormat01)
-        g.DrawString("Se(ｍ)", FONTAP, Brushes.Black, BreakPoints(12), J4 + 40, stringFormat01)
+        g.DrawString("Is(Hi,νi)", FONTAP, Brushes.Black, ColumnCentres(10), J4 + 40, stringFormat01)
+        g.DrawString("Is(Hi-1,νi)", FONTAP, Brushes.Black, ColumnCentres(11), J4 + 40, stringFormat01)
+        g.DrawString("沈下量", FONTAP, Brushes.Black, ColumnCentres(12), J4 + 16, stringFormat01)
+        g.DrawString("Se(ｍ)", FONTAP, Brushes.Black, ColumnCentres(12), J4 + 40, stringFormat01)
 
         J5 = J4 + 64 - 0
         J10 = 640
         For I = 1 To ConditionTable(53) + 1
-            g.DrawString(I, FONTAP, Brushes.Black, BreakPoints(1), J5, stringFormat01)
+            g.DrawString(I, FONTAP, Brushes.Black, ColumnCentres(1), J5, stringFormat01)
             ' The layer number here must line up with the first table, so J10 keeps the same
             ' stride of 7 as J8.
             g.DrawString(PrintLines(J10), FONTAP, Brushes.Black, LINEX(11) - 4, J5, stringFormat02)
@@ -195,8 +195,8 @@ Partial Public Class GOPRI
         PNO += 1
         PrintArea(e.Graphics)
         DateTime(e.Graphics)
-        PageNomber(e.Graphics)
-        PageFootor(e.Graphics)
+        PageNumber(e.Graphics)
+        PageFooter(e.Graphics)
         g = e.Graphics
 
         LINEX(1) = 120

@@ -2,7 +2,7 @@ Partial Public Class GOPRI
     Inherits System.Windows.Forms.Form
 
     'ページ数
-    Private Sub PageNomber(ByVal PN As Graphics)
+    Private Sub PageNumber(ByVal PN As Graphics)
 
         ' Draws the page number onto the caller's Graphics, only when CheckBoxB is checked.
         ' ComboBoxB2 picks the corner and ComboBoxB1 picks the text format. The method reads
@@ -165,7 +165,7 @@ Partial Public Class GOPRI
     End Sub
 
     'フッター
-    Private Sub PageFootor(ByVal PF As Graphics)
+    Private Sub PageFooter(ByVal PF As Graphics)
 
         ' Draws the TextBoxC text as a footer 10 units below the end of the content, only when
         ' CheckBoxC is checked. ComboBoxC picks the horizontal placement.

@@ -10,11 +10,11 @@ Partial Public Class GOPRI
     ''' substituted, the symbol list, the verdict and a figure.
     ''' </summary>
     Private Sub PrintDocument17_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument17.PrintPage
-        ' PNO is raised before PageNomber runs, so the number shown is this page's own.
+        ' PNO is raised before PageNumber runs, so the number shown is this page's own.
         PNO = PNO + 1
         ' The layout values below are reassigned on every page because the other page handlers
         ' share them.
-        PrintArea(e.Graphics) : DateTime(e.Graphics) : PageNomber(e.Graphics) : PageFootor(e.Graphics)
+        PrintArea(e.Graphics) : DateTime(e.Graphics) : PageNumber(e.Graphics) : PageFooter(e.Graphics)
         With e.Graphics
             LINEX(1) = 120 : LINEX(2) = 142 : LINEX(3) = 156 : LINEX(4) = 184 : LINEX(5) = 255 : LINEX(6) = 258 : LINEX(7) = 312
             J1 = 116 : J3 = 24 : J4 = J2 + J3 : X5 = 148 : X6 = 312
@@ -167,7 +167,7 @@ Partial Public Class GOPRI
     ''' </summary>
     Private Sub PrintDocument18_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument18.PrintPage
         PNO = PNO + 1
-        PrintArea(e.Graphics) : DateTime(e.Graphics) : PageNomber(e.Graphics) : PageFootor(e.Graphics)
+        PrintArea(e.Graphics) : DateTime(e.Graphics) : PageNumber(e.Graphics) : PageFooter(e.Graphics)
         With e.Graphics
             LINEX(1) = 120 : LINEX(2) = 142 : LINEX(3) = 156 : LINEX(4) = 184 : LINEX(5) = 255 : LINEX(6) = 258 : LINEX(7) = 312
             J1 = 116 : J3 = 24 : J4 = J2 + J3 : X5 = 148 : X6 = 312

@@ -13,8 +13,8 @@ Partial Public Class GOPRI
         PNO = PNO + 1
         Call PrintArea(e.Graphics) 'Ａ４用紙サイズ
         Call DateTime(e.Graphics)  '現在時刻
-        Call PageNomber(e.Graphics)  'ページ番号
-        Call pagefootor(e.Graphics) 'ページフッター
+        Call PageNumber(e.Graphics)  'ページ番号
+        Call PageFooter(e.Graphics) 'ページフッター
         '
         g = e.Graphics
         ' Str puts a leading space before a non-negative number, e.g. 5 prints as " 5".

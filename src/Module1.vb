@@ -51,7 +51,7 @@ Module Module1
     Public VIEWX(20) As Integer
     Public VIEWY(20) As Integer
     Public TABSET(20) As Integer
-    Public BreakPoints(40) As Integer
+    Public ColumnCentres(40) As Integer
     Public SOUSU As Double
     Public VIEWSCALE As Double
     Public [D1] As Double
