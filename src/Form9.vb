@@ -93,7 +93,7 @@ Partial Public Class Form9
     ''' Hook type 5 selects a CBT hook, which Windows calls for window activation, creation and
     ''' similar events on the hooked thread.
     ''' </summary>
-    Const CbtHookType As Integer = 5
+    Const WH_CBT As Integer = 5
     ''' <summary>
     ''' CBT code sent just before a window is activated; the hook procedure compares against it so
     ''' it acts only on activation and ignores creation, focus and other CBT events.

@@ -21,17 +21,17 @@ Partial Public Class GOPRI
         ' The drawing grid reaches 20 units beyond each margin, so left and top move out by 20 and
         ' width and height grow by 40. With a left margin of 100 and width 627, the grid spans 80
         ' to 747, in hundredths of an inch.
-        XXTOP = e.MarginBounds.Left - 20
+        GridLeftX = e.MarginBounds.Left - 20
         GridTopY = e.MarginBounds.Top - 20
         GridWidthX = e.MarginBounds.Width + 40
-        _contentHeight = e.MarginBounds.Height + 40
+        GridHeight = e.MarginBounds.Height + 40
         PAPERSIZEWIDTH = e.PageSettings.PaperSize.Width
         PAPERSIZEHEIGHT = e.PageSettings.PaperSize.Height
         ' This is the right margin: paper width minus left margin minus printable width. For
         ' example, 827 - 100 - 627 = 100. The next line gets the bottom margin the same way from
         ' the height.
-        XXBOTTOM = e.PageSettings.PaperSize.Width - e.MarginBounds.Left - e.MarginBounds.Width
-        GridBottomY = e.PageSettings.PaperSize.Height - e.MarginBounds.Top - e.MarginBounds.Height
+        RightMargin = e.PageSettings.PaperSize.Width - e.MarginBounds.Left - e.MarginBounds.Width
+        BottomMargin = e.PageSettings.PaperSize.Height - e.MarginBounds.Top - e.MarginBounds.Height
         With e.Graphics
 
 

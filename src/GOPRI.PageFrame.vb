@@ -174,9 +174,9 @@ Partial Public Class GOPRI
 
     Private Sub PrintArea(ByVal PA As System.Drawing.Graphics)
         With PA
-            ' The frame is drawn only when WAKUSEN is 1; XXTOP is its left x and GridTopY its top
+            ' The frame is drawn only when WAKUSEN is 1; GridLeftX is its left x and GridTopY its top
             ' y.
-            If WAKUSEN = 1 Then .DrawRectangle(Pens.Black, XXTOP, GridTopY, GridWidthX, _contentHeight)
+            If WAKUSEN = 1 Then .DrawRectangle(Pens.Black, GridLeftX, GridTopY, GridWidthX, GridHeight)
         End With
     End Sub
 
@@ -194,22 +194,22 @@ Partial Public Class GOPRI
             ' is harmless; the loop draws CountYA + 1 lines, both frame edges included, and leaves
             ' CountYA one past the bound.
             For CountYA = 0 To CountYA
-                .DrawLine(P1, CountYA * CountYB + XXTOP, GridTopY, CountYA * CountYB + XXTOP, GridTopY + _contentHeight)
+                .DrawLine(P1, CountYA * CountYB + GridLeftX, GridTopY, CountYA * CountYB + GridLeftX, GridTopY + GridHeight)
                 ' Column numbers sit just above the frame, one per line; the last number lands in
                 ' the block right of the last line, outside the frame.
-                .DrawString(CountYA, FONTST, Brushes.Black, CountYA * CountYB + XXTOP + CountYB / 2 - .MeasureString(CountYA, FONTST).Height / 2, GridTopY - .MeasureString(CountYA, FONTST).Height)
+                .DrawString(CountYA, FONTST, Brushes.Black, CountYA * CountYB + GridLeftX + CountYB / 2 - .MeasureString(CountYA, FONTST).Height / 2, GridTopY - .MeasureString(CountYA, FONTST).Height)
             Next
             ' Row height is the height of a sample title line in FONTAP, so rows follow the chosen
             ' title font rather than a fixed size.
             CountXB = Format(.MeasureString("建設機械支持地盤の照査", FONTAP).Height, "##0") '1ブロックの幅
             ' Rounded like the column count, so the bottom line may miss the frame's lower edge by
             ' up to half a row.
-            CountXA = Format((_contentHeight / CountXB), "##0")   '総枚数
+            CountXA = Format((GridHeight / CountXB), "##0")   '総枚数
             ' Same one-time bound as the column loop: CountXA + 1 lines, from the top edge down.
             For CountXA = 0 To CountXA
-                .DrawLine(P1, XXTOP, CountXA * CountXB + GridTopY, XXTOP + GridWidthX, CountXA * CountXB + GridTopY)
+                .DrawLine(P1, GridLeftX, CountXA * CountXB + GridTopY, GridLeftX + GridWidthX, CountXA * CountXB + GridTopY)
                 ' Row numbers are drawn right-aligned against the frame's left edge.
-                .DrawString(CountXA, FONTST, Brushes.Black, XXTOP - .MeasureString(CountXA, FONTST).Width, CountXA * CountXB + GridTopY + CountXB / 2 - .MeasureString(CountXA, FONTST).Height / 2)
+                .DrawString(CountXA, FONTST, Brushes.Black, GridLeftX - .MeasureString(CountXA, FONTST).Width, CountXA * CountXB + GridTopY + CountXB / 2 - .MeasureString(CountXA, FONTST).Height / 2)
             Next CountXA
             P1.Dispose()
 
@@ -235,7 +235,7 @@ Partial Public Class GOPRI
                     ' An empty corner choice is drawn exactly like top right; any text not listed
                     ' here draws no date.
                     Case ""
-                        positions(0) = PAPERSIZEWIDTH - XXBOTTOM + PositionAX
+                        positions(0) = PAPERSIZEWIDTH - RightMargin + PositionAX
                         ' The date starts three line heights above the frame top; with a 12-unit
                         ' line height that is 36 above GridTopY.
                         positions(1) = GridTopY - .MeasureString(DateTimePickerA.Value, FONTA).Height * 3 + PositionAY
@@ -254,7 +254,7 @@ Partial Public Class GOPRI
                         If CheckBoxAU.Checked Then .DrawLine(Pens.Black, positions(0) - .MeasureString(dateText, FONTA).Width, positions(1) + .MeasureString(dateText, FONTA).Height, positions(0), positions(1) + .MeasureString(dateText, FONTA).Height)
                         If CheckBoxAB.Checked Then .DrawRectangle(Pens.Black, positions(0) - .MeasureString(dateText, FONTA).Width, positions(1), .MeasureString(dateText, FONTA).Width, .MeasureString(dateText, FONTA).Height)
                     Case "右上"
-                        positions(2) = PAPERSIZEWIDTH - XXBOTTOM + PositionAX
+                        positions(2) = PAPERSIZEWIDTH - RightMargin + PositionAX
                         positions(3) = GridTopY - .MeasureString(DateTimePickerA.Value, FONTA).Height * 3 + PositionAY
                         If ComboBoxA1.Text = "" Then
                             dateText = Format(DateTimePickerA.Value, "yyyy年M月d日")
@@ -265,7 +265,7 @@ Partial Public Class GOPRI
                         If CheckBoxAU.Checked Then .DrawLine(Pens.Black, positions(2) - .MeasureString(dateText, FONTA).Width, positions(3) + .MeasureString(dateText, FONTA).Height, positions(2), positions(3) + .MeasureString(dateText, FONTA).Height)
                         If CheckBoxAB.Checked Then .DrawRectangle(Pens.Black, positions(2) - .MeasureString(dateText, FONTA).Width, positions(3), .MeasureString(dateText, FONTA).Width, .MeasureString(dateText, FONTA).Height)
                     Case "左上"
-                        positions(4) = XXTOP + PositionAX
+                        positions(4) = GridLeftX + PositionAX
                         positions(5) = GridTopY - .MeasureString(DateTimePickerA.Value, FONTA).Height * 3 + PositionAY
                         If ComboBoxA1.Text = "" Then
                             dateText = Format(DateTimePickerA.Value, "yyyy年M月d日")
@@ -278,10 +278,10 @@ Partial Public Class GOPRI
                         If CheckBoxAU.Checked Then .DrawLine(Pens.Black, positions(4), positions(5) + .MeasureString(dateText, FONTA).Height, positions(4) + .MeasureString(dateText, FONTA).Width, positions(5) + .MeasureString(dateText, FONTA).Height)
                         If CheckBoxAB.Checked Then .DrawRectangle(Pens.Black, positions(4), positions(5), .MeasureString(dateText, FONTA).Width, .MeasureString(dateText, FONTA).Height)
                     Case "右下"
-                        positions(6) = PAPERSIZEWIDTH - XXBOTTOM + PositionAX
+                        positions(6) = PAPERSIZEWIDTH - RightMargin + PositionAX
                         ' Bottom corners place the date three line heights below the frame's lower
-                        ' edge, GridTopY + _contentHeight.
-                        positions(7) = GridTopY + _contentHeight + .MeasureString(DateTimePickerA.Value, FONTA).Height * 3 + PositionAY
+                        ' edge, GridTopY + GridHeight.
+                        positions(7) = GridTopY + GridHeight + .MeasureString(DateTimePickerA.Value, FONTA).Height * 3 + PositionAY
                         If ComboBoxA1.Text = "" Then
                             dateText = Format(DateTimePickerA.Value, "yyyy年M月d日")
                         Else
@@ -291,8 +291,8 @@ Partial Public Class GOPRI
                         If CheckBoxAU.Checked Then .DrawLine(Pens.Black, positions(6) - .MeasureString(dateText, FONTA).Width, positions(7) + .MeasureString(dateText, FONTA).Height, positions(6), positions(7) + .MeasureString(dateText, FONTA).Height)
                         If CheckBoxAB.Checked Then .DrawRectangle(Pens.Black, positions(6) - .MeasureString(dateText, FONTA).Width, positions(7), .MeasureString(dateText, FONTA).Width, .MeasureString(dateText, FONTA).Height)
                     Case "左下"
-                        positions(8) = XXTOP + PositionAX
-                        positions(9) = GridTopY + _contentHeight + .MeasureString(DateTimePickerA.Value, FONTA).Height * 3 + PositionAY
+                        positions(8) = GridLeftX + PositionAX
+                        positions(9) = GridTopY + GridHeight + .MeasureString(DateTimePickerA.Value, FONTA).Height * 3 + PositionAY
                         If ComboBoxA1.Text = "" Then
                             dateText = Format(DateTimePickerA.Value, "yyyy年M月d日")
                         Else

@@ -6,10 +6,9 @@ Partial Public Class GOPRI
 
         ' Draws the page number onto the caller's Graphics, only when CheckBoxB is checked.
         ' ComboBoxB2 picks the corner and ComboBoxB1 picks the text format. The method reads
-        ' GridTopY, _contentHeight, BPNON and BatchPrintNumberM as they stand at the time of the
+        ' GridTopY, GridHeight, BPNON and BatchPrintNumberM as they stand at the time of the
         ' call.
-        Dim noht As Graphics = PN
-        Dim secondArray(9) As Integer
+        Dim positions(9) As Integer
 
 
         ' The offsets are class fields, so they are set back to 0 when CheckBoxBS is off.
@@ -24,8 +23,8 @@ Partial Public Class GOPRI
             PositionBY = 0
         End If
 
-        Dim noma As String
-        noma = ""
+        Dim numberText As String
+        numberText = ""
 
         If CheckBoxB.Checked = True Then
 
@@ -34,128 +33,128 @@ Partial Public Class GOPRI
                 ' here it has spaces around the slash.
                 Case ""
 
-                    secondArray(0) = PAPERSIZEWIDTH - XXBOTTOM + PositionBX
+                    positions(0) = PAPERSIZEWIDTH - RightMargin + PositionBX
                     ' Y sits two number heights above GridTopY, then moves 10 down. Example:
                     ' GridTopY 120 and height 18 give 120 - 36 + 10 = 94. The float result is
                     ' rounded into the Integer slot.
-                    secondArray(1) = GridTopY - noht.MeasureString(BPNON, FONTB).Height * 2 + 10 + PositionBY
+                    positions(1) = GridTopY - PN.MeasureString(BPNON, FONTB).Height * 2 + 10 + PositionBY
 
-                    ' Any format text not listed here leaves noma empty, so no number text is
+                    ' Any format text not listed here leaves numberText empty, so no number text is
                     ' printed.
                     Select Case ComboBoxB1.Text
                         Case ""
-                            noma = "No. " & BPNON
+                            numberText = "No. " & BPNON
                         Case "No.  XX"
-                            noma = "No. " & BPNON
+                            numberText = "No. " & BPNON
                         Case "XX/TT"
-                            noma = BPNON & " / " & BatchPrintNumberM
+                            numberText = BPNON & " / " & BatchPrintNumberM
                     End Select
 
-                    noht.DrawString(noma, FONTB, Brushes.Black, secondArray(0), secondArray(1), stringFormat02)
+                    PN.DrawString(numberText, FONTB, Brushes.Black, positions(0), positions(1), stringFormat02)
 
                     If CheckBoxBU.Checked = True Then
                         ' The underline runs from x minus the text width up to x. It lines up with
                         ' the text only if stringFormat02 ends the text at x.
-                        noht.DrawLine(Pens.Black, secondArray(0) - noht.MeasureString(noma, FONTB).Width, secondArray(1) + noht.MeasureString(noma, FONTB).Height, secondArray(0), secondArray(1) + noht.MeasureString(noma, FONTB).Height)
+                        PN.DrawLine(Pens.Black, positions(0) - PN.MeasureString(numberText, FONTB).Width, positions(1) + PN.MeasureString(numberText, FONTB).Height, positions(0), positions(1) + PN.MeasureString(numberText, FONTB).Height)
                     End If
 
                     If CheckBoxBB.Checked = True Then
                         ' The box uses the same right-edge anchoring as the underline.
-                        noht.DrawRectangle(Pens.Black, secondArray(0) - noht.MeasureString(noma, FONTB).Width, secondArray(1), noht.MeasureString(noma, FONTB).Width, noht.MeasureString(noma, FONTB).Height)
+                        PN.DrawRectangle(Pens.Black, positions(0) - PN.MeasureString(numberText, FONTB).Width, positions(1), PN.MeasureString(numberText, FONTB).Width, PN.MeasureString(numberText, FONTB).Height)
                     End If
 
                 Case "右上"
 
-                    secondArray(2) = PAPERSIZEWIDTH - XXBOTTOM + PositionBX
-                    secondArray(3) = GridTopY - noht.MeasureString(BPNON, FONTB).Height * 2 + 10 + PositionBY
+                    positions(2) = PAPERSIZEWIDTH - RightMargin + PositionBX
+                    positions(3) = GridTopY - PN.MeasureString(BPNON, FONTB).Height * 2 + 10 + PositionBY
 
                     Select Case ComboBoxB1.Text
                         Case ""
-                            noma = "No. " & BPNON
+                            numberText = "No. " & BPNON
                         Case "No.  XX"
-                            noma = "No. " & BPNON
+                            numberText = "No. " & BPNON
                         Case "XX/TT"
-                            noma = BPNON & "/" & BatchPrintNumberM
+                            numberText = BPNON & "/" & BatchPrintNumberM
                     End Select
 
-                    noht.DrawString(noma, FONTB, Brushes.Black, secondArray(2), secondArray(3), stringFormat02)
+                    PN.DrawString(numberText, FONTB, Brushes.Black, positions(2), positions(3), stringFormat02)
 
                     If CheckBoxBU.Checked = True Then
-                        noht.DrawLine(Pens.Black, secondArray(2) - noht.MeasureString(noma, FONTB).Width, secondArray(3) + noht.MeasureString(noma, FONTB).Height, secondArray(2), secondArray(3) + noht.MeasureString(noma, FONTB).Height)
+                        PN.DrawLine(Pens.Black, positions(2) - PN.MeasureString(numberText, FONTB).Width, positions(3) + PN.MeasureString(numberText, FONTB).Height, positions(2), positions(3) + PN.MeasureString(numberText, FONTB).Height)
                     End If
                     If CheckBoxBB.Checked = True Then
-                        noht.DrawRectangle(Pens.Black, secondArray(2) - noht.MeasureString(noma, FONTB).Width, secondArray(3), noht.MeasureString(noma, FONTB).Width, noht.MeasureString(noma, FONTB).Height)
+                        PN.DrawRectangle(Pens.Black, positions(2) - PN.MeasureString(numberText, FONTB).Width, positions(3), PN.MeasureString(numberText, FONTB).Width, PN.MeasureString(numberText, FONTB).Height)
                     End If
 
                 Case "左上"
-                    ' Left positions take their x from XXTOP. Right positions use PAPERSIZEWIDTH -
-                    ' XXBOTTOM.
-                    secondArray(4) = XXTOP + PositionBX
-                    secondArray(5) = GridTopY - noht.MeasureString(BPNON, FONTB).Height * 2 + 10 + PositionBY
+                    ' Left positions take their x from GridLeftX. Right positions use PAPERSIZEWIDTH -
+                    ' RightMargin.
+                    positions(4) = GridLeftX + PositionBX
+                    positions(5) = GridTopY - PN.MeasureString(BPNON, FONTB).Height * 2 + 10 + PositionBY
                     Select Case ComboBoxB1.Text
                         Case ""
-                            noma = "No. " & BPNON
+                            numberText = "No. " & BPNON
                         Case "No.  XX"
-                            noma = "No. " & BPNON
+                            numberText = "No. " & BPNON
                         Case "XX/TT"
-                            noma = BPNON & "/" & BatchPrintNumberM
+                            numberText = BPNON & "/" & BatchPrintNumberM
                     End Select
 
-                    noht.DrawString(noma, FONTB, Brushes.Black, secondArray(4), secondArray(5), stringFormat03)
+                    PN.DrawString(numberText, FONTB, Brushes.Black, positions(4), positions(5), stringFormat03)
 
                     If CheckBoxBU.Checked = True Then
                         ' Here the line and box start at x and extend right. They match the text
                         ' only if stringFormat03 starts the text at x.
-                        noht.DrawLine(Pens.Black, secondArray(4), secondArray(5) + noht.MeasureString(noma, FONTB).Height, secondArray(4) + noht.MeasureString(noma, FONTB).Width, secondArray(5) + noht.MeasureString(noma, FONTB).Height)
+                        PN.DrawLine(Pens.Black, positions(4), positions(5) + PN.MeasureString(numberText, FONTB).Height, positions(4) + PN.MeasureString(numberText, FONTB).Width, positions(5) + PN.MeasureString(numberText, FONTB).Height)
                     End If
 
                     If CheckBoxBB.Checked = True Then
-                        noht.DrawRectangle(Pens.Black, secondArray(4), secondArray(5), noht.MeasureString(noma, FONTB).Width, noht.MeasureString(noma, FONTB).Height)
+                        PN.DrawRectangle(Pens.Black, positions(4), positions(5), PN.MeasureString(numberText, FONTB).Width, PN.MeasureString(numberText, FONTB).Height)
                     End If
 
                 Case "右下"
-                    secondArray(6) = PAPERSIZEWIDTH - XXBOTTOM + PositionBX
+                    positions(6) = PAPERSIZEWIDTH - RightMargin + PositionBX
                     ' The bottom corners mirror the top ones: two number heights below the end of
-                    ' the content, moved 10 up. Example: GridTopY 120, _contentHeight 900 and
+                    ' the content, moved 10 up. Example: GridTopY 120, GridHeight 900 and
                     ' height 18 give 120 + 900 + 36 - 10 = 1046.
-                    secondArray(7) = GridTopY + _contentHeight + noht.MeasureString(BPNON, FONTB).Height * 2 - 10 + PositionBY
+                    positions(7) = GridTopY + GridHeight + PN.MeasureString(BPNON, FONTB).Height * 2 - 10 + PositionBY
                     Select Case ComboBoxB1.Text
                         Case ""
-                            noma = "No. " & BPNON
+                            numberText = "No. " & BPNON
                         Case "No.  XX"
-                            noma = "No. " & BPNON
+                            numberText = "No. " & BPNON
                         Case "XX/TT"
-                            noma = BPNON & "/" & BatchPrintNumberM
+                            numberText = BPNON & "/" & BatchPrintNumberM
                     End Select
 
-                    noht.DrawString(noma, FONTB, Brushes.Black, secondArray(6), secondArray(7), stringFormat02)
+                    PN.DrawString(numberText, FONTB, Brushes.Black, positions(6), positions(7), stringFormat02)
 
                     If CheckBoxBU.Checked = True Then
-                        noht.DrawLine(Pens.Black, secondArray(6) - noht.MeasureString(noma, FONTB).Width, secondArray(7) + noht.MeasureString(noma, FONTB).Height, secondArray(6), secondArray(7) + noht.MeasureString(noma, FONTB).Height)
+                        PN.DrawLine(Pens.Black, positions(6) - PN.MeasureString(numberText, FONTB).Width, positions(7) + PN.MeasureString(numberText, FONTB).Height, positions(6), positions(7) + PN.MeasureString(numberText, FONTB).Height)
                     End If
                     If CheckBoxBB.Checked = True Then
-                        noht.DrawRectangle(Pens.Black, secondArray(6) - noht.MeasureString(noma, FONTB).Width, secondArray(7), noht.MeasureString(noma, FONTB).Width, noht.MeasureString(noma, FONTB).Height)
+                        PN.DrawRectangle(Pens.Black, positions(6) - PN.MeasureString(numberText, FONTB).Width, positions(7), PN.MeasureString(numberText, FONTB).Width, PN.MeasureString(numberText, FONTB).Height)
                     End If
 
                 Case "左下"
-                    secondArray(8) = XXTOP + PositionBX
-                    secondArray(9) = GridTopY + _contentHeight + noht.MeasureString(BPNON, FONTB).Height * 2 - 10 + PositionBY
+                    positions(8) = GridLeftX + PositionBX
+                    positions(9) = GridTopY + GridHeight + PN.MeasureString(BPNON, FONTB).Height * 2 - 10 + PositionBY
                     Select Case ComboBoxB1.Text
                         Case ""
-                            noma = "No. " & BPNON
+                            numberText = "No. " & BPNON
                         Case "No.  XX"
-                            noma = "No. " & BPNON
+                            numberText = "No. " & BPNON
                         Case "XX/TT"
-                            noma = BPNON & "/" & BatchPrintNumberM
+                            numberText = BPNON & "/" & BatchPrintNumberM
                     End Select
 
-                    noht.DrawString(noma, FONTB, Brushes.Black, secondArray(8), secondArray(9), stringFormat03)
+                    PN.DrawString(numberText, FONTB, Brushes.Black, positions(8), positions(9), stringFormat03)
 
                     If CheckBoxBU.Checked = True Then
-                        noht.DrawLine(Pens.Black, secondArray(8), secondArray(9) + noht.MeasureString(noma, FONTB).Height, secondArray(8) + noht.MeasureString(noma, FONTB).Width, secondArray(9) + noht.MeasureString(noma, FONTB).Height)
+                        PN.DrawLine(Pens.Black, positions(8), positions(9) + PN.MeasureString(numberText, FONTB).Height, positions(8) + PN.MeasureString(numberText, FONTB).Width, positions(9) + PN.MeasureString(numberText, FONTB).Height)
                     End If
                     If CheckBoxBB.Checked = True Then
-                        noht.DrawRectangle(Pens.Black, secondArray(8), secondArray(9), noht.MeasureString(noma, FONTB).Width, noht.MeasureString(noma, FONTB).Height)
+                        PN.DrawRectangle(Pens.Black, positions(8), positions(9), PN.MeasureString(numberText, FONTB).Width, PN.MeasureString(numberText, FONTB).Height)
                     End If
 
             End Select
@@ -169,8 +168,7 @@ Partial Public Class GOPRI
 
         ' Draws the TextBoxC text as a footer 10 units below the end of the content, only when
         ' CheckBoxC is checked. ComboBoxC picks the horizontal placement.
-        Dim futa As Graphics = PF
-        Dim thirdArray(9) As Integer
+        Dim positions(9) As Integer
 
         ' This resets to 0 for the same reason as the page number offsets, so an earlier call's
         ' offsets do not carry over.
@@ -182,8 +180,8 @@ Partial Public Class GOPRI
             PositionCY = 0
         End If
 
-        Dim fota As String
-        fota = TextBoxC.Text
+        Dim footerText As String
+        footerText = TextBoxC.Text
 
         If CheckBoxC.Checked = True Then
             Select Case ComboBoxC.Text
@@ -192,65 +190,65 @@ Partial Public Class GOPRI
 
                     ' PAPERSIZEWIDTH / 2 is floating division, and storing it in the Integer slot
                     ' rounds half to even. Example: 827 / 2 = 413.5, which becomes 414.
-                    thirdArray(0) = PAPERSIZEWIDTH / 2 + PositionCX
-                    thirdArray(1) = GridTopY + _contentHeight + 10 + PositionCY
+                    positions(0) = PAPERSIZEWIDTH / 2 + PositionCX
+                    positions(1) = GridTopY + GridHeight + 10 + PositionCY
 
-                    futa.DrawString(fota, FONTC, Brushes.Black, thirdArray(0), thirdArray(1), stringFormat01)
+                    PF.DrawString(footerText, FONTC, Brushes.Black, positions(0), positions(1), stringFormat01)
 
                     If CheckBoxCU.Checked = True Then
                         ' The line spans half the text width on each side of x. It matches the
                         ' text only if stringFormat01 centres the text on x.
-                        futa.DrawLine(Pens.Black, thirdArray(0) - futa.MeasureString(fota, FONTC).Width / 2, thirdArray(1) + futa.MeasureString(fota, FONTC).Height, thirdArray(0) + futa.MeasureString(fota, FONTC).Width / 2, thirdArray(1) + futa.MeasureString(fota, FONTC).Height)
+                        PF.DrawLine(Pens.Black, positions(0) - PF.MeasureString(footerText, FONTC).Width / 2, positions(1) + PF.MeasureString(footerText, FONTC).Height, positions(0) + PF.MeasureString(footerText, FONTC).Width / 2, positions(1) + PF.MeasureString(footerText, FONTC).Height)
                     End If
 
                     If CheckBoxCB.Checked = True Then
-                        futa.DrawRectangle(Pens.Black, thirdArray(0) - futa.MeasureString(fota, FONTC).Width / 2, thirdArray(1), futa.MeasureString(fota, FONTC).Width, futa.MeasureString(fota, FONTC).Height)
+                        PF.DrawRectangle(Pens.Black, positions(0) - PF.MeasureString(footerText, FONTC).Width / 2, positions(1), PF.MeasureString(footerText, FONTC).Width, PF.MeasureString(footerText, FONTC).Height)
                     End If
 
                 Case "右端"
 
                     ' The right edge uses the same x as the page number's right corners, so the
                     ' two line up when their offsets match.
-                    thirdArray(2) = PAPERSIZEWIDTH - XXBOTTOM + PositionCX
-                    thirdArray(3) = GridTopY + _contentHeight + 10 + PositionCY
+                    positions(2) = PAPERSIZEWIDTH - RightMargin + PositionCX
+                    positions(3) = GridTopY + GridHeight + 10 + PositionCY
 
-                    futa.DrawString(fota, FONTC, Brushes.Black, thirdArray(2), thirdArray(3), stringFormat02)
+                    PF.DrawString(footerText, FONTC, Brushes.Black, positions(2), positions(3), stringFormat02)
 
                     If CheckBoxCU.Checked = True Then
-                        futa.DrawLine(Pens.Black, thirdArray(2) - futa.MeasureString(fota, FONTC).Width, thirdArray(3) + futa.MeasureString(fota, FONTC).Height, thirdArray(2), thirdArray(3) + futa.MeasureString(fota, FONTC).Height)
+                        PF.DrawLine(Pens.Black, positions(2) - PF.MeasureString(footerText, FONTC).Width, positions(3) + PF.MeasureString(footerText, FONTC).Height, positions(2), positions(3) + PF.MeasureString(footerText, FONTC).Height)
                     End If
                     If CheckBoxCB.Checked = True Then
-                        futa.DrawRectangle(Pens.Black, thirdArray(2) - futa.MeasureString(fota, FONTC).Width, thirdArray(3), futa.MeasureString(fota, FONTC).Width, futa.MeasureString(fota, FONTC).Height)
+                        PF.DrawRectangle(Pens.Black, positions(2) - PF.MeasureString(footerText, FONTC).Width, positions(3), PF.MeasureString(footerText, FONTC).Width, PF.MeasureString(footerText, FONTC).Height)
                     End If
 
                 Case "中央"
 
-                    thirdArray(4) = PAPERSIZEWIDTH / 2 + PositionCX
-                    thirdArray(5) = GridTopY + _contentHeight + 10 + PositionCY
+                    positions(4) = PAPERSIZEWIDTH / 2 + PositionCX
+                    positions(5) = GridTopY + GridHeight + 10 + PositionCY
 
-                    futa.DrawString(fota, FONTC, Brushes.Black, thirdArray(4), thirdArray(5), stringFormat01)
+                    PF.DrawString(footerText, FONTC, Brushes.Black, positions(4), positions(5), stringFormat01)
 
                     If CheckBoxCU.Checked = True Then
-                        futa.DrawLine(Pens.Black, thirdArray(4) - futa.MeasureString(fota, FONTC).Width / 2, thirdArray(5) + futa.MeasureString(fota, FONTC).Height, thirdArray(4) + futa.MeasureString(fota, FONTC).Width / 2, thirdArray(5) + futa.MeasureString(fota, FONTC).Height)
+                        PF.DrawLine(Pens.Black, positions(4) - PF.MeasureString(footerText, FONTC).Width / 2, positions(5) + PF.MeasureString(footerText, FONTC).Height, positions(4) + PF.MeasureString(footerText, FONTC).Width / 2, positions(5) + PF.MeasureString(footerText, FONTC).Height)
                     End If
 
                     If CheckBoxCB.Checked = True Then
-                        futa.DrawRectangle(Pens.Black, thirdArray(4) - futa.MeasureString(fota, FONTC).Width / 2, thirdArray(5), futa.MeasureString(fota, FONTC).Width, futa.MeasureString(fota, FONTC).Height)
+                        PF.DrawRectangle(Pens.Black, positions(4) - PF.MeasureString(footerText, FONTC).Width / 2, positions(5), PF.MeasureString(footerText, FONTC).Width, PF.MeasureString(footerText, FONTC).Height)
                     End If
 
                 Case "左端"
 
-                    thirdArray(6) = XXTOP + PositionCX
-                    thirdArray(7) = GridTopY + _contentHeight + 10 + PositionCY
+                    positions(6) = GridLeftX + PositionCX
+                    positions(7) = GridTopY + GridHeight + 10 + PositionCY
 
-                    futa.DrawString(fota, FONTC, Brushes.Black, thirdArray(6), thirdArray(7), stringFormat03)
+                    PF.DrawString(footerText, FONTC, Brushes.Black, positions(6), positions(7), stringFormat03)
 
                     If CheckBoxCU.Checked = True Then
-                        futa.DrawLine(Pens.Black, thirdArray(6), thirdArray(7) + futa.MeasureString(fota, FONTC).Height, thirdArray(6) + futa.MeasureString(fota, FONTC).Width, thirdArray(7) + futa.MeasureString(fota, FONTC).Height)
+                        PF.DrawLine(Pens.Black, positions(6), positions(7) + PF.MeasureString(footerText, FONTC).Height, positions(6) + PF.MeasureString(footerText, FONTC).Width, positions(7) + PF.MeasureString(footerText, FONTC).Height)
                     End If
 
                     If CheckBoxCB.Checked = True Then
-                        futa.DrawRectangle(Pens.Black, thirdArray(6), thirdArray(7), futa.MeasureString(fota, FONTC).Width, futa.MeasureString(fota, FONTC).Height)
+                        PF.DrawRectangle(Pens.Black, positions(6), positions(7), PF.MeasureString(footerText, FONTC).Width, PF.MeasureString(footerText, FONTC).Height)
                     End If
 
             End Select

@@ -73,12 +73,12 @@ Partial Public Class GOPRI
     Dim BPNON As Integer
     Dim PositionCX As Integer
     Dim PositionCY As Integer
-    Dim XXTOP As Integer
+    Dim GridLeftX As Integer
     Dim GridTopY As Integer
     Dim GridWidthX As Integer
-    Dim _contentHeight As Integer
-    Dim XXBOTTOM As Integer
-    Dim GridBottomY As Integer
+    Dim GridHeight As Integer
+    Dim RightMargin As Integer
+    Dim BottomMargin As Integer
     Dim PAPERSIZEWIDTH As Integer
     Dim PAPERSIZEHEIGHT As Integer
     ''' <summary>
