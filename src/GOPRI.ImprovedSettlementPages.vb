@@ -52,16 +52,16 @@ Partial Public Class GOPRI
             ' These widths are measured with the same font the pieces are drawn in, so each piece
             ' of the formula starts where the previous text ends. Changing a label or FONTAP moves
             ' the whole formula consistently.
-            LINE1 = CInt(.MeasureString(DAT1, FONTAP).Width)
-            LINE2 = CInt(.MeasureString(DAT2, FONTAP).Width)
-            LINE3 = CInt(.MeasureString(DAT3, FONTAP).Width)
-            LINE4 = CInt(.MeasureString(DAT4, FONTAP).Width)
-            LINE5 = CInt(.MeasureString(DAT5, FONTAP).Width)
-            LINE6 = CInt(.MeasureString(DAT6, FONTAP).Width)
+            LINE1 = .MeasureString(DAT1, FONTAP).Width
+            LINE2 = .MeasureString(DAT2, FONTAP).Width
+            LINE3 = .MeasureString(DAT3, FONTAP).Width
+            LINE4 = .MeasureString(DAT4, FONTAP).Width
+            LINE5 = .MeasureString(DAT5, FONTAP).Width
+            LINE6 = .MeasureString(DAT6, FONTAP).Width
             ' LINE7 is the midpoint between the end of the first Is term and the end of the Σ, so
             ' the limits "n" and "κ=2" sit centred over and under the Σ. For example, widths 201
-            ' and 260 give 230.5, which CInt rounds to the even value 230.
-            LINE7 = CInt((LINE4 + LINE5) / 2)
+            ' and 260 give 230.5, which the Integer takes rounded to the even value 230.
+            LINE7 = (LINE4 + LINE5) / 2
 
             .DrawString("  Is（ H1・ν1）", FONTAP, Brushes.Black, LINEX(3) + LINE3, Y5)       ' DAT1出力 
             ' The smaller FONTMP is used for the summation limits. The y offsets of -4 and +20
@@ -163,11 +163,11 @@ Partial Public Class GOPRI
             ' LINEX(1) = 96 and LINEX(2) = 140 give 118. ColumnCentres 10 to 12 do the same for the
             ' second table, whose columns are LINEX(2), 11, 12 and 13, giving 188, 284 and 376.
             For I = 1 To 9
-                ColumnCentres(I) = CInt((LINEX(I) + LINEX(I + 1)) / 2)
+                ColumnCentres(I) = (LINEX(I) + LINEX(I + 1)) / 2
             Next
-            ColumnCentres(10) = CInt((LINEX(2) + LINEX(11)) / 2)
-            ColumnCentres(11) = CInt((LINEX(11) + LINEX(12)) / 2)
-            ColumnCentres(12) = CInt((LINEX(12) + LINEX(13)) / 2)
+            ColumnCentres(10) = (LINEX(2) + LINEX(11)) / 2
+            ColumnCentres(11) = (LINEX(11) + LINEX(12)) / 2
+            ColumnCentres(12) = (LINEX(12) + LINEX(13)) / 2
 
             J1 = 116 : J3 = 24 : J4 = J1 + J3
             X5 = 148 : X6 = 312

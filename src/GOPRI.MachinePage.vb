@@ -26,7 +26,7 @@ Partial Public Class GOPRI
             ' symbols and units are anchored here with stringFormat01. Values instead anchor at
             ' LINEX(5) - 8 = 708 with stringFormat02.
             For I = 1 To 4
-                ColumnCentres(I) = CInt((LINEX(I) + LINEX(I + 1)) / 2)
+                ColumnCentres(I) = (LINEX(I) + LINEX(I + 1)) / 2
             Next
 
             J1 = 116

@@ -50,10 +50,10 @@ Partial Public Class GOPRI
             DAT1 = "Pmax "
             DAT2 = "Pmax ＝ " & PrintLines(350) & " kN/㎡"
             DAT3 = "：" & ANS1 & "の最大接地圧     "
-            LINE1 = CInt(.MeasureString(DAT1, FONTAP).Width)
-            LINE2 = CInt(.MeasureString(DAT2, FONTAP).Width)
-            LINE3 = CInt(.MeasureString(DAT3, FONTAP).Width)
-            LINE4 = CInt(.MeasureString(DAT2, FONTAP).Width)
+            LINE1 = .MeasureString(DAT1, FONTAP).Width
+            LINE2 = .MeasureString(DAT2, FONTAP).Width
+            LINE3 = .MeasureString(DAT3, FONTAP).Width
+            LINE4 = .MeasureString(DAT2, FONTAP).Width
             .DrawString("Pmax ＝ ( 1 + i ) × P ", FONTAP, Brushes.Black, LINEX(4), Y5)
             ' The page only formats values already held in PrintLines, so 350 must already equal
             ' (1 + i) × P from 12 and 11. For example, i = 0.3 and P = 100 give 130 kN/m².
@@ -82,11 +82,11 @@ Partial Public Class GOPRI
             ' kN/m², which is printed from 351.
             DAT5 = " " & PrintLines(350) & " × " & PrintLines(9) & " × " & PrintLines(10)
             DAT6 = PrintLines(355) & " × " & PrintLines(356)
-            LINE1 = CInt(.MeasureString(DAT1, FONTAP).Width)
-            LINE2 = CInt(.MeasureString(DAT2, FONTAP).Width)
-            LINE5 = CInt(.MeasureString(DAT5, FONTAP).Width)
-            LINE3 = CInt(.MeasureString("： 敷鉄板下面の接地圧（kN /㎡）    ", FONTAP).Width)
-            LINE14 = CInt(.MeasureString("Pmax ", FONTAP).Width)
+            LINE1 = .MeasureString(DAT1, FONTAP).Width
+            LINE2 = .MeasureString(DAT2, FONTAP).Width
+            LINE5 = .MeasureString(DAT5, FONTAP).Width
+            LINE3 = .MeasureString("： 敷鉄板下面の接地圧（kN /㎡）    ", FONTAP).Width
+            LINE14 = .MeasureString("Pmax ", FONTAP).Width
             ' The fraction puts the numerator at Y5, the bar at Y5 + 18, the denominator at Y5 +
             ' 20 and the "＝" midway at Y5 + 10. Both text rows are placed at the bar's midpoint,
             ' and the bar width comes from the numerator text.
@@ -176,10 +176,10 @@ Partial Public Class GOPRI
             DAT2 = "qu ＝ "
             DAT5 = "Sc ＝ (C"
             DAT6 = "Sc ＝ ( C  )  ＝ ( C / 10 )"
-            LINE1 = CInt(.MeasureString(DAT1, FONTAP).Width)
-            LINE2 = CInt(.MeasureString(DAT2, FONTAP).Width)
-            LINE3 = CInt(.MeasureString(DAT5, FONTAP).Width)
-            LINE4 = CInt(.MeasureString(DAT6, FONTAP).Width)
+            LINE1 = .MeasureString(DAT1, FONTAP).Width
+            LINE2 = .MeasureString(DAT2, FONTAP).Width
+            LINE3 = .MeasureString(DAT5, FONTAP).Width
+            LINE4 = .MeasureString(DAT6, FONTAP).Width
             .DrawString("qu ＝ α・k・C・Nc・Sc・ζc + k・q・Nq・Sq + 1/2・γs・β・Be・Nγ・Sγ ", FONTAP, Brushes.Black, LINEX(4), Y5)
             ' The PrintLines indices follow the factor order of the formula above: α, k, C, Nc,
             ' Sc, ζc, then k, q, Nq, Sq, then γ, β, B', Nγ, Sγ. Reordering either one breaks the
