@@ -20,8 +20,8 @@ Partial Public Class GOPRI
         ' returns, which is after Form1 has been closed.
         DialogResult = Windows.Forms.DialogResult.OK
 
-        Dim Form11 As Form1 = New Form1
-        Form11.ShowDialog()
+        Dim frm As Form1 = New Form1
+        frm.ShowDialog()
 
     End Sub
 

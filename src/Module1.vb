@@ -54,7 +54,7 @@ Module Module1
     Public ColumnCentres(40) As Integer
     Public SOUSU As Double
     Public VIEWSCALE As Double
-    Public [D1] As Double
+    Public D1 As Double
     Public D2 As Double
     Public D3 As Double
     Public D4 As Double
