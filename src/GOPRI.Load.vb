@@ -397,7 +397,7 @@ Partial Public Class GOPRI
         NumericUpDownCX.Enabled = False
         NumericUpDownCY.Enabled = False
 
-        BatchPrintNumberM = 24
+        PageTotal = 24
 
         ' The page numbers are fixed text. When ConditionTable(4) is 1, every page from §1 item 3
         ' onward moves one page later. A change to the report's page layout must be made in both

@@ -6,7 +6,7 @@ Partial Public Class GOPRI
 
         ' Draws the page number onto the caller's Graphics, only when CheckBoxB is checked.
         ' ComboBoxB2 picks the corner and ComboBoxB1 picks the text format. The method reads
-        ' GridTopY, GridHeight, BPNON and BatchPrintNumberM as they stand at the time of the
+        ' GridTopY, GridHeight, BPNON and PageTotal as they stand at the time of the
         ' call.
         Dim positions(9) As Integer
 
@@ -47,7 +47,7 @@ Partial Public Class GOPRI
                         Case "No.  XX"
                             numberText = "No. " & BPNON
                         Case "XX/TT"
-                            numberText = BPNON & " / " & BatchPrintNumberM
+                            numberText = BPNON & " / " & PageTotal
                     End Select
 
                     PN.DrawString(numberText, FONTB, Brushes.Black, positions(0), positions(1), stringFormat02)
@@ -74,7 +74,7 @@ Partial Public Class GOPRI
                         Case "No.  XX"
                             numberText = "No. " & BPNON
                         Case "XX/TT"
-                            numberText = BPNON & "/" & BatchPrintNumberM
+                            numberText = BPNON & "/" & PageTotal
                     End Select
 
                     PN.DrawString(numberText, FONTB, Brushes.Black, positions(2), positions(3), stringFormat02)
@@ -97,7 +97,7 @@ Partial Public Class GOPRI
                         Case "No.  XX"
                             numberText = "No. " & BPNON
                         Case "XX/TT"
-                            numberText = BPNON & "/" & BatchPrintNumberM
+                            numberText = BPNON & "/" & PageTotal
                     End Select
 
                     PN.DrawString(numberText, FONTB, Brushes.Black, positions(4), positions(5), stringFormat03)
@@ -124,7 +124,7 @@ Partial Public Class GOPRI
                         Case "No.  XX"
                             numberText = "No. " & BPNON
                         Case "XX/TT"
-                            numberText = BPNON & "/" & BatchPrintNumberM
+                            numberText = BPNON & "/" & PageTotal
                     End Select
 
                     PN.DrawString(numberText, FONTB, Brushes.Black, positions(6), positions(7), stringFormat02)
@@ -145,7 +145,7 @@ Partial Public Class GOPRI
                         Case "No.  XX"
                             numberText = "No. " & BPNON
                         Case "XX/TT"
-                            numberText = BPNON & "/" & BatchPrintNumberM
+                            numberText = BPNON & "/" & PageTotal
                     End Select
 
                     PN.DrawString(numberText, FONTB, Brushes.Black, positions(8), positions(9), stringFormat03)

@@ -69,7 +69,7 @@ Partial Public Class GOPRI
     Dim PositionAY As Integer
     Dim PositionBX As Integer
     Dim PositionBY As Integer
-    Dim BatchPrintNumberM As Integer
+    Dim PageTotal As Integer
     Dim BPNON As Integer
     Dim PositionCX As Integer
     Dim PositionCY As Integer
